@@ -222,7 +222,6 @@ Partial Class frmAccesos
         Me.GridAccesosPerfiles.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.GridAccesosPerfiles.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.GridAccesosPerfiles.BackgroundColor = System.Drawing.Color.White
         Me.GridAccesosPerfiles.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.GridAccesosPerfiles.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.Raised
@@ -236,6 +235,7 @@ Partial Class frmAccesos
         Me.GridAccesosPerfiles.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle5
         Me.GridAccesosPerfiles.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.GridAccesosPerfiles.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Id_Perfil, Me.Perfil, Me.Modulos, Me.Formas})
+        Me.GridAccesosPerfiles.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle6.BackColor = System.Drawing.Color.White
         DataGridViewCellStyle6.Font = New System.Drawing.Font("Calibri", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
