@@ -16,8 +16,7 @@ Public Class frmLogin
             Exit Sub
         End If
 
-        Dim Cmd As New SqlCommand("SELECT U.id, U.usuario, U.Id_Perfil, P.Tipo_Perfil FROM Gob_Usuarios U LEFT JOIN Gob_Perfiles P ON U.Id_Perfil = P.Id_Perfil " &
-                                  "WHERE U.usuario = @usuario AND U.contraseña = @contraseña AND U.Estatus = 1", Glb_cnnServer)
+        Dim Cmd As New SqlCommand("SELECT id, usuario, Id_Perfil, TipoPerfil FROM Gob_Usuarios WHERE usuario = @usuario AND contraseña = @contraseña AND Estatus = 1", Glb_cnnServer)
         Cmd.Parameters.AddWithValue("@usuario", Trim(txtUsuario.Text))
         Cmd.Parameters.AddWithValue("@contraseña", txtContraseña.Text)
         Dim Dr As SqlDataReader = Cmd.ExecuteReader
@@ -31,7 +30,8 @@ Public Class frmLogin
         Glb_Id_Usuario = Dr("id")
         Glb_Usuario = Trim(Dr("usuario"))
         Dim Id_Perfil As Integer = Dr("Id_Perfil")
-        Glb_TipoPerfil = Trim(Dr("Tipo_Perfil").ToString)
+        ' frmUsuarios keeps the type as Incluyente or Excluyente; the screens compare it in capitals.
+        Glb_TipoPerfil = UCase(Trim(Dr("TipoPerfil").ToString))
         Dr.Close()
 
         Glb_Modulo = My.Application.Info.ProductName
