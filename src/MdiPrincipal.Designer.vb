@@ -207,7 +207,6 @@ Partial Class MdiPrincipal
         Me.CboEmpresas.Name = "CboEmpresas"
         Me.CboEmpresas.Size = New System.Drawing.Size(219, 21)
         Me.CboEmpresas.TabIndex = 74
-        Me.CboEmpresas.Visible = False
         '
         'btnModulo
         '
@@ -253,7 +252,6 @@ Partial Class MdiPrincipal
         Me.btnCambiarContraseña.Text = "   Cambiar             Contraseña"
         Me.btnCambiarContraseña.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.btnCambiarContraseña.UseVisualStyleBackColor = False
-        Me.btnCambiarContraseña.Visible = False
         '
         'PanelLogo
         '

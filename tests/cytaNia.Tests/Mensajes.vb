@@ -27,13 +27,12 @@ Public Module Mensajes
 
     Private Sub Revisar(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not f.Visible OrElse Not f.Modal OrElse Atendidas.Contains(f) Then Continue For
-            If f.GetType().Name = "MessageBoxForm" Then
+            If Not f.Visible OrElse Not f.Modal Then Continue For
+            If f.GetType().Name = "MessageBoxForm" AndAlso Not Atendidas.Contains(f) Then
                 Atendidas.Add(f)
                 Textos.Add(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
                 f.DialogResult = Respuesta
             ElseIf Acciones.ContainsKey(f.Name) Then
-                Atendidas.Add(f)
                 Dim Accion As Action(Of Form) = Acciones(f.Name)
                 Acciones.Remove(f.Name)
                 Accion(f)

@@ -25,7 +25,7 @@ Public MustInherit Class Programa
     ''' <summary>Opens a screen through its side-menu button, as a click on it does.</summary>
     Protected Function Abrir(Of T As Form)(ByVal Principal As MdiPrincipal) As T
         Dim Boton As Button = Principal.Controls.Find(GetType(T).Name, True).OfType(Of Button)().First()
-        Boton.PerformClick()
+        Principal.Click_btn_menus(Boton, EventArgs.Empty)
         Application.DoEvents()
         Return Principal.MdiChildren.OfType(Of T)().First()
     End Function
