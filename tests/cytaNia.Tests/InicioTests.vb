@@ -13,6 +13,7 @@ Public Class InicioTests
         Assert.Equal(Drawing.ColorTranslator.FromHtml("#1a7508"), Principal.StatusStrip.BackColor)
         Assert.Contains(Buscar(Of Panel)(Principal, "panelGeneralSubMenu").Controls.Cast(Of Control)(), Function(b) b.Name = "FrmTipEmpresas")
         Assert.Contains(Buscar(Of Panel)(Principal, "panelOperacionesSubMenu").Controls.Cast(Of Control)(), Function(b) b.Name = "FrmModulos")
+        Assert.Contains(Buscar(Of Panel)(Principal, "panelReportesSubMenu").Controls.Cast(Of Control)(), Function(b) b.Name = "frmTipodoctos")
     End Sub
 
     <Fact>
