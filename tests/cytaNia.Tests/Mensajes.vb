@@ -21,6 +21,15 @@ Public Module Mensajes
         Acciones(Forma) = Accion
     End Sub
 
+    ' The modal forms the test saw are disposed with it: left to the finalizer, their fonts may
+    ' already be gone.
+    Public Sub Cerrar()
+        For Each f As Form In Atendidas
+            f.Dispose()
+        Next
+        Atendidas.Clear()
+    End Sub
+
     Public Function Ultimo() As String
         Return If(Textos.Count = 0, "", Textos(Textos.Count - 1))
     End Function
@@ -33,6 +42,7 @@ Public Module Mensajes
                 Textos.Add(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
                 f.DialogResult = Respuesta
             ElseIf Acciones.ContainsKey(f.Name) Then
+                Atendidas.Add(f)
                 Dim Accion As Action(Of Form) = Acciones(f.Name)
                 Acciones.Remove(f.Name)
                 Accion(f)

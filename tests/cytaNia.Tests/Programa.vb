@@ -39,6 +39,7 @@ Public MustInherit Class Programa
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
         Next
+        Mensajes.Cerrar()
         Application.DoEvents()
     End Sub
 End Class
