@@ -429,8 +429,9 @@ L0:
             ' Only a click on the Id_Perfil button column opens the detail tab. Setting Parent
             ' shows one tab and hides the other.
             If Perfil IsNot Nothing AndAlso (GridAccesosPerfiles.Columns(e.ColumnIndex).Name = "Id_Perfil" And GridAccesosPerfiles.CurrentCell.RowIndex <= (GridAccesosPerfiles.Rows.Count - 1) And GridAccesosPerfiles.Rows.Count >= 1) Then
-                TabDetalle.Parent = SSTab
+                ' The shown page leaves first: Mono shows an added page only when it is the only one.
                 TabGeneral.Parent = Nothing
+                TabDetalle.Parent = SSTab
                 RellenaGrid()
 
                 pubRellenarCboForma(CmbForma, CmbModulo.SelectedValue, iId_Perfil, False)

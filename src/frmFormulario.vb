@@ -46,7 +46,7 @@ Public Class frmFormulario
         ' modules give id 6.
         dt3.Rows.Add(cmb_modulo.Items.Count + 1, "TODOS")
         cmb_modulo.DataSource = dt3
-        ' -1 is the "nothing chosen" value. CmdAceptar_Click checks for it on the module combo.
+        ' -1 matches no item, so nothing is chosen. CmdAceptar_Click checks for it on the module combo.
         cmb_modulo.SelectedValue = -1
         cmb_i_modulo.SelectedValue = -1
 
@@ -468,10 +468,9 @@ L0:
 
     End Sub
     Private Sub CmdAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdAceptar.Click
-        ' All five capture fields are required; the module is checked by value and the group by
-        ' index.
+        ' All five capture fields are required; the module and the group are checked by index.
         If Len(Trim(txt_i_Forma.Text)) <= 0 Or Len(Trim(txt_i_Descripcion.Text)) <= 0 Or
-                                               cmb_i_modulo.SelectedValue = -1 Or
+                                               cmb_i_modulo.SelectedIndex = -1 Or
                                                Len(Trim(txt_i_Tipo.Text)) <= 0 Or
                                                cmb_i_grupo.SelectedIndex = -1 Then
             MsgBox("Todos los campos son obligatorios, Verifica la Información ", vbCritical, "Falta algun dato")

@@ -25,6 +25,12 @@ Public MustInherit Class Programa
     ''' <summary>Opens a screen through its side-menu button, as a click on it does.</summary>
     Protected Function Abrir(Of T As Form)(ByVal Principal As MdiPrincipal) As T
         Dim Boton As Button = Principal.Controls.Find(GetType(T).Name, True).OfType(Of Button)().First()
+        ' Its group's submenu is opened first, as the user does; a click on the group last opened
+        ' only closes it, so a second one may be needed.
+        Dim Grupos As New Dictionary(Of String, String) From {{"panelGeneralSubMenu", "btnGeneral"}, {"panelOperacionesSubMenu", "btnConfiguracion"}, {"panelReportesSubMenu", "btnEjemplo"}}
+        For i As Integer = 1 To 2
+            If Not Boton.Parent.Visible Then Buscar(Of Button)(Principal, Grupos(Boton.Parent.Name)).PerformClick()
+        Next
         Boton.PerformClick()
         Application.DoEvents()
         Return Principal.MdiChildren.OfType(Of T)().First()

@@ -1,0 +1,160 @@
+Imports System.IO
+
+''' <summary>
+''' The Configuración screens: modules (FrmModulos), screens (frmFormulario), profiles
+''' (FrmPerfiles) and the access rights of a profile (frmAccesos).
+''' </summary>
+Public Class ConfiguracionTests
+    Inherits Programa
+
+    Private ReadOnly Clave As String = Guid.NewGuid().ToString("N").Substring(0, 6).ToUpper()
+
+    ' A click on a cell, as the user makes it: the cell becomes current and CellClick is raised.
+    Private Sub Clic(ByVal Grid As DataGridView, ByVal Fila As Integer, Optional ByVal Columna As Integer = 0)
+        Grid.CurrentCell = Grid.Rows(Fila).Cells(Columna)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(Columna, Fila)})
+    End Sub
+
+    Private Function Fila(ByVal Grid As DataGridView, ByVal Columna As Integer, ByVal Valor As String) As Integer
+        Return Grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) Convert.ToString(r.Cells(Columna).Value) = Valor).Index
+    End Function
+
+    Private Sub Pulsar(ByVal Forma As Form, ByVal Boton As String)
+        Buscar(Of Button)(Forma, Boton).PerformClick()
+    End Sub
+
+    ' Exports the grid as the user does and returns the lines of the new CSV file.
+    Private Function Exportar(ByVal Forma As Form, ByVal Boton As String) As String()
+        Dim Antes As New HashSet(Of String)(Directory.GetFiles(Path.GetTempPath(), Forma.Name & "_*.csv"))
+        Pulsar(Forma, Boton)
+        Return File.ReadAllLines(Directory.GetFiles(Path.GetTempPath(), Forma.Name & "_*.csv").Single(Function(f) Not Antes.Contains(f)))
+    End Function
+
+    Private Sub AltaModulo(ByVal Modulos As FrmModulos, ByVal Modulo As String, ByVal Descripcion As String)
+        Pulsar(Modulos, "cmdNuevo")
+        Buscar(Of TextBox)(Modulos, "txt_FilModulo").Text = Modulo
+        Buscar(Of TextBox)(Modulos, "txt_FilDescripcion").Text = Descripcion
+        Pulsar(Modulos, "CmdAceptar")
+    End Sub
+
+    <Fact>
+    Public Sub Modulos_AltaModificaConsultaDaDeBajaFiltraYExporta()
+        Dim Modulos As FrmModulos = Abrir(Of FrmModulos)(Entrar())
+        AltaModulo(Modulos, "Compras" & Clave, "Órdenes de compra")
+        AltaModulo(Modulos, "Almacen" & Clave, "Existencias")
+        Assert.Equal("El modulo: Almacen" & Clave & " se registro correctamente", Mensajes.Ultimo())
+        Dim Grid As DataGridView = Modulos.Grid
+        Assert.Equal("Existencias", Grid.Rows(Fila(Grid, 1, "Almacen" & Clave)).Cells(2).Value)
+        Assert.Equal("( " & Grid.Rows.Count & ") Modulos", Modulos.Text)
+
+        Clic(Grid, Fila(Grid, 1, "Compras" & Clave))
+        Pulsar(Modulos, "cmdModificar")
+        Buscar(Of TextBox)(Modulos, "txt_FilDescripcion").Text = "Compras y proveedores"
+        Pulsar(Modulos, "CmdAceptar")
+        Assert.Equal("Compras y proveedores", Servidor.Valor("SELECT Descipcion FROM Gob_Modulos WHERE Modulo = 'Compras" & Clave & "'"))
+
+        Clic(Grid, Fila(Grid, 1, "Almacen" & Clave))
+        Pulsar(Modulos, "cmdConsultar")
+        Assert.Equal("Existencias", Buscar(Of TextBox)(Modulos, "txt_FilDescripcion").Text)
+        Assert.False(Buscar(Of TextBox)(Modulos, "txt_FilModulo").Enabled)
+        Pulsar(Modulos, "CmdAceptar")
+        Assert.True(Buscar(Of TextBox)(Modulos, "txt_FilModulo").Enabled)
+
+        Clic(Grid, Fila(Grid, 1, "Almacen" & Clave))
+        Pulsar(Modulos, "cmdEliminar")
+        Pulsar(Modulos, "CmdAceptar")
+        Assert.Equal(False, Servidor.Valor("SELECT Estatus FROM Gob_Modulos WHERE Modulo = 'Almacen" & Clave & "'"))
+        Assert.Equal(Drawing.Color.LightGray, Grid.Rows(Fila(Grid, 1, "Almacen" & Clave)).DefaultCellStyle.BackColor)
+        Assert.NotEqual(Drawing.Color.LightGray, Grid.Rows(Fila(Grid, 1, "Compras" & Clave)).DefaultCellStyle.BackColor)
+
+        Modulos.CboEstatusMod.Text = "INACTIVO"
+        Buscar(Of TextBox)(Modulos, "txt_Region").Text = Clave
+        Pulsar(Modulos, "btn_R_Refrescar")
+        Assert.Equal({"Almacen" & Clave}, Grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value))
+        Dim Csv As String() = Exportar(Modulos, "btn_R_exportar")
+        Assert.Equal(2, Csv.Length)
+        Assert.Contains("""Almacen" & Clave & """,""Existencias""", Csv(1))
+    End Sub
+
+    <Fact>
+    Public Sub Modulos_UnInactivoSeReactivaConSuPalabra()
+        Dim Modulos As FrmModulos = Abrir(Of FrmModulos)(Entrar())
+        AltaModulo(Modulos, "Nomina" & Clave, "Recibos")
+        For Each Palabra As String In {"eliminar", "reactivar"}
+            Clic(Modulos.Grid, Fila(Modulos.Grid, 1, "Nomina" & Clave))
+            Pulsar(Modulos, "cmdEliminar")
+            Pulsar(Modulos, "CmdAceptar")
+            Assert.Contains("Deseas " & Palabra & " el modulo: Nomina" & Clave & " ?", Mensajes.Textos)
+        Next
+        Assert.Equal(True, Servidor.Valor("SELECT Estatus FROM Gob_Modulos WHERE Modulo = 'Nomina" & Clave & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub Modulos_SinDescripcionSeRechaza()
+        Dim Modulos As FrmModulos = Abrir(Of FrmModulos)(Entrar())
+        AltaModulo(Modulos, "Caja" & Clave, "  ")
+        Assert.Equal("El modulo y la descripción es Obligatorio, Verifica la Información ", Mensajes.Ultimo())
+        Assert.Equal(0, Servidor.Valor("SELECT COUNT(*) FROM Gob_Modulos WHERE Modulo = 'Caja" & Clave & "'"))
+        Assert.True(Buscar(Of Button)(Modulos, "CmdAceptar").Enabled)
+    End Sub
+
+    Private Sub AltaForma(ByVal Formas As frmFormulario, ByVal Forma As String, ByVal Modulo As String, ByVal Grupo As String)
+        Pulsar(Formas, "cmdNuevo")
+        Formas.txt_i_Forma.Text = Forma
+        Formas.txt_i_Descripcion.Text = "Pantalla " & Forma
+        Formas.txt_i_Tipo.Text = "CATALOGO"
+        If Modulo <> "" Then Formas.cmb_i_modulo.Text = Modulo
+        Formas.cmb_i_grupo.Text = Grupo
+        Pulsar(Formas, "CmdAceptar")
+    End Sub
+
+    <Fact>
+    Public Sub Formas_AltaConModuloYGrupoModificaConsultaDaDeBajaFiltraYExporta()
+        Dim Formas As frmFormulario = Abrir(Of frmFormulario)(Entrar())
+        AltaForma(Formas, "frmCaja" & Clave, "Ventas", "EJEMPLO")
+        AltaForma(Formas, "frmBancos" & Clave, "cytaNia", "GENERAL")
+        Assert.Equal("La Forma: frmBancos" & Clave & " se registro correctamente", Mensajes.Ultimo())
+        Assert.Equal("2 EJEMPLO", Servidor.Valor("SELECT CAST(Id_Modulo AS nvarchar) + ' ' + Grupo FROM Gob_Formas WHERE Forma = 'frmCaja" & Clave & "'"))
+        Dim Grid As DataGridView = Formas.Grid
+        Dim Caja As DataGridViewRow = Grid.Rows(Fila(Grid, 1, "frmCaja" & Clave))
+        Assert.Equal({"Ventas", "CATALOGO", "EJEMPLO", "1"}, {Caja.Cells(3).Value, Caja.Cells(4).Value, Caja.Cells(5).Value, Caja.Cells(6).Value})
+
+        Clic(Grid, Fila(Grid, 1, "frmBancos" & Clave))
+        Pulsar(Formas, "cmdModificar")
+        Assert.Equal("cytaNia", Formas.cmb_i_modulo.Text)
+        Assert.Equal("GENERAL", Formas.cmb_i_grupo.Text)
+        Formas.cmb_i_modulo.Text = "Ventas"
+        Pulsar(Formas, "CmdAceptar")
+        Assert.Equal(2, Servidor.Valor("SELECT Id_Modulo FROM Gob_Formas WHERE Forma = 'frmBancos" & Clave & "'"))
+
+        Clic(Grid, Fila(Grid, 1, "frmCaja" & Clave))
+        Pulsar(Formas, "cmdConsultar")
+        Assert.False(Formas.cmb_i_modulo.Enabled)
+        Pulsar(Formas, "CmdAceptar")
+        Clic(Grid, Fila(Grid, 1, "frmCaja" & Clave))
+        Pulsar(Formas, "cmdEliminar")
+        Pulsar(Formas, "CmdAceptar")
+        Assert.Equal(False, Servidor.Valor("SELECT Estatus FROM Gob_Formas WHERE Forma = 'frmCaja" & Clave & "'"))
+
+        Formas.txt_Forma.Text = Clave
+        Pulsar(Formas, "btn_R_Refrescar")
+        Formas.cmb_modulo.Text = "Ventas"
+        Formas.cmb_grupo.Text = "GENERAL"
+        Assert.Equal({"frmBancos" & Clave}, Grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value))
+        Formas.cmb_grupo.Text = "TODOS"
+        Formas.CboEstatusMod.Text = "INACTIVO"
+        Assert.Equal({"frmCaja" & Clave}, Grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value))
+        Assert.Equal(Drawing.Color.LightGray, Grid.Rows(0).DefaultCellStyle.BackColor)
+        Dim Csv As String() = Exportar(Formas, "btn_R_exportar")
+        Assert.Equal(2, Csv.Length)
+        Assert.StartsWith("""" & Grid.Rows(0).Cells(0).Value & """,""frmCaja" & Clave & """", Csv(1))
+    End Sub
+
+    <Fact>
+    Public Sub Formas_SinModuloSeRechaza()
+        Dim Formas As frmFormulario = Abrir(Of frmFormulario)(Entrar())
+        AltaForma(Formas, "frmSinModulo" & Clave, "", "GENERAL")
+        Assert.Equal("Todos los campos son obligatorios, Verifica la Información ", Mensajes.Ultimo())
+        Assert.Equal(0, Servidor.Valor("SELECT COUNT(*) FROM Gob_Formas WHERE Forma = 'frmSinModulo" & Clave & "'"))
+    End Sub
+End Class
