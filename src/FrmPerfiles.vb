@@ -418,6 +418,7 @@ Errores:
                         Call RellenarGrid()
                         Call OcultarYLimpiar()
                         Call ActivaAcciones()
+                        Call DesActivaOpciones()
                     End If
 
                 Else

@@ -157,4 +157,60 @@ Public Class ConfiguracionTests
         Assert.Equal("Todos los campos son obligatorios, Verifica la Información ", Mensajes.Ultimo())
         Assert.Equal(0, Servidor.Valor("SELECT COUNT(*) FROM Gob_Formas WHERE Forma = 'frmSinModulo" & Clave & "'"))
     End Sub
+    Private Sub AltaPerfil(ByVal Perfiles As FrmPerfiles, ByVal Perfil As String, ByVal Tipo As String)
+        Pulsar(Perfiles, "cmdNuevo")
+        Buscar(Of TextBox)(Perfiles, "txt_Fil_Perfil").Text = Perfil
+        Perfiles.cmb_Fil_TipPer.Text = Tipo
+        Pulsar(Perfiles, "CmdAceptar")
+    End Sub
+
+    <Fact>
+    Public Sub Perfiles_AltaModificaConsultaMuestraSusUsuariosDaDeBajaFiltraYExporta()
+        Dim Perfiles As FrmPerfiles = Abrir(Of FrmPerfiles)(Entrar())
+        AltaPerfil(Perfiles, "VENTAS" & Clave, "SI")
+        AltaPerfil(Perfiles, "CAJA" & Clave, "NO")
+        Assert.Equal("El perfil: CAJA" & Clave & " se registro correctamente", Mensajes.Ultimo())
+        Assert.Equal("0 ACTIVO", Servidor.Valor("SELECT CAST(Tipo_Perfil AS nvarchar) + ' ' + Estatus FROM Gob_Perfiles WHERE Perfil = 'CAJA" & Clave & "'"))
+        Dim Grid As DataGridView = Perfiles.Grid
+        Assert.Equal({"True", "0"}, {Grid.Rows(Fila(Grid, 1, "VENTAS" & Clave)).Cells(2).Value.ToString, Grid.Rows(Fila(Grid, 1, "VENTAS" & Clave)).Cells(3).Value.ToString})
+
+        Clic(Grid, Fila(Grid, 1, "CAJA" & Clave))
+        Pulsar(Perfiles, "cmdModificar")
+        Assert.Equal("NO", Perfiles.cmb_Fil_TipPer.Text)
+        Perfiles.cmb_Fil_TipPer.Text = "SI"
+        Pulsar(Perfiles, "CmdAceptar")
+        Assert.Equal(True, Servidor.Valor("SELECT Tipo_Perfil FROM Gob_Perfiles WHERE Perfil = 'CAJA" & Clave & "'"))
+        Assert.False(Buscar(Of Button)(Perfiles, "CmdAceptar").Enabled)
+        Assert.False(Buscar(Of Panel)(Perfiles, "pnl_R_datos").Visible)
+
+        Clic(Grid, Fila(Grid, 1, "VENTAS" & Clave))
+        Pulsar(Perfiles, "cmdConsultar")
+        Assert.False(Perfiles.cmb_Fil_TipPer.Enabled)
+        Pulsar(Perfiles, "CmdAceptar")
+        Clic(Grid, Fila(Grid, 1, "VENTAS" & Clave))
+        Pulsar(Perfiles, "cmdEliminar")
+        Pulsar(Perfiles, "CmdAceptar")
+        Assert.Equal("INACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_Perfiles WHERE Perfil = 'VENTAS" & Clave & "'"))
+        Assert.Equal(Drawing.Color.LightGray, Grid.Rows(Fila(Grid, 1, "VENTAS" & Clave)).DefaultCellStyle.BackColor)
+        Assert.NotEqual(Drawing.Color.LightGray, Grid.Rows(Fila(Grid, 1, "CAJA" & Clave)).DefaultCellStyle.BackColor)
+
+        Clic(Grid, Fila(Grid, 1, "ADMINISTRADOR"))
+        Assert.Equal("ADMINISTRADOR", Perfiles.lbl_Perfil.Text)
+        Assert.Contains(Perfiles.Grid_Usuarios.Rows.Cast(Of DataGridViewRow)(), Function(r) r.Cells(1).Value = "Administrador del sistema")
+
+        Buscar(Of TextBox)(Perfiles, "txt_Perfil").Text = Clave
+        Pulsar(Perfiles, "btn_R_Refrescar")
+        Assert.Equal({"VENTAS" & Clave, "CAJA" & Clave}, Grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value))
+        Dim Csv As String() = Exportar(Perfiles, "btn_R_exportar")
+        Assert.Equal(3, Csv.Length)
+        Assert.Contains(""",""CAJA" & Clave & """,""True"",""0""", Csv(2))
+    End Sub
+
+    <Fact>
+    Public Sub Perfiles_SinTipoSeRechaza()
+        Dim Perfiles As FrmPerfiles = Abrir(Of FrmPerfiles)(Entrar())
+        AltaPerfil(Perfiles, "SINTIPO" & Clave, "")
+        Assert.Equal("Faltan datos obligatorios, Verifica la Información ", Mensajes.Ultimo())
+        Assert.Equal(0, Servidor.Valor("SELECT COUNT(*) FROM Gob_Perfiles WHERE Perfil = 'SINTIPO" & Clave & "'"))
+    End Sub
 End Class
