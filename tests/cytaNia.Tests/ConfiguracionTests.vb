@@ -213,4 +213,83 @@ Public Class ConfiguracionTests
         Assert.Equal("Faltan datos obligatorios, Verifica la Información ", Mensajes.Ultimo())
         Assert.Equal(0, Servidor.Valor("SELECT COUNT(*) FROM Gob_Perfiles WHERE Perfil = 'SINTIPO" & Clave & "'"))
     End Sub
+    ' Opens frmAccesos on the detail of the profile as the user does, by its Id_Perfil button.
+    Private Function AbrirAccesos(ByVal Principal As MdiPrincipal, ByVal Perfil As String) As frmAccesos
+        Dim Accesos As frmAccesos = Abrir(Of frmAccesos)(Principal)
+        Dim Renglon As Integer = Fila(Accesos.GridAccesosPerfiles, 1, Perfil)
+        Accesos.GridAccesosPerfiles.CurrentCell = Accesos.GridAccesosPerfiles.Rows(Renglon).Cells(0)
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Accesos.GridAccesosPerfiles, {New DataGridViewCellEventArgs(0, Renglon)})
+        Return Accesos
+    End Function
+
+    Private Sub Otorgar(ByVal Accesos As frmAccesos, ByVal Id_Forma As Integer, ByVal Consultar As Boolean, ByVal Insertar As Boolean)
+        Accesos.CmbForma.SelectedValue = Id_Forma
+        Accesos.ChkConsultar.Checked = Consultar
+        Accesos.ChkInsertar.Checked = Insertar
+        Pulsar(Accesos, "cmdNuevo")
+    End Sub
+
+    <Fact>
+    Public Sub Accesos_OtorgaCambiaDerechosRevocaYExporta()
+        Servidor.Valor("INSERT INTO Gob_Perfiles (Perfil, Tipo_Perfil, Estatus) VALUES ('ACCESOS" & Clave & "', 1, 'ACTIVO')")
+        Dim Id_Perfil As Object = Servidor.Valor("SELECT Id_Perfil FROM Gob_Perfiles WHERE Perfil = 'ACCESOS" & Clave & "'")
+        Dim Accesos As frmAccesos = AbrirAccesos(Entrar(), "ACCESOS" & Clave)
+        Assert.True(Accesos.TabDetalle.Visible)
+        Assert.Equal("ACCESOS" & Clave, Accesos.txtPerfil.Text)
+        Accesos.CmbModulo.SelectedValue = 1
+        Otorgar(Accesos, 6, True, False)
+        Otorgar(Accesos, 8, True, True)
+        Assert.Equal("El Movimiento Ha Sido Dado De Alta Correctamente", Mensajes.Ultimo())
+        Assert.Equal("6:1000 8:1100", Servidor.Valor("SELECT group_concat(Id_Forma || ':' || LeerDatos || InsertarDatos || ActualizarDatos || EliminarDatos, ' ') FROM Gob_Accesos WHERE Id_Perfil = " & Id_Perfil))
+        Dim Grid As DataGridView = Accesos.Grid
+        Assert.Equal({"Módulos", "Perfiles"}, Grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(3).Value).OrderBy(Function(v) v))
+        Assert.DoesNotContain(CType(Accesos.CmbForma.DataSource, DataTable).Rows.Cast(Of DataRow)(), Function(r) r(0) = 6 OrElse r(0) = 8)
+        Dim General As DataGridViewRow = Accesos.GridAccesosPerfiles.Rows(Fila(Accesos.GridAccesosPerfiles, 1, "ACCESOS" & Clave))
+        Assert.Equal({"1", "2"}, {General.Cells(2).Value, General.Cells(3).Value})
+
+        Pulsar(Accesos, "cmdModificar")
+        Clic(Grid, Fila(Grid, 3, "Módulos"), 6)
+        Pulsar(Accesos, "CmdAceptar")
+        Assert.Equal("El Movimiento Ha Sido Modificado Correctamente", Mensajes.Ultimo())
+        Assert.Equal(True, Servidor.Valor("SELECT ActualizarDatos FROM Gob_Accesos WHERE Id_Forma = 6 AND Id_Perfil = " & Id_Perfil))
+
+        Grid.CurrentCell = Grid.Rows(Fila(Grid, 3, "Perfiles")).Cells(0)
+        Pulsar(Accesos, "cmdEliminar")
+        Pulsar(Accesos, "CmdAceptar")
+        Assert.Equal("El Movimiento Ha Sido Eliminado Correctamente", Mensajes.Ultimo())
+        Assert.Equal("6", Servidor.Valor("SELECT group_concat(Id_Forma) FROM Gob_Accesos WHERE Id_Perfil = " & Id_Perfil).ToString)
+        Assert.Contains(CType(Accesos.CmbForma.DataSource, DataTable).Rows.Cast(Of DataRow)(), Function(r) r(0) = 8)
+        Dim Csv As String() = Exportar(Accesos, "Button7")
+        Assert.Equal(2, Csv.Length)
+        Assert.Contains("""ACCESOS" & Clave & """,""cytaNia"",""Módulos"",""True"",""False"",""True"",""False""", Csv(1))
+    End Sub
+
+    <Fact>
+    Public Sub Accesos_ModuloSinFormasNoOtorgaNada()
+        Servidor.Valor("INSERT INTO Gob_Modulos (Modulo, Descipcion, Estatus) VALUES ('Vacio" & Clave & "', 'Sin pantallas', 1)")
+        Dim Antes As Object = Servidor.Valor("SELECT COUNT(*) FROM Gob_Accesos")
+        Dim Accesos As frmAccesos = AbrirAccesos(Entrar(), "CONSULTA")
+        Accesos.CmbModulo.Text = "Vacio" & Clave
+        Pulsar(Accesos, "cmdNuevo")
+        Assert.Equal("Sin más formas para este módulo", Mensajes.Ultimo())
+        Assert.Equal(Antes, Servidor.Valor("SELECT COUNT(*) FROM Gob_Accesos"))
+    End Sub
+
+    <Fact>
+    Public Sub Accesos_LoOtorgadoHabilitaSoloEsosBotonesAlEntrar()
+        Servidor.Valor("INSERT INTO Gob_Perfiles (Perfil, Tipo_Perfil, Estatus) VALUES ('LECTOR" & Clave & "', 1, 'ACTIVO')")
+        Servidor.Valor("INSERT INTO Gob_Usuarios (usuario, contraseña, nombre, Id_Perfil, TipoPerfil, Estatus) SELECT 'lector" & Clave & "', 'clave', 'Lector', Id_Perfil, 'Incluyente', 1 FROM Gob_Perfiles WHERE Perfil = 'LECTOR" & Clave & "'")
+        Dim Accesos As frmAccesos = AbrirAccesos(Entrar(), "LECTOR" & Clave)
+        Accesos.CmbModulo.SelectedValue = 1
+        Otorgar(Accesos, 6, True, False)
+        Dispose()
+
+        Dim Principal As MdiPrincipal = Entrar("lector" & Clave, "clave")
+        Assert.Equal({"FrmModulos"}, Buscar(Of Panel)(Principal, "panelOperacionesSubMenu").Controls.Cast(Of Control)().Select(Function(b) b.Name))
+        Dim Modulos As FrmModulos = Abrir(Of FrmModulos)(Principal)
+        Assert.False(Buscar(Of Button)(Modulos, "cmdNuevo").CanSelect)
+        Assert.False(Buscar(Of Button)(Modulos, "cmdModificar").CanSelect)
+        Assert.False(Buscar(Of Button)(Modulos, "cmdEliminar").CanSelect)
+        Assert.True(Buscar(Of Button)(Modulos, "cmdConsultar").CanSelect)
+    End Sub
 End Class
