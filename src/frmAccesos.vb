@@ -429,9 +429,10 @@ L0:
             ' Only a click on the Id_Perfil button column opens the detail tab. Setting Parent
             ' shows one tab and hides the other.
             If Perfil IsNot Nothing AndAlso (GridAccesosPerfiles.Columns(e.ColumnIndex).Name = "Id_Perfil" And GridAccesosPerfiles.CurrentCell.RowIndex <= (GridAccesosPerfiles.Rows.Count - 1) And GridAccesosPerfiles.Rows.Count >= 1) Then
-                ' The shown page leaves first: Mono shows an added page only when it is the only one.
-                TabGeneral.Parent = Nothing
                 TabDetalle.Parent = SSTab
+                ' Under Mono an added page shows only once it is selected.
+                SSTab.SelectedTab = TabDetalle
+                TabGeneral.Parent = Nothing
                 RellenaGrid()
 
                 pubRellenarCboForma(CmbForma, CmbModulo.SelectedValue, iId_Perfil, False)
@@ -660,8 +661,10 @@ L0:
     End Sub
 
     Private Sub Button2_Click_1(sender As Object, e As EventArgs) Handles Button2.Click
-        TabDetalle.Parent = Nothing
         TabGeneral.Parent = SSTab
+        ' Under Mono an added page shows only once it is selected.
+        SSTab.SelectedTab = TabGeneral
+        TabDetalle.Parent = Nothing
 
         ActivaAcciones()
 

@@ -213,10 +213,11 @@ Public Class ConfiguracionTests
         Assert.Equal("Faltan datos obligatorios, Verifica la Información ", Mensajes.Ultimo())
         Assert.Equal(0, Servidor.Valor("SELECT COUNT(*) FROM Gob_Perfiles WHERE Perfil = 'SINTIPO" & Clave & "'"))
     End Sub
-    ' Opens frmAccesos on the detail of the profile as the user does, by its Id_Perfil button.
+    ' Opens frmAccesos on the detail of the profile as the user does, by a click on its Id_Perfil button.
     Private Function AbrirAccesos(ByVal Principal As MdiPrincipal, ByVal Perfil As String) As frmAccesos
         Dim Accesos As frmAccesos = Abrir(Of frmAccesos)(Principal)
         Dim Renglon As Integer = Fila(Accesos.GridAccesosPerfiles, 1, Perfil)
+        Accesos.GridAccesosPerfiles.Focus()
         Accesos.GridAccesosPerfiles.CurrentCell = Accesos.GridAccesosPerfiles.Rows(Renglon).Cells(0)
         GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Accesos.GridAccesosPerfiles, {New DataGridViewCellEventArgs(0, Renglon)})
         Return Accesos
@@ -262,6 +263,12 @@ Public Class ConfiguracionTests
         Dim Csv As String() = Exportar(Accesos, "Button7")
         Assert.Equal(2, Csv.Length)
         Assert.Contains("""ACCESOS" & Clave & """,""cytaNia"",""Módulos"",""True"",""False"",""True"",""False""", Csv(1))
+
+        Buscar(Of Button)(Accesos, "Button2").Focus()
+        Pulsar(Accesos, "Button2")
+        Assert.True(Accesos.TabGeneral.Visible)
+        Pulsar(Accesos, "BtnRefrescar_G1")
+        Assert.Equal("1", Accesos.GridAccesosPerfiles.Rows(Fila(Accesos.GridAccesosPerfiles, 1, "ACCESOS" & Clave)).Cells(3).Value)
     End Sub
 
     <Fact>
