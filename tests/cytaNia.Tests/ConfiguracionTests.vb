@@ -102,7 +102,7 @@ Public Class ConfiguracionTests
         Pulsar(Formas, "cmdNuevo")
         Formas.txt_i_Forma.Text = Forma
         Formas.txt_i_Descripcion.Text = "Pantalla " & Forma
-        Formas.txt_i_Tipo.Text = "CATALOGO"
+        Formas.txt_i_Tipo.Text = "CAT"
         If Modulo <> "" Then Formas.cmb_i_modulo.Text = Modulo
         Formas.cmb_i_grupo.Text = Grupo
         Pulsar(Formas, "CmdAceptar")
@@ -117,7 +117,7 @@ Public Class ConfiguracionTests
         Assert.Equal("2 EJEMPLO", Servidor.Valor("SELECT CAST(Id_Modulo AS nvarchar) + ' ' + Grupo FROM Gob_Formas WHERE Forma = 'frmCaja" & Clave & "'"))
         Dim Grid As DataGridView = Formas.Grid
         Dim Caja As DataGridViewRow = Grid.Rows(Fila(Grid, 1, "frmCaja" & Clave))
-        Assert.Equal({"Ventas", "CATALOGO", "EJEMPLO", "1"}, {Caja.Cells(3).Value, Caja.Cells(4).Value, Caja.Cells(5).Value, Caja.Cells(6).Value})
+        Assert.Equal({"Ventas", "CAT", "EJEMPLO", "1"}, {Caja.Cells(3).Value, Caja.Cells(4).Value, Caja.Cells(5).Value, Caja.Cells(6).Value})
 
         Clic(Grid, Fila(Grid, 1, "frmBancos" & Clave))
         Pulsar(Formas, "cmdModificar")
