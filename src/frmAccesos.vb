@@ -165,6 +165,7 @@ L0:
                 RowTemDetalle.Item("Usuario") = Trim(myreader("Id_usuario"))
                 RowTemDetalle.Item("FUM") = Trim(myreader("FUM"))
                 dtDatosTemp.Rows.Add(RowTemDetalle)
+                contador = contador + 1
             End While
         End If
 
@@ -507,6 +508,7 @@ L0:
                 ' Values go in the designer column order Id_Perfil, Perfil, Modulos, Formas. The
                 ' grid is unbound, hence Rows.Clear and Rows.Add.
                 GridAccesosPerfiles.Rows.Add(Trim(myreader("Id_Perfil")), Trim(myreader("Perfil")), Trim(myreader("Modulos")), Trim(myreader("Formas")))
+                contador = contador + 1
             End While
         End If
         Me.Text = My.Application.Info.ProductName & " ( " & contador & "Formas Encontradas)"

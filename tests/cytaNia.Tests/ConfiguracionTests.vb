@@ -269,6 +269,7 @@ Public Class ConfiguracionTests
         Assert.True(Accesos.TabGeneral.Visible)
         Pulsar(Accesos, "BtnRefrescar_G1")
         Assert.Equal("1", Accesos.GridAccesosPerfiles.Rows(Fila(Accesos.GridAccesosPerfiles, 1, "ACCESOS" & Clave)).Cells(3).Value)
+        Assert.Equal("cytaNia ( " & Accesos.GridAccesosPerfiles.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow) & "Formas Encontradas)", Accesos.Text)
     End Sub
 
     <Fact>
