@@ -25,6 +25,7 @@ Public MustInherit Class Programa
     ''' <summary>Opens a screen through its side-menu button, as a click on it does.</summary>
     Protected Function Abrir(Of T As Form)(ByVal Principal As MdiPrincipal) As T
         Dim Boton As Button = Principal.Controls.Find(GetType(T).Name, True).OfType(Of Button)().First()
+        Boton.Parent.Visible = True ' its group of the side menu is open, as after a click on the group
         Boton.PerformClick()
         Application.DoEvents()
         Return Principal.MdiChildren.OfType(Of T)().First()
