@@ -587,6 +587,14 @@ ErrorLocal:
       RellenarGridZon()
    End Sub
 
+   Private Sub btn_Z_exportar_Click(sender As Object, e As EventArgs) Handles btn_Z_exportar.Click
+      If (MsgBox("¿Desea exportar la información mostrada en esta Tabla a Microsoft Excel?", vbYesNo + vbQuestion, "Exportar a Excel")) = MsgBoxResult.Yes Then
+         Me.Cursor = Cursors.WaitCursor
+         Exporta_a_Excel(GridZon)
+         Me.Cursor = Cursors.Default
+      End If
+   End Sub
+
    Private Sub cmdNuevo_Z_Click(sender As Object, e As EventArgs) Handles cmdNuevo_Z.Click
       OcultarYLimpiarZon()
       AccionZonas = 1

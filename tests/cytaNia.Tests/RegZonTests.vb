@@ -1,0 +1,54 @@
+Public Class RegZonTests
+    Inherits Catalogo
+
+    <Fact>
+    Public Sub RegionYZona_SeAgreganModificanConsultanDesactivanYExportan()
+        Dim f As FrmRegZon = Abrir(Of FrmRegZon)(Entrar())
+        Dim Region As String = Unico("REGION")
+        Dim Zona As String = Unico("ZONA")
+        Dim Regiones As Integer = Servidor.Valor("SELECT COUNT(*) FROM Gob_Regiones")
+
+        Clic(f, "cmdNuevo_R")
+        Buscar(Of TextBox)(f, "txt_FilRegion").Text = Region
+        Clic(f, "CmdAceptar_R")
+        Dim IdRegion As String = Servidor.Valor("SELECT Id_Region FROM Gob_Regiones WHERE Region = '" & Region & "'")
+        Assert.Equal(Regiones.ToString("00"), IdRegion)
+
+        Elegir(f.GridReg, Region)
+        Clic(f, "cmdModificar_R")
+        Buscar(Of TextBox)(f, "txt_FilRegion").Text = Region & " B"
+        Clic(f, "CmdAceptar_R")
+        Assert.Equal(Region & " B", Servidor.Valor("SELECT Region FROM Gob_Regiones WHERE Id_Region = '" & IdRegion & "'"))
+
+        Dim Zonas As Integer = Servidor.Valor("SELECT COUNT(*) FROM Gob_Zonas")
+        Buscar(Of TabControl)(f, "SSTab").SelectedIndex = 1
+        Clic(f, "btn_Z_Refrescar")
+        Clic(f, "cmdNuevo_Z")
+        Buscar(Of TextBox)(f, "txt_FilZona").Text = Zona
+        f.cmb_Region.SelectedValue = IdRegion
+        Clic(f, "CmdAceptar_Z")
+        Dim IdZona As String = Servidor.Valor("SELECT Id_Zona FROM Gob_Zonas WHERE Zona = '" & Zona & "'")
+        Assert.Equal(Zonas.ToString("00"), IdZona)
+        Assert.Equal(IdRegion, Servidor.Valor("SELECT Id_Region FROM Gob_Zonas WHERE Id_Zona = '" & IdZona & "'"))
+        Assert.Equal(Region & " B", Elegir(f.GridZon, Zona).Cells(2).Value)
+
+        Clic(f, "cmdConsultar_Z")
+        Assert.Equal(IdRegion, f.cmb_Region.SelectedValue)
+        Clic(f, "CmdAceptar_Z")
+
+        Elegir(f.GridZon, Zona)
+        Clic(f, "cmdEliminar_Z")
+        Clic(f, "CmdAceptar_Z")
+        Assert.Equal("INACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_Zonas WHERE Id_Zona = '" & IdZona & "'"))
+
+        Buscar(Of TabControl)(f, "SSTab").SelectedIndex = 0
+        Elegir(f.GridReg, Region & " B")
+        Clic(f, "cmdEliminar_R")
+        Clic(f, "CmdAceptar_R")
+        Assert.Equal("INACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_Regiones WHERE Id_Region = '" & IdRegion & "'"))
+
+        Assert.Contains(Region & " B", Exportar(f, "btn_R_exportar"))
+        Buscar(Of TabControl)(f, "SSTab").SelectedIndex = 1
+        Assert.Contains(Zona, Exportar(f, "btn_Z_exportar"))
+    End Sub
+End Class
