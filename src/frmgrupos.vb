@@ -202,6 +202,7 @@ L0:
         End If
 
         Me.Cursor = Cursors.Default
+        Dr.Close()
 
         Exit Sub
 L0:

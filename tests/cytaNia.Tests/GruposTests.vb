@@ -1,0 +1,53 @@
+Public Class GruposTests
+    Inherits Catalogo
+
+    Private Sub Agregar(ByVal f As frmGrupos, ByVal Tipo As String, ByVal Elemento As String)
+        f.cmb_Tipo.Text = Tipo
+        f.cmb_Elemento.SelectedValue = Elemento
+        Clic(f, "btn_AddDet")
+    End Sub
+
+    <Fact>
+    Public Sub Grupo_SeAgregaConEmpresasYSucursalesModificaConsultaDesactivaYExporta()
+        Dim f As frmGrupos = Abrir(Of frmGrupos)(Entrar())
+        Dim Nombre As String = Unico("GRUPO")
+
+        Clic(f, "cmdNuevo")
+        f.TxtNombre.Text = Nombre
+        Clic(f, "CmdAceptar")
+        Dim Id As Integer = Servidor.Valor("SELECT Id_Grupo FROM Gob_Grupos WHERE Grupo = '" & Nombre & "'")
+        Assert.Equal("ACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_Grupos WHERE Id_Grupo = " & Id))
+
+        Elegir(f.Grid, Nombre)
+        Clic(f, "cmdModificar")
+        Assert.Equal(Id.ToString(), f.TxtIdGrupo.Text)
+        f.TxtNombre.Text = Nombre & " B"
+        f.btn_Add.PerformClick()
+        Agregar(f, "EMPRESA", "EMP01")
+        Agregar(f, "EMPRESA", "EMP02")
+        Agregar(f, "SUCURSAL", "SUC02")
+        Assert.Equal(3, f.GridDetalle.Rows.Count)
+        Assert.Equal("2", f.txt_empr.Text)
+        Assert.Equal("1", f.txtSuc.Text)
+        Dim Fila As DataGridViewRow = f.GridDetalle.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells("ColElemento").Value = "EMP02")
+        f.GridDetalle.CurrentCell = Fila.Cells(0)
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.GridDetalle, {New DataGridViewCellEventArgs(0, Fila.Index)})
+        Application.DoEvents()
+        Assert.Equal(2, f.GridDetalle.Rows.Count)
+        Clic(f, "CmdAceptar")
+        Assert.Equal(Nombre & " B", Servidor.Valor("SELECT Grupo FROM Gob_Grupos WHERE Id_Grupo = " & Id))
+        Assert.Equal("EMP01", Servidor.Valor("SELECT Elemento FROM Gob_GruposDet WHERE Id_Grupo = '" & Nombre & " B' AND Tipo = 'EMPRESA'"))
+
+        Dim Fila2 As DataGridViewRow = Elegir(f.Grid, Nombre & " B")
+        Assert.Equal("1", Fila2.Cells("ColEmpresas").Value)
+        Clic(f, "cmdConsultar")
+        Assert.False(f.TxtNombre.Enabled)
+        Clic(f, "CmdAceptar")
+
+        Elegir(f.Grid, Nombre & " B")
+        Clic(f, "cmdEliminar")
+        Clic(f, "CmdAceptar")
+        Assert.Equal("INACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_Grupos WHERE Id_Grupo = " & Id))
+        Assert.Contains(Nombre, Exportar(f, "BtnExportarAExcel"))
+    End Sub
+End Class
