@@ -50,4 +50,39 @@ Public Class GruposTests
         Assert.Equal("INACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_Grupos WHERE Id_Grupo = " & Id))
         Assert.Contains(Nombre, Exportar(f, "BtnExportarAExcel"))
     End Sub
+
+    <Fact>
+    Public Sub GrupoSinNombreYMiembroSinElemento_SeRechazanConSuMensaje()
+        Dim f As frmGrupos = Abrir(Of frmGrupos)(Entrar())
+        Clic(f, "cmdNuevo")
+        Clic(f, "CmdAceptar")
+        Assert.Equal("El Nombre del Grupo es Obligatorio, Verifica ", Mensajes.Ultimo())
+        Clic(f, "CmdCancela")
+
+        Elegir(f.Grid, "CORPORATIVO")
+        Clic(f, "cmdModificar")
+        f.btn_Add.PerformClick()
+        Clic(f, "btn_AddDet")
+        Assert.Equal("Error ( El tipo y elemento no pueden estar vacíos )", Mensajes.Ultimo())
+        Assert.Equal(3, f.GridDetalle.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub GrupoConUsuariosOSinConfirmar_NoCambiaDeEstatus()
+        Dim f As frmGrupos = Abrir(Of frmGrupos)(Entrar())
+        Elegir(f.Grid, "CORPORATIVO")
+        Clic(f, "cmdEliminar")
+        Assert.Equal("El Grupo que deseas eliminar tiene elementos registrados.", Mensajes.Ultimo())
+        Assert.Equal(f.TabConsulta, f.SSTab.SelectedTab)
+
+        Dim Nombre As String = Unico("GRUPO")
+        Servidor.Valor("INSERT INTO Gob_Grupos (Grupo, Estatus, Id_Usuario_Alta, Fecha_Alta) VALUES ('" & Nombre & "', 'ACTIVO', 'admin', GETDATE())")
+        Clic(f, "cmdRefrescar")
+        Elegir(f.Grid, Nombre)
+        Clic(f, "cmdEliminar")
+        Mensajes.Respuesta = DialogResult.No
+        Clic(f, "CmdAceptar")
+        Assert.Equal("ACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_Grupos WHERE Grupo = '" & Nombre & "'"))
+        Assert.Equal("ACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_Grupos WHERE Grupo = 'CORPORATIVO'"))
+    End Sub
 End Class

@@ -51,4 +51,45 @@ Public Class RegZonTests
         Buscar(Of TabControl)(f, "SSTab").SelectedIndex = 1
         Assert.Contains(Zona, Exportar(f, "btn_Z_exportar"))
     End Sub
+
+    <Fact>
+    Public Sub RegionSinNombreYZonaSinRegion_SeRechazanConSuMensaje()
+        Dim f As FrmRegZon = Abrir(Of FrmRegZon)(Entrar())
+        Dim Zona As String = Unico("ZONA")
+        Clic(f, "cmdNuevo_R")
+        Clic(f, "CmdAceptar_R")
+        Assert.Equal("El nombre de la región es Obligatorio, Verifica la Información ", Mensajes.Ultimo())
+        f.SSTab.SelectedTab = f.TabZonas
+        Clic(f, "cmdNuevo_Z")
+        Buscar(Of TextBox)(f, "txt_FilZona").Text = Zona
+        Clic(f, "CmdAceptar_Z")
+        Assert.Equal("El nombre de la zona y región es Obligatorio, Verifica la Información ", Mensajes.Ultimo())
+        Assert.Null(Servidor.Valor("SELECT Id_Zona FROM Gob_Zonas WHERE Zona = '" & Zona & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub RegionInactiva_NoSeOfreceParaZonasHastaReactivarla()
+        Dim f As FrmRegZon = Abrir(Of FrmRegZon)(Entrar())
+        Dim Region As String = Unico("REGION")
+        Clic(f, "cmdNuevo_R")
+        Buscar(Of TextBox)(f, "txt_FilRegion").Text = Region
+        Clic(f, "CmdAceptar_R")
+        Elegir(f.GridReg, Region)
+        Clic(f, "cmdEliminar_R")
+        Clic(f, "CmdAceptar_R")
+        f.SSTab.SelectedTab = f.TabZonas
+        Clic(f, "btn_Z_Refrescar")
+        Assert.DoesNotContain(Region, f.cmb_Region.Items.Cast(Of DataRowView)().Select(Function(r) r("Region").ToString()))
+
+        f.SSTab.SelectedTab = f.TabRegiones
+        Elegir(f.GridReg, Region)
+        Assert.Equal("&Activar", Buscar(Of Button)(f, "cmdEliminar_R").Text)
+        Clic(f, "cmdEliminar_R")
+        Clic(f, "CmdAceptar_R")
+        Assert.Contains("Deseas reactivar la Región: " & Region & " ?", Mensajes.Textos)
+        Assert.Equal("ACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_Regiones WHERE Region = '" & Region & "'"))
+        f.SSTab.SelectedTab = f.TabZonas
+        Clic(f, "btn_Z_Refrescar")
+        Assert.Contains(Region, f.cmb_Region.Items.Cast(Of DataRowView)().Select(Function(r) r("Region").ToString()))
+    End Sub
 End Class

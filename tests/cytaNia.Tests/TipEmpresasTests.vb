@@ -38,4 +38,52 @@ Public Class TipEmpresasTests
 
         Assert.Contains(Nombre, Exportar(f, "BtnExporta_a_Excel"))
     End Sub
+
+    Private Function Estatus(ByVal Nombre As String) As String
+        Return Servidor.Valor("SELECT Estatus FROM Gob_TipoEmpresa WHERE TipoEmpresa = '" & Nombre & "'")
+    End Function
+
+    <Fact>
+    Public Sub TipoEmpresa_SinActividadSeRechazaConSuMensaje()
+        Dim f As FrmTipEmpresas = Abrir(Of FrmTipEmpresas)(Entrar())
+        Dim Nombre As String = Unico("TIPO")
+        Clic(f, "cmdNuevo")
+        f.txt_TipEmpr.Text = Nombre
+        f.txt_Actividad.Text = "   "
+        Clic(f, "CmdAceptar")
+        Assert.Equal("El nombre y actividad es Obligatorio, Verifica la Información ", Mensajes.Ultimo())
+        Assert.Null(Estatus(Nombre))
+    End Sub
+
+    <Fact>
+    Public Sub TipoEmpresa_DesdeLaDecimaLaClaveLlevaDosCifrasSinCero()
+        While Servidor.Valor("SELECT COUNT(*) FROM Gob_TipoEmpresa") < 9
+            Servidor.Valor("INSERT INTO Gob_TipoEmpresa (Cve_TipoEmpresa, TipoEmpresa, Actividad, Estatus) VALUES ('" & Unico("X").Substring(2) & "', '" & Unico("RELLENO") & "', 'Relleno', 'ACTIVO')")
+        End While
+        Dim Filas As Integer = Servidor.Valor("SELECT COUNT(*) FROM Gob_TipoEmpresa")
+        Dim f As FrmTipEmpresas = Abrir(Of FrmTipEmpresas)(Entrar())
+        Dim Nombre As String = Unico("TIPO")
+        Clic(f, "cmdNuevo")
+        f.txt_TipEmpr.Text = Nombre
+        f.txt_Actividad.Text = "Manufactura"
+        Clic(f, "CmdAceptar")
+        Assert.Equal("T" & (Filas + 1), Servidor.Valor("SELECT Cve_TipoEmpresa FROM Gob_TipoEmpresa WHERE TipoEmpresa = '" & Nombre & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub TipoEmpresa_InactivoSeReactivaSoloAlConfirmar()
+        Dim Nombre As String = Unico("TIPO")
+        Servidor.Valor("INSERT INTO Gob_TipoEmpresa (Cve_TipoEmpresa, TipoEmpresa, Actividad, Estatus) VALUES ('" & Unico("X").Substring(2) & "', '" & Nombre & "', 'Pausa', 'INACTIVO')")
+        Dim f As FrmTipEmpresas = Abrir(Of FrmTipEmpresas)(Entrar())
+        Elegir(Buscar(Of DataGridView)(f, "Grid"), Nombre)
+        Assert.Equal("&Activar", Buscar(Of Button)(f, "cmdEliminar").Text)
+        Clic(f, "cmdEliminar")
+        Mensajes.Respuesta = DialogResult.No
+        Clic(f, "CmdAceptar")
+        Assert.Equal("Deseas reactivar el tipo de empresa : " & Nombre & " ?", Mensajes.Ultimo())
+        Assert.Equal("INACTIVO", Estatus(Nombre))
+        Mensajes.Respuesta = DialogResult.Yes
+        Clic(f, "CmdAceptar")
+        Assert.Equal("ACTIVO", Estatus(Nombre))
+    End Sub
 End Class

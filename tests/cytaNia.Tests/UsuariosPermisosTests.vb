@@ -64,4 +64,37 @@ Public Class UsuariosPermisosTests
         Assert.Equal("INACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_TipoPermisos WHERE Id_Permiso = " & Id))
         Assert.Contains(Tipo, Exportar(f, "btn_1_Exportar"))
     End Sub
+
+    <Fact>
+    Public Sub PermisoSinDescripcionYAsignacionSinUsuario_SeRechazanConSuMensaje()
+        Dim f As frmUsuariosPermisos = Abrir(Of frmUsuariosPermisos)(Entrar())
+        Dim Tipo As String = Unico("PERMISO")
+        Clic(f, "cmd_1_Nuevo")
+        f.txt_1_Permiso.Text = Tipo
+        Clic(f, "Cmd_1_Aceptar")
+        Assert.Equal("El permiso y la descripción es Obligatorio, Verifica la Información ", Mensajes.Ultimo())
+        Assert.Null(Servidor.Valor("SELECT Id_Permiso FROM Gob_TipoPermisos WHERE TipoPermiso = '" & Tipo & "'"))
+
+        f.SSTab.SelectedTab = f.TabAsignaciones
+        Clic(f, "cmd_2_Nuevo")
+        Buscar(Of ComboBox)(f, "cmb_2_TipoPerm").Text = "DESCUENTOS"
+        f.cmb_2_PermisoAct.Text = "SI"
+        Clic(f, "Cmd_2_Aceptar")
+        Assert.Equal("Datos faltantes obligatorios, Verifica la Información ", Mensajes.Ultimo())
+        Assert.Null(Servidor.Valor("SELECT Id_Usuario FROM Gob_UsuariosPermisos WHERE Id_Usuario = ''"))
+    End Sub
+
+    <Fact>
+    Public Sub AsignacionInactiva_SeReactivaConElMismoBoton()
+        Dim Tipo As String = Unico("PERMISO")
+        Servidor.Valor("INSERT INTO Gob_TipoPermisos (TipoPermiso, Descripcion, Estatus) VALUES ('" & Tipo & "', 'Autoriza cortes', 'ACTIVO')")
+        Servidor.Valor("INSERT INTO Gob_UsuariosPermisos (Id_Usuario, TipoPermiso, Permiso, Estatus) VALUES ('admin', '" & Tipo & "', 'SI', 'INACTIVO')")
+        Dim f As frmUsuariosPermisos = Abrir(Of frmUsuariosPermisos)(Entrar())
+        f.SSTab.SelectedTab = f.TabAsignaciones
+        Assert.Equal(Drawing.Color.LightGray, Elegir(f.Grid_2, Tipo, 2).DefaultCellStyle.BackColor)
+        Clic(f, "cmd_2_Eliminar")
+        Clic(f, "Cmd_2_Aceptar")
+        Assert.Contains("Desea reactivar el permiso: " & Tipo & " del usuario: admin ?", Mensajes.Textos)
+        Assert.Equal("ACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_UsuariosPermisos WHERE TipoPermiso = '" & Tipo & "'"))
+    End Sub
 End Class
