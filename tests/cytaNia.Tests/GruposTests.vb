@@ -10,11 +10,14 @@ Public Class GruposTests
     <Fact>
     Public Sub Grupo_SeAgregaConEmpresasYSucursalesModificaConsultaDesactivaYExporta()
         Dim f As frmGrupos = Abrir(Of frmGrupos)(Entrar())
-        Dim Nombre As String = Unico("GRUPO")
-
-        Clic(f, "cmdNuevo")
-        f.TxtNombre.Text = Nombre
-        Clic(f, "CmdAceptar")
+        Dim Nombres As String() = {Unico("GRUPO"), Unico("GRUPO")}
+        For Each Nuevo As String In Nombres
+            Clic(f, "cmdNuevo")
+            f.TxtNombre.Text = Nuevo
+            Clic(f, "CmdAceptar")
+        Next
+        Dim Nombre As String = Nombres(0)
+        Assert.Equal("0", Elegir(f.Grid, Nombres(1)).Cells("ColEmpresas").Value)
         Dim Id As Integer = Servidor.Valor("SELECT Id_Grupo FROM Gob_Grupos WHERE Grupo = '" & Nombre & "'")
         Assert.Equal("ACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_Grupos WHERE Id_Grupo = " & Id))
 
@@ -38,17 +41,18 @@ Public Class GruposTests
         Assert.Equal(Nombre & " B", Servidor.Valor("SELECT Grupo FROM Gob_Grupos WHERE Id_Grupo = " & Id))
         Assert.Equal("EMP01", Servidor.Valor("SELECT Elemento FROM Gob_GruposDet WHERE Id_Grupo = '" & Nombre & " B' AND Tipo = 'EMPRESA'"))
 
-        Dim Fila2 As DataGridViewRow = Elegir(f.Grid, Nombre & " B")
-        Assert.Equal("1", Fila2.Cells("ColEmpresas").Value)
+        Assert.Equal("1", Elegir(f.Grid, Nombre & " B").Cells("ColSucursales").Value)
         Clic(f, "cmdConsultar")
         Assert.False(f.TxtNombre.Enabled)
+        Assert.Equal({"EMP01", "SUC02"}, f.GridDetalle.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("ColElemento").Value.ToString()))
         Clic(f, "CmdAceptar")
 
         Elegir(f.Grid, Nombre & " B")
         Clic(f, "cmdEliminar")
         Clic(f, "CmdAceptar")
         Assert.Equal("INACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_Grupos WHERE Id_Grupo = " & Id))
-        Assert.Contains(Nombre, Exportar(f, "BtnExportarAExcel"))
+        Dim Csv As String = Exportar(f, "BtnExportarAExcel")
+        Assert.All(Nombres, Sub(n) Assert.Contains(n, Csv))
     End Sub
 
     <Fact>

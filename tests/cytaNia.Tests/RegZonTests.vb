@@ -21,17 +21,26 @@ Public Class RegZonTests
         Assert.Equal(Region & " B", Servidor.Valor("SELECT Region FROM Gob_Regiones WHERE Id_Region = '" & IdRegion & "'"))
 
         Dim Zonas As Integer = Servidor.Valor("SELECT COUNT(*) FROM Gob_Zonas")
-        Buscar(Of TabControl)(f, "SSTab").SelectedIndex = 1
+        f.SSTab.SelectedTab = f.TabZonas
         Clic(f, "btn_Z_Refrescar")
-        Clic(f, "cmdNuevo_Z")
-        Buscar(Of TextBox)(f, "txt_FilZona").Text = Zona
-        f.cmb_Region.SelectedValue = IdRegion
-        Clic(f, "CmdAceptar_Z")
+        For Each Nueva As String In {Zona, Zona & " B"}
+            Clic(f, "cmdNuevo_Z")
+            Buscar(Of TextBox)(f, "txt_FilZona").Text = Nueva
+            f.cmb_Region.SelectedValue = IdRegion
+            Clic(f, "CmdAceptar_Z")
+        Next
         Dim IdZona As String = Servidor.Valor("SELECT Id_Zona FROM Gob_Zonas WHERE Zona = '" & Zona & "'")
         Assert.Equal(Zonas.ToString("00"), IdZona)
         Assert.Equal(IdRegion, Servidor.Valor("SELECT Id_Region FROM Gob_Zonas WHERE Id_Zona = '" & IdZona & "'"))
         Assert.Equal(Region & " B", Elegir(f.GridZon, Zona).Cells(2).Value)
+        Assert.Equal((Zonas + 1).ToString("00"), Elegir(f.GridZon, Zona & " B").Cells(0).Value)
 
+        Clic(f, "cmdModificar_Z")
+        f.cmb_Region.SelectedValue = "01"
+        Clic(f, "CmdAceptar_Z")
+        Assert.Equal("OCCIDENTE", Elegir(f.GridZon, Zona & " B").Cells(2).Value)
+
+        Elegir(f.GridZon, Zona)
         Clic(f, "cmdConsultar_Z")
         Assert.Equal(IdRegion, f.cmb_Region.SelectedValue)
         Clic(f, "CmdAceptar_Z")
@@ -41,15 +50,15 @@ Public Class RegZonTests
         Clic(f, "CmdAceptar_Z")
         Assert.Equal("INACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_Zonas WHERE Id_Zona = '" & IdZona & "'"))
 
-        Buscar(Of TabControl)(f, "SSTab").SelectedIndex = 0
+        f.SSTab.SelectedTab = f.TabRegiones
         Elegir(f.GridReg, Region & " B")
         Clic(f, "cmdEliminar_R")
         Clic(f, "CmdAceptar_R")
         Assert.Equal("INACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_Regiones WHERE Id_Region = '" & IdRegion & "'"))
 
         Assert.Contains(Region & " B", Exportar(f, "btn_R_exportar"))
-        Buscar(Of TabControl)(f, "SSTab").SelectedIndex = 1
-        Assert.Contains(Zona, Exportar(f, "btn_Z_exportar"))
+        f.SSTab.SelectedTab = f.TabZonas
+        Assert.Contains(Zona & " B", Exportar(f, "btn_Z_exportar"))
     End Sub
 
     <Fact>

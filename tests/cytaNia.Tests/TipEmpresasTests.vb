@@ -5,15 +5,18 @@ Public Class TipEmpresasTests
     Public Sub TipoEmpresa_SeAgregaModificaConsultaDesactivaYExporta()
         Dim f As FrmTipEmpresas = Abrir(Of FrmTipEmpresas)(Entrar())
         Dim Grid As DataGridView = Buscar(Of DataGridView)(f, "Grid")
-        Dim Nombre As String = Unico("TIPO")
+        Dim Nombres As String() = {Unico("TIPO"), Unico("TIPO")}
         Dim Filas As Integer = Servidor.Valor("SELECT COUNT(*) FROM Gob_TipoEmpresa")
-
-        Clic(f, "cmdNuevo")
-        f.txt_TipEmpr.Text = Nombre
-        f.txt_Actividad.Text = "Venta al mayoreo"
-        Clic(f, "CmdAceptar")
+        For Each Nuevo As String In Nombres
+            Clic(f, "cmdNuevo")
+            f.txt_TipEmpr.Text = Nuevo
+            f.txt_Actividad.Text = "Venta al mayoreo"
+            Clic(f, "CmdAceptar")
+        Next
+        Dim Nombre As String = Nombres(0)
         Dim Clave As String = Servidor.Valor("SELECT Cve_TipoEmpresa FROM Gob_TipoEmpresa WHERE TipoEmpresa = '" & Nombre & "'")
         Assert.Equal(If(Filas + 1 < 10, "T0", "T") & (Filas + 1), Clave)
+        Assert.Equal(If(Filas + 2 < 10, "T0", "T") & (Filas + 2), Elegir(Grid, Nombres(1)).Cells(0).Value)
         Assert.Equal("ACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_TipoEmpresa WHERE Cve_TipoEmpresa = '" & Clave & "'"))
 
         Elegir(Grid, Nombre)
@@ -36,7 +39,8 @@ Public Class TipEmpresasTests
         Assert.Equal("INACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_TipoEmpresa WHERE Cve_TipoEmpresa = '" & Clave & "'"))
         Assert.Equal(Drawing.Color.LightGray, Elegir(Grid, Nombre).DefaultCellStyle.BackColor)
 
-        Assert.Contains(Nombre, Exportar(f, "BtnExporta_a_Excel"))
+        Dim Csv As String = Exportar(f, "BtnExporta_a_Excel")
+        Assert.All(Nombres, Sub(n) Assert.Contains(n, Csv))
     End Sub
 
     Private Function Estatus(ByVal Nombre As String) As String

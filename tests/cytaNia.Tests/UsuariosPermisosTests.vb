@@ -4,12 +4,14 @@ Public Class UsuariosPermisosTests
     <Fact>
     Public Sub PermisoYAsignacion_SeAgreganModificanConsultanDesactivanYExportan()
         Dim f As frmUsuariosPermisos = Abrir(Of frmUsuariosPermisos)(Entrar())
-        Dim Tipo As String = Unico("PERMISO")
-
-        Clic(f, "cmd_1_Nuevo")
-        f.txt_1_Permiso.Text = Tipo
-        f.txt_1_Descripcion.Text = "Autoriza cancelaciones"
-        Clic(f, "Cmd_1_Aceptar")
+        Dim Tipos As String() = {Unico("PERMISO"), Unico("PERMISO")}
+        For Each Nuevo As String In Tipos
+            Clic(f, "cmd_1_Nuevo")
+            f.txt_1_Permiso.Text = Nuevo
+            f.txt_1_Descripcion.Text = "Autoriza cancelaciones"
+            Clic(f, "Cmd_1_Aceptar")
+        Next
+        Dim Tipo As String = Tipos(0)
         Dim Id As Integer = Servidor.Valor("SELECT Id_Permiso FROM Gob_TipoPermisos WHERE TipoPermiso = '" & Tipo & "'")
 
         Elegir(f.Grid_1, Tipo)
@@ -26,17 +28,21 @@ Public Class UsuariosPermisosTests
         Clic(f, "Cmd_1_Aceptar")
 
         f.SSTab.SelectedTab = f.TabAsignaciones
-        Clic(f, "cmd_2_Nuevo")
-        Mensajes.AlAbrir("FrmSelectUser", Sub(s)
-                                              Dim g As DataGridView = Buscar(Of DataGridView)(s, "Grid")
-                                              g.CurrentCell = g.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(0).Value.ToString = "consulta").Cells(0)
-                                              Buscar(Of Button)(s, "btnAceptar").PerformClick()
-                                          End Sub)
-        Clic(f, "btn_2_BuscarUs")
-        Assert.Equal("consulta", f.txt_2_Usuario.Text)
-        Buscar(Of ComboBox)(f, "cmb_2_TipoPerm").Text = Tipo
-        f.cmb_2_PermisoAct.Text = "SI"
-        Clic(f, "Cmd_2_Aceptar")
+        For i As Integer = 0 To 1 ' consulta gets the first type, admin the second
+            Dim Usuario As String = {"consulta", "admin"}(i)
+            Clic(f, "cmd_2_Nuevo")
+            Mensajes.AlAbrir("FrmSelectUser", Sub(s)
+                                                  Dim g As DataGridView = Buscar(Of DataGridView)(s, "Grid")
+                                                  g.CurrentCell = g.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(0).Value.ToString = Usuario).Cells(0)
+                                                  Buscar(Of Button)(s, "btnAceptar").PerformClick()
+                                              End Sub)
+            Clic(f, "btn_2_BuscarUs")
+            Assert.Equal(Usuario, f.txt_2_Usuario.Text)
+            Buscar(Of ComboBox)(f, "cmb_2_TipoPerm").Text = Tipos(i)
+            f.cmb_2_PermisoAct.Text = "SI"
+            Clic(f, "Cmd_2_Aceptar")
+        Next
+        Assert.Equal("Administrador del sistema", Elegir(f.Grid_2, Tipos(1), 2).Cells(1).Value)
         Assert.Equal("SI", Servidor.Valor("SELECT Permiso FROM Gob_UsuariosPermisos WHERE Id_Usuario = 'consulta' AND TipoPermiso = '" & Tipo & "'"))
         Assert.Equal("Usuario de consulta", Elegir(f.Grid_2, Tipo, 2).Cells(1).Value)
 
@@ -55,14 +61,14 @@ Public Class UsuariosPermisosTests
         Clic(f, "cmd_2_Eliminar")
         Clic(f, "Cmd_2_Aceptar")
         Assert.Equal("INACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_UsuariosPermisos WHERE Id_Usuario = 'consulta' AND TipoPermiso = '" & Tipo & "'"))
-        Assert.Contains(Tipo, Exportar(f, "btn_2_Exportar"))
+        Assert.Contains(Tipos(1), Exportar(f, "btn_2_Exportar"))
 
         f.SSTab.SelectedTab = f.TabPermisos
         Elegir(f.Grid_1, Tipo)
         Clic(f, "cmd_1_Eliminar")
         Clic(f, "Cmd_1_Aceptar")
         Assert.Equal("INACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_TipoPermisos WHERE Id_Permiso = " & Id))
-        Assert.Contains(Tipo, Exportar(f, "btn_1_Exportar"))
+        Assert.Contains(Tipos(1), Exportar(f, "btn_1_Exportar"))
     End Sub
 
     <Fact>
