@@ -550,8 +550,8 @@ Partial Class FrmRegZon
       Me.GridReg.Location = New System.Drawing.Point(3, 3)
       Me.GridReg.Name = "GridReg"
       Me.GridReg.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-      Me.GridReg.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.SteelBlue
-      Me.GridReg.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
+      Me.GridReg.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.SteelBlue
+      Me.GridReg.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
       Me.GridReg.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
       Me.GridReg.Size = New System.Drawing.Size(1081, 380)
       Me.GridReg.TabIndex = 1
@@ -1070,8 +1070,8 @@ Partial Class FrmRegZon
       Me.GridZon.Location = New System.Drawing.Point(3, 3)
       Me.GridZon.Name = "GridZon"
       Me.GridZon.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-      Me.GridZon.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.SteelBlue
-      Me.GridZon.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
+      Me.GridZon.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.SteelBlue
+      Me.GridZon.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
       Me.GridZon.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
       Me.GridZon.Size = New System.Drawing.Size(1081, 380)
       Me.GridZon.TabIndex = 6

@@ -582,8 +582,8 @@ Partial Class frmUsuariosPermisos
         Me.Grid_1.Location = New System.Drawing.Point(3, 3)
         Me.Grid_1.Name = "Grid_1"
         Me.Grid_1.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-        Me.Grid_1.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.SteelBlue
-        Me.Grid_1.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
+        Me.Grid_1.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.SteelBlue
+        Me.Grid_1.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
         Me.Grid_1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.Grid_1.Size = New System.Drawing.Size(1081, 378)
         Me.Grid_1.TabIndex = 1
@@ -1155,8 +1155,8 @@ Partial Class frmUsuariosPermisos
         Me.Grid_2.Location = New System.Drawing.Point(3, 3)
         Me.Grid_2.Name = "Grid_2"
         Me.Grid_2.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-        Me.Grid_2.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.SteelBlue
-        Me.Grid_2.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
+        Me.Grid_2.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.SteelBlue
+        Me.Grid_2.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
         Me.Grid_2.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.Grid_2.Size = New System.Drawing.Size(1081, 378)
         Me.Grid_2.TabIndex = 6

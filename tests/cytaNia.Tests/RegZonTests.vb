@@ -91,6 +91,8 @@ Public Class RegZonTests
         Assert.DoesNotContain(Region, f.cmb_Region.Items.Cast(Of DataRowView)().Select(Function(r) r("Region").ToString()))
 
         f.SSTab.SelectedTab = f.TabRegiones
+        Elegir(f.GridReg, "NORTE")
+        Assert.Equal("&Eliminar", Buscar(Of Button)(f, "cmdEliminar_R").Text)
         Elegir(f.GridReg, Region)
         Assert.Equal("&Activar", Buscar(Of Button)(f, "cmdEliminar_R").Text)
         Clic(f, "cmdEliminar_R")

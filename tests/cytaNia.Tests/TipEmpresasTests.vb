@@ -79,7 +79,10 @@ Public Class TipEmpresasTests
         Dim Nombre As String = Unico("TIPO")
         Servidor.Valor("INSERT INTO Gob_TipoEmpresa (Cve_TipoEmpresa, TipoEmpresa, Actividad, Estatus) VALUES ('" & Unico("X").Substring(2) & "', '" & Nombre & "', 'Pausa', 'INACTIVO')")
         Dim f As FrmTipEmpresas = Abrir(Of FrmTipEmpresas)(Entrar())
-        Elegir(Buscar(Of DataGridView)(f, "Grid"), Nombre)
+        Dim Grid As DataGridView = Buscar(Of DataGridView)(f, "Grid")
+        Assert.NotEqual(Drawing.Color.LightGray, Elegir(Grid, "COMERCIALIZADORA").DefaultCellStyle.BackColor)
+        Assert.Equal("&Eliminar", Buscar(Of Button)(f, "cmdEliminar").Text)
+        Elegir(Grid, Nombre)
         Assert.Equal("&Activar", Buscar(Of Button)(f, "cmdEliminar").Text)
         Clic(f, "cmdEliminar")
         Mensajes.Respuesta = DialogResult.No

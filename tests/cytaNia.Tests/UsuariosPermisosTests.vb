@@ -50,6 +50,7 @@ Public Class UsuariosPermisosTests
         f.cmb_2_PermisoAct.Text = "NO"
         Clic(f, "Cmd_2_Aceptar")
         Assert.Equal("NO", Servidor.Valor("SELECT Permiso FROM Gob_UsuariosPermisos WHERE Id_Usuario = 'consulta' AND TipoPermiso = '" & Tipo & "'"))
+        Assert.NotEqual(Drawing.Color.LightSalmon, Elegir(f.Grid_2, Tipos(1), 2).DefaultCellStyle.BackColor)
         Assert.Equal(Drawing.Color.LightSalmon, Elegir(f.Grid_2, Tipo, 2).DefaultCellStyle.BackColor)
 
         Clic(f, "cmd_2_Consultar")
