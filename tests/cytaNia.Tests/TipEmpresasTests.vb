@@ -38,7 +38,14 @@ Public Class TipEmpresasTests
         Clic(f, "CmdAceptar")
         Assert.Equal("INACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_TipoEmpresa WHERE Cve_TipoEmpresa = '" & Clave & "'"))
         Assert.Equal(Drawing.Color.LightGray, Elegir(Grid, Nombre).DefaultCellStyle.BackColor)
+        f.CboEstatusConsulta.Text = "INACTIVO"
+        f.TxtFiltro.Text = Nombre.Substring(5)
+        Clic(f, "Button1")
+        Assert.Equal({Nombre}, Grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value.ToString()))
 
+        f.CboEstatusConsulta.Text = "TODAS"
+        f.TxtFiltro.Text = ""
+        Clic(f, "Button1")
         Dim Csv As String = Exportar(f, "BtnExporta_a_Excel")
         Assert.All(Nombres, Sub(n) Assert.Contains(n, Csv))
     End Sub
