@@ -8,7 +8,7 @@ Public Module fun
     ''' </summary>
     Public Sub Exporta_a_Excel(ByVal Grid As DataGridView)
         On Error GoTo L0
-        Dim sArchivo As String = Path.Combine(Path.GetTempPath(), Grid.FindForm().Name & "_" & Format(Now, "yyyyMMddHHmmss") & ".csv")
+        Dim sArchivo As String = Path.Combine(Path.GetTempPath(), Grid.FindForm().Name & "_" & Format(Now, "yyyyMMddHHmmssfff") & ".csv")
         Dim Columnas = Grid.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList()
         Dim sb As New System.Text.StringBuilder
         sb.AppendLine(String.Join(",", Columnas.Select(Function(c) CampoCsv(c.HeaderText))))
