@@ -363,6 +363,7 @@ Public Class MdiPrincipal
         Glb_NombreFormaActual = sender.name.ToString() 'GUARDA EL NOMBRE DE LA FORMA QUE SE ESTA UTILIZANDO ACTUALMENTE
 
         hideSubMenu()
+        sSubMenuActual = ""
     End Sub
     ''' <summary>
     ''' Company data is loaded only when the combo has items and the gate is open. cerrar() runs on

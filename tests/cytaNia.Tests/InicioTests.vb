@@ -38,6 +38,8 @@ Public Class InicioTests
         Assert.Same(Principal, Pantalla.MdiParent)
         Assert.True(Pantalla.Visible)
         Assert.Equal("FrmTipEmpresas", NetVariables.Glb_NombreFormaActual)
+        Buscar(Of Button)(Principal, "btnGeneral").PerformClick()
+        Assert.True(Buscar(Of Panel)(Principal, "panelGeneralSubMenu").Visible)
     End Sub
 
     <Fact>
