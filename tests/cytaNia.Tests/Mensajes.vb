@@ -33,7 +33,6 @@ Public Module Mensajes
                 Textos.Add(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
                 f.DialogResult = Respuesta
             ElseIf Acciones.ContainsKey(f.Name) Then
-                Atendidas.Add(f)
                 Dim Accion As Action(Of Form) = Acciones(f.Name)
                 Acciones.Remove(f.Name)
                 Accion(f)
