@@ -189,6 +189,7 @@ Err_InsertaEmpresa:
                 MaxId = IIf(rDr("max").ToString.Length <> 0, rDr("max"), "NULL")
             Loop
         End If
+        rDr.Close()
 
         Return MaxId
 
