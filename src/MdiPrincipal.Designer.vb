@@ -115,7 +115,7 @@ Partial Class MdiPrincipal
         Me.btnEjemplo.FlatAppearance.MouseOverBackColor = System.Drawing.Color.SteelBlue
         Me.btnEjemplo.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.btnEjemplo.Font = New System.Drawing.Font("Tahoma", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnEjemplo.ForeColor = System.Drawing.Color.Black
+        Me.btnEjemplo.ForeColor = System.Drawing.Color.White
         Me.btnEjemplo.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.btnEjemplo.Location = New System.Drawing.Point(0, 117)
         Me.btnEjemplo.Margin = New System.Windows.Forms.Padding(2)
@@ -126,7 +126,6 @@ Partial Class MdiPrincipal
         Me.btnEjemplo.Text = "Ejemplo"
         Me.btnEjemplo.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.btnEjemplo.UseVisualStyleBackColor = False
-        Me.btnEjemplo.Visible = False
         '
         'panelOperacionesSubMenu
         '

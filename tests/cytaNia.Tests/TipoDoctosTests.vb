@@ -33,7 +33,7 @@ Public Class TipoDoctosTests
                                                   Buscar(Of TextBox)(d, "txt_CveTipDoc").Text = f.txt_T_Tipo.Text
                                                   Buscar(Of TextBox)(d, "txt_Serie").Text = Serie
                                                   Buscar(Of TextBox)(d, "txt_SerieFisc").Text = Serie & "F"
-                                                  Buscar(Of TextBox)(d, "txt_CveDoc").Text = f.txt_T_Tipo.Text & "-" & Serie
+                                                  Buscar(Of TextBox)(d, "txt_CveDoc").Text = Serie & "1"
                                                   Buscar(Of TextBox)(d, "txt_Folio").Text = Folio
                                                   Buscar(Of TextBox)(d, "txt_FolAnt1").Text = Folio - 1
                                                   Buscar(Of Button)(d, "CmdAceptar").PerformClick()
@@ -43,7 +43,10 @@ Public Class TipoDoctosTests
 
     <Fact>
     Public Sub TiposDeDocumento_AltaModificacionConsultaYSeriesPorSucursal()
-        Dim f As frmTipodoctos = Abrir(Of frmTipodoctos)(Entrar())
+        Dim Principal As MdiPrincipal = Entrar()
+        Buscar(Of Button)(Principal, "btnEjemplo").PerformClick()
+        Assert.True(Principal.Controls.Find("frmTipodoctos", True)(0).Visible)
+        Dim f As frmTipodoctos = Abrir(Of frmTipodoctos)(Principal)
         Dim Uno As String = Clave(), Dos As String = Clave(), Visto As New List(Of String)
         Capturar(f, Uno, "CON", "CARGO")
         Assert.Equal("El tipo de documento " & Uno & " se dio de alta correctamente", Mensajes.Ultimo())
@@ -64,7 +67,7 @@ Public Class TipoDoctosTests
         AgregarSerie(f, "C", 1, Visto)
         Assert.Equal({"EMP01 " & Uno & " CON", "EMP01 " & Uno & " CON"}, Visto)
         Assert.Equal({"B", "C"}, f.GridDetalle.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("CL_Serie").Value.ToString()))
-        Assert.Equal("SUC01 B BF " & Uno & "-B 10 9 1", Servidor.Valor("SELECT id_sucursal || ' ' || serie || ' ' || serieFiscal || ' ' || cvedocto || ' ' || folio || ' ' || folioant1 || ' ' || Estatus FROM CLI_TipoDoctosDet WHERE tipo = '" & Uno & "' AND serie = 'B'"))
+        Assert.Equal("SUC01 B BF B1 10 9 1", Servidor.Valor("SELECT id_sucursal || ' ' || serie || ' ' || serieFiscal || ' ' || cvedocto || ' ' || folio || ' ' || folioant1 || ' ' || Estatus FROM CLI_TipoDoctosDet WHERE tipo = '" & Uno & "' AND serie = 'B'"))
         f.txt_subtip.Text = "CONT"
         f.txt_AfContable.Text = "1105-002"
         Buscar(Of Button)(f, "CmdAceptar").PerformClick()
