@@ -21,18 +21,28 @@ Public Module Mensajes
         Acciones(Forma) = Accion
     End Sub
 
+    ' The modal forms the test saw are disposed with it: left to the finalizer, their fonts may
+    ' already be gone.
+    Public Sub Cerrar()
+        For Each f As Form In Atendidas
+            f.Dispose()
+        Next
+        Atendidas.Clear()
+    End Sub
+
     Public Function Ultimo() As String
         Return If(Textos.Count = 0, "", Textos(Textos.Count - 1))
     End Function
 
     Private Sub Revisar(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not f.Visible OrElse Not f.Modal OrElse Atendidas.Contains(f) Then Continue For
-            If f.GetType().Name = "MessageBoxForm" Then
+            If Not f.Visible OrElse Not f.Modal Then Continue For
+            If f.GetType().Name = "MessageBoxForm" AndAlso Not Atendidas.Contains(f) Then
                 Atendidas.Add(f)
                 Textos.Add(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
                 f.DialogResult = Respuesta
             ElseIf Acciones.ContainsKey(f.Name) Then
+                Atendidas.Add(f)
                 Dim Accion As Action(Of Form) = Acciones(f.Name)
                 Acciones.Remove(f.Name)
                 Accion(f)

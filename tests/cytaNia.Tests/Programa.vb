@@ -25,8 +25,7 @@ Public MustInherit Class Programa
     ''' <summary>Opens a screen through its side-menu button, as a click on it does.</summary>
     Protected Function Abrir(Of T As Form)(ByVal Principal As MdiPrincipal) As T
         Dim Boton As Button = Principal.Controls.Find(GetType(T).Name, True).OfType(Of Button)().First()
-        Boton.Parent.Show()   ' the group's submenu is open, as after a click on its group button
-        Boton.PerformClick()
+        Principal.Click_btn_menus(Boton, EventArgs.Empty)
         Application.DoEvents()
         Return Principal.MdiChildren.OfType(Of T)().First()
     End Function
@@ -40,6 +39,7 @@ Public MustInherit Class Programa
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
         Next
+        Mensajes.Cerrar()
         Application.DoEvents()
     End Sub
 End Class
