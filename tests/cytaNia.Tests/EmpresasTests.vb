@@ -55,7 +55,7 @@ Public Class EmpresasTests
         Assert.Equal(Siguiente.ToString(), f.txt_Id.Text)
         Assert.Equal(Siguiente.ToString("D2"), f.txt_Clave.Text)
         f.txt_IdEmpresa.Text = Uno
-        f.txt_Empresa.Text = "Tortillería " & Uno
+        f.txt_Empresa.Text = "TORTILLERÍA " & Uno
         f.cmb_TipEmpr.SelectedValue = "T01"
         f.cmb_CP.SelectedValue = 45050
         Assert.Equal("México", f.cmb_Pais.Text)
@@ -76,7 +76,7 @@ Public Class EmpresasTests
         Assert.Equal(6, f.pic_Logo.Image.Width)
         Buscar(Of Button)(f, "CmdAceptar").PerformClick()
         Assert.Equal("La Empresa : " & Uno & " se registro correctamente", Mensajes.Ultimo())
-        Registrar(f, Dos, "Consultoría " & Dos, 66220)
+        Registrar(f, Dos, "CONSULTORÍA " & Dos, 66220)
 
         Assert.Equal(Uno & ".cer", Servidor.Valor("SELECT archivo_cer FROM Gob_Empresas WHERE Id_Empresa = '" & Uno & "'"))
         Assert.Equal(Uno & ".key", Servidor.Valor("SELECT archivo_key FROM Gob_Empresas WHERE Id_Empresa = '" & Uno & "'"))
@@ -91,13 +91,13 @@ Public Class EmpresasTests
         Assert.Equal("Ciudad del Sol", f.cmb_Colonia.Text)
         Assert.Equal("Zapopan", f.cmb_Municipio.Text)
         Assert.Equal(Drawing.Color.Red.ToArgb(), CType(f.pic_Logo.Image, Drawing.Bitmap).GetPixel(2, 1).ToArgb())
-        f.txt_Empresa.Text = "Tortillería La Nueva " & Uno
+        f.txt_Empresa.Text = "TORTILLERÍA LA NUEVA " & Uno
         Buscar(Of Button)(f, "CmdAceptar").PerformClick()
-        Assert.Equal("Tortillería La Nueva " & Uno, Servidor.Valor("SELECT empresa FROM Gob_Empresas WHERE Id_Empresa = '" & Uno & "'"))
+        Assert.Equal("TORTILLERÍA LA NUEVA " & Uno, Servidor.Valor("SELECT empresa FROM Gob_Empresas WHERE Id_Empresa = '" & Uno & "'"))
 
         Elegir(f, Dos)
         Buscar(Of Button)(f, "cmdConsultar").PerformClick()
-        Assert.Equal("Consultoría " & Dos, f.txt_Empresa.Text)
+        Assert.Equal("CONSULTORÍA " & Dos, f.txt_Empresa.Text)
         Assert.Equal("Nuevo León", f.cmb_Estado.Text)
         Assert.False(f.TabCaptura.Enabled)
     End Sub
@@ -119,7 +119,7 @@ Public Class EmpresasTests
     Public Sub Eliminar_AlternaElEstatusYElBotonDiceActivarEnLasInactivas()
         Dim f As frmEmpresas = Abrir(Of frmEmpresas)(Entrar())
         Dim Id As String = Clave()
-        Registrar(f, Id, "Abarrotes " & Id, 44100)
+        Registrar(f, Id, "ABARROTES " & Id, 44100)
         Dim Eliminar As Button = Buscar(Of Button)(f, "cmdEliminar")
 
         Elegir(f, Id)
@@ -157,7 +157,7 @@ Public Class EmpresasTests
     Public Sub RegionesYZonas_SeGuardanVuelvenMarcadasYMuestranLasSucursalesDeSusZonas()
         Dim f As frmEmpresas = Abrir(Of frmEmpresas)(Entrar())
         Dim Id As String = Clave()
-        Registrar(f, Id, "Papelería " & Id, 44100)
+        Registrar(f, Id, "PAPELERÍA " & Id, 44100)
         Elegir(f, Id)
         Buscar(Of Button)(f, "cmdModificar").PerformClick()
         f.SSTab.SelectedTab = f.TabRegZonSuc
@@ -196,7 +196,7 @@ Public Class EmpresasTests
     Public Sub NuevaRegionYNuevaZona_SeAgreganDesdeLaEmpresaConElSiguienteId()
         Dim f As frmEmpresas = Abrir(Of frmEmpresas)(Entrar())
         Dim Id As String = Clave(), Region As String = "REGION " & Id, Zona As String = "ZONA " & Id, IdRegion As String = ""
-        Registrar(f, Id, "Mueblería " & Id, 64000)
+        Registrar(f, Id, "MUEBLERÍA " & Id, 64000)
         Elegir(f, Id)
         Buscar(Of Button)(f, "cmdModificar").PerformClick()
         f.SSTab.SelectedTab = f.TabRegZonSuc
