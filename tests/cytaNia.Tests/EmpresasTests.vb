@@ -129,6 +129,10 @@ Public Class EmpresasTests
         f.CboEstatusConsulta.Text = "INACTIVO"
         Dim Fila As DataGridViewRow = f.Grid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) r.Cells(0).Value = Id)
         Assert.Equal(Drawing.Color.LightGray, Fila.DefaultCellStyle.BackColor)
+        f.CboEstatusConsulta.Text = "TODAS"
+        Assert.NotEqual(Drawing.Color.LightGray, f.Grid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) r.Cells(0).Value = "EMP01").DefaultCellStyle.BackColor)
+        f.CboEstatusConsulta.Text = "INACTIVO"
+        Fila = f.Grid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) r.Cells(0).Value = Id)
         f.Grid.CurrentCell = Fila.Cells(0)
         Dim Clic = GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Clic.Invoke(f.Grid, {New DataGridViewCellEventArgs(0, Fila.Index)})
