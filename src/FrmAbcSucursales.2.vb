@@ -206,7 +206,9 @@ Partial Class FrmAbcSucursales
     End Function
 
     Private Sub SacaClave()
-
+        ' The next branch id is the highest stored id plus one.
+        Dim Cmd As New SqlClient.SqlCommand("SELECT COALESCE(MAX(CAST(id AS int)), 0) + 1 FROM Gob_Sucursales", Conexiones.Glb_cnnServer)
+        txt_id.Text = Cmd.ExecuteScalar().ToString
     End Sub
 
     Private Sub RellenaGrid()
@@ -231,6 +233,8 @@ Partial Class FrmAbcSucursales
                 Grid.Rows.Add(Trim(Rs!id), Trim(Rs!Id_Sucursal),
                               Trim(Rs!Tipo), IIf(Rs!id_Sucursal_responsable.ToString.Length <= 0, "", Rs!id_Sucursal_responsable),
                               Trim(Rs!NumVendedor), Trim(Rs!NumClientes))
+                ' Under Mono the added rows share the row template's style; each row gets its own.
+                Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle = New DataGridViewCellStyle
                 ' Inactive branches stay listed but are shaded gray. Count - 1 is the row just
                 ' added.
                 If Trim(Rs!Estatus) <> "ACTIVO" Then Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
@@ -322,9 +326,11 @@ Err_RellenaGrid:
             ' DesActivaControles.
             If Rs!Apertura IsNot DBNull.Value Then dtm_Fecha.Value = Rs!Apertura
 
+            ' The reader is closed first: CargaRel queries the shared connection, which takes no
+            ' second open reader.
+            Rs.Close()
             CargaRel()
             TraerDatosSucursal = True
-            Rs.Close()
         End If
         Rs = Nothing
         Exit Function

@@ -31,6 +31,7 @@ Partial Public Class FrmAbcSucursales
 
                 Grid_Asg.Rows.Add(Trim(Rs("Id_Empresa").ToString), Trim(Rs("Id_Sucursal").ToString), Trim(Rs("Clave").ToString), _
                     Trim(Rs("Zona").ToString), Trim(Rs("id_usuario_alta").ToString), Trim(Rs("id_usuario_fum").ToString))
+                Me.Grid_Asg.Rows(Me.Grid_Asg.Rows.Count - 1).DefaultCellStyle = New DataGridViewCellStyle
 
                 ' Any relation whose Estatus is not "1" is shaded LightGray to mark it inactive.
                 If Trim(Rs("Estatus")) = "1" Then
@@ -39,8 +40,8 @@ Partial Public Class FrmAbcSucursales
                 End If
 
             End While
-            Rs.Close()
         End If
+        Rs.Close()
         Rs = Nothing
 
         Exit Function
@@ -337,6 +338,7 @@ Err_:
         ActivaControles()
         ' The combos are filled only on the new-branch path.
         LlenarCMB()
+        SacaClave()
 
         SSTab.SelectedTab = TabCaptura
         Me.Text = My.Application.Info.ProductName & " ( Registrar Nueva Sucursal ) "
@@ -429,9 +431,8 @@ Err_:
                     SSTab.SelectedTab = TabConsulta
                     ActivaAcciones()
                     DesActivaOpciones()
-                    DesActivaControles()
-
                     MsgBox("La sucursal " & txt_sucursal.Text & " se dio de alta correctamente")
+                    DesActivaControles()
                 End If
             Case 2
                 If MsgBox("Modificar la Sucursal : " & Trim(txt_sucursal.Text) & " ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirmar") = MsgBoxResult.Yes Then

@@ -210,12 +210,16 @@ Partial Public Class FrmAbcSucursales
     Function TraerDatosRel(ByVal Id_EmpresaR As String, ByVal Id_SucursalR As String) As Boolean
         On Error GoTo Err_CargaDatos
         Dim Sql As String = ""
-        Dim Dr As SqlDataReader, Cmd As SqlCommand
+        Dim Dr As DataTableReader, Cmd As SqlCommand
         Sql = Sql & " select * from Gob_Rel_DirEmpSuc Where Id_Empresa = @Id_Empresa and Id_Sucursal = @Id_Sucursal "
         Cmd = New SqlCommand(Sql, Conexiones.Glb_cnnServer)
         Cmd.Parameters.AddWithValue("@Id_Empresa", Id_EmpresaR)
         Cmd.Parameters.AddWithValue("@Id_Sucursal", Id_SucursalR)
-        Dr = Cmd.ExecuteReader
+        ' The row is read into memory first: the combos' change handlers below query the shared
+        ' connection, which takes no second open reader.
+        Dim Dt As New DataTable
+        Dt.Load(Cmd.ExecuteReader)
+        Dr = Dt.CreateDataReader
 
         ' This stays False when no row matches. In that case the form fields keep their previous
         ' contents.
