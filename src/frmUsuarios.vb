@@ -23,6 +23,7 @@ Public Class frmUsuarios
         FrmSelectEmpleado.ShowDialog()
         Me.Txt_IdEmpleado.Text = Glb_SelEmpId
         Me.txt_NomEmpleado.Text = Glb_SelEmpNom
+        CargarEmpSuc()
         txt_NomEmpleado.Focus()
     End Sub
 
@@ -211,6 +212,8 @@ Public Class frmUsuarios
         If dr.HasRows Then
             Do While dr.Read
                 Me.Grid.Rows.Add(IIf(dr("id") Is DBNull.Value, " ", dr("id")), IIf(dr("usuario") Is DBNull.Value, " ", dr("usuario")), IIf(dr("nombre") Is DBNull.Value, " ", dr("nombre")), IIf(dr("grupo") Is DBNull.Value, " ", dr("grupo")), IIf(dr("Perfil") Is DBNull.Value, " ", dr("Perfil")), IIf(dr("TipoPerfil") Is DBNull.Value, " ", dr("TipoPerfil")), IIf(dr("Correo") Is DBNull.Value, " ", dr("Correo")))
+                ' Under Mono the added rows share the row template's style; each row gets its own.
+                Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle = New DataGridViewCellStyle
 
 
                 If Trim(dr("Estatus")) <> "1" Then Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
@@ -351,7 +354,7 @@ L0:
         CargaCmbPerfil()
 
         Dim sSql As String = ""
-        Dim dr As SqlDataReader
+        Dim dr As DataTableReader
 
         sSql = ""
         sSql = sSql & "SELECT id,usuario,contraseña pass,prealias,nombre,comentarios,correo,passcorreo,empleado,id_grupo,id_perfil,tipoperfil, "
@@ -363,7 +366,11 @@ L0:
         Dim cmm As New SqlCommand(sSql, Conexiones.Glb_cnnServer)
         cmm.Parameters.AddWithValue("@usuario", Trim(Id_Usuario))
 
-        dr = cmm.ExecuteReader
+        ' The row is read into memory first: CargarEmpSuc and ObtenerUser below query the shared
+        ' connection, which takes no second open reader.
+        Dim dt As New DataTable
+        dt.Load(cmm.ExecuteReader)
+        dr = dt.CreateDataReader
         TraerDatosUsuarios = False
         If dr.HasRows Then
             dr.Read()

@@ -39,6 +39,7 @@ Public Module Engine
     Public Db As SqliteConnection
     Dim TextCols As New HashSet(Of String)
     Dim DeclTypes As New Dictionary(Of String, String)   ' "table.column" -> declared type
+    Dim Views As New Dictionary(Of String, String)       ' view -> its CREATE VIEW text
     ReadOnly Inv As CultureInfo = CultureInfo.InvariantCulture
 
     Sub Open(file As String)
@@ -66,6 +67,11 @@ Public Module Engine
                     End While
                 End Using
             Next
+            Views.Clear()
+            c.CommandText = "SELECT name, sql FROM sqlite_master WHERE type='view'"
+            Using r = c.ExecuteReader()
+                While r.Read() : Views(r.GetString(0).ToLowerInvariant()) = r.GetString(1) : End While
+            End Using
         End Using
     End Sub
 
@@ -102,7 +108,7 @@ Public Module Engine
             Next
         End If
         For Each st In SplitStatements(Tokenize(sql))
-            Dim q As String = ToSqlite(st, sp, TextCols)
+            Dim q As String = ToSqlite(ThroughView(st), sp, TextCols)
             If q Is Nothing Then Continue For
             Dim verb = st(0).U()
             Try
@@ -124,6 +130,31 @@ Public Module Engine
             If verb = "CREATE" OrElse verb = "ALTER" OrElse verb = "DROP" Then LoadSchema()
         Next
     End Sub
+
+    ' SQL Server updates a view of one table (CREATE VIEW v AS SELECT * FROM t WHERE c) in that table:
+    ' UPDATE v SET ... WHERE w becomes UPDATE t SET ... WHERE (c) AND (w). SQLite can't update a view.
+    Function ThroughView(st As List(Of Tok)) As List(Of Tok)
+        Dim sql As String = Nothing
+        If st(0).U() <> "UPDATE" OrElse st.Count < 2 OrElse Not Views.TryGetValue(st(1).Bare().ToLowerInvariant(), sql) Then Return st
+        Dim v = Tokenize(sql), f = v.FindIndex(Function(x) x.U() = "FROM"), w = v.FindIndex(Function(x) x.U() = "WHERE")
+        Dim r As New List(Of Tok)(st)
+        r(1) = v(f + 1)
+        If w < 0 Then Return r
+        Dim c As New List(Of Tok) From {New Tok("O"c, "(")}
+        c.AddRange(v.GetRange(w + 1, v.Count - w - 1)) : c.Add(New Tok("O"c, ")"))
+        Dim d = 0
+        For i = 2 To r.Count - 1
+            If r(i).Text = "(" Then d += 1
+            If r(i).Text = ")" Then d -= 1
+            If d = 0 AndAlso r(i).U() = "WHERE" Then
+                c.AddRange({New Tok("W"c, "AND"), New Tok("O"c, "(")}) : r.Add(New Tok("O"c, ")"))
+                r.InsertRange(i + 1, c)
+                Return r
+            End If
+        Next
+        r.Add(New Tok("W"c, "WHERE")) : r.AddRange(c)
+        Return r
+    End Function
 
     ' Runs one statement and gives its first value (for procedures).
     Function Scalar(sql As String, ps As List(Of Param)) As Object
