@@ -233,8 +233,6 @@ Partial Class FrmAbcSucursales
                 Grid.Rows.Add(Trim(Rs!id), Trim(Rs!Id_Sucursal),
                               Trim(Rs!Tipo), IIf(Rs!id_Sucursal_responsable.ToString.Length <= 0, "", Rs!id_Sucursal_responsable),
                               Trim(Rs!NumVendedor), Trim(Rs!NumClientes))
-                ' Under Mono the added rows share the row template's style; each row gets its own.
-                Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle = New DataGridViewCellStyle
                 ' Inactive branches stay listed but are shaded gray. Count - 1 is the row just
                 ' added.
                 If Trim(Rs!Estatus) <> "ACTIVO" Then Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray

@@ -31,7 +31,6 @@ Partial Public Class FrmAbcSucursales
 
                 Grid_Asg.Rows.Add(Trim(Rs("Id_Empresa").ToString), Trim(Rs("Id_Sucursal").ToString), Trim(Rs("Clave").ToString), _
                     Trim(Rs("Zona").ToString), Trim(Rs("id_usuario_alta").ToString), Trim(Rs("id_usuario_fum").ToString))
-                Me.Grid_Asg.Rows(Me.Grid_Asg.Rows.Count - 1).DefaultCellStyle = New DataGridViewCellStyle
 
                 ' Any relation whose Estatus is not "1" is shaded LightGray to mark it inactive.
                 If Trim(Rs("Estatus")) = "1" Then

@@ -261,8 +261,8 @@ Partial Class FrmAbcSucursales
         Me.Grid.Location = New System.Drawing.Point(3, 6)
         Me.Grid.Name = "Grid"
         Me.Grid.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-        Me.Grid.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.SteelBlue
-        Me.Grid.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
+        Me.Grid.RowsDefaultCellStyle.SelectionBackColor = System.Drawing.Color.SteelBlue
+        Me.Grid.RowsDefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
         Me.Grid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.Grid.Size = New System.Drawing.Size(729, 426)
         Me.Grid.TabIndex = 487
@@ -1044,8 +1044,8 @@ Partial Class FrmAbcSucursales
         Me.Grid_Asg.Location = New System.Drawing.Point(2, 5)
         Me.Grid_Asg.Name = "Grid_Asg"
         Me.Grid_Asg.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-        Me.Grid_Asg.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.SteelBlue
-        Me.Grid_Asg.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
+        Me.Grid_Asg.RowsDefaultCellStyle.SelectionBackColor = System.Drawing.Color.SteelBlue
+        Me.Grid_Asg.RowsDefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
         Me.Grid_Asg.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.Grid_Asg.Size = New System.Drawing.Size(1082, 193)
         Me.Grid_Asg.TabIndex = 529

@@ -267,8 +267,8 @@ Partial Class frmUsuarios
         Me.Grid.Location = New System.Drawing.Point(3, 3)
         Me.Grid.Name = "Grid"
         Me.Grid.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-        Me.Grid.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.SteelBlue
-        Me.Grid.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
+        Me.Grid.RowsDefaultCellStyle.SelectionBackColor = System.Drawing.Color.SteelBlue
+        Me.Grid.RowsDefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
         Me.Grid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.Grid.Size = New System.Drawing.Size(1081, 401)
         Me.Grid.TabIndex = 488

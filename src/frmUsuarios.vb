@@ -212,8 +212,6 @@ Public Class frmUsuarios
         If dr.HasRows Then
             Do While dr.Read
                 Me.Grid.Rows.Add(IIf(dr("id") Is DBNull.Value, " ", dr("id")), IIf(dr("usuario") Is DBNull.Value, " ", dr("usuario")), IIf(dr("nombre") Is DBNull.Value, " ", dr("nombre")), IIf(dr("grupo") Is DBNull.Value, " ", dr("grupo")), IIf(dr("Perfil") Is DBNull.Value, " ", dr("Perfil")), IIf(dr("TipoPerfil") Is DBNull.Value, " ", dr("TipoPerfil")), IIf(dr("Correo") Is DBNull.Value, " ", dr("Correo")))
-                ' Under Mono the added rows share the row template's style; each row gets its own.
-                Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle = New DataGridViewCellStyle
 
 
                 If Trim(dr("Estatus")) <> "1" Then Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray

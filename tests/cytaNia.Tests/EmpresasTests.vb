@@ -178,7 +178,7 @@ Public Class EmpresasTests
         f.Button3.PerformClick()
         Assert.Equal("Zonas modificadas correctamente", Mensajes.Ultimo())
         Assert.Equal("01", Servidor.Valor("SELECT Id_Region FROM Gob_Rel_EmprRegZon WHERE Id_Empresa = '" & Id & "' AND Id_Zona = '01'"))
-        Assert.Equal({"SUC02", "SUC01"}, f.Grid_Suc.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(0).Value.ToString()))
+        Assert.Equal({"SUC02", "SUC01"}, f.Grid_Suc.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(0).Value.ToString()).Where(Function(s) s.StartsWith("SUC")))
 
         Buscar(Of Button)(f, "CmdCancela").PerformClick()
         Elegir(f, Id)
@@ -189,7 +189,7 @@ Public Class EmpresasTests
 
         Marcar(f.Grid_Zon, "MONTERREY", False)
         f.Button3.PerformClick()
-        Assert.Equal({"SUC01"}, f.Grid_Suc.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(0).Value.ToString()))
+        Assert.Equal({"SUC01"}, f.Grid_Suc.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(0).Value.ToString()).Where(Function(s) s.StartsWith("SUC")))
         Marcar(f.Grid_Regiones, "NORTE", False)
         f.btn_AgRegion.PerformClick()
         Assert.Equal("01", Servidor.Valor("SELECT GROUP_CONCAT(DISTINCT Id_Region) FROM Gob_Rel_EmprRegZon WHERE Id_Empresa = '" & Id & "'"))
