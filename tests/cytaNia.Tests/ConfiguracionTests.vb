@@ -10,7 +10,7 @@ Public Class ConfiguracionTests
     Private ReadOnly Clave As String = Guid.NewGuid().ToString("N").Substring(0, 6).ToUpper()
 
     ' A click on a cell, as the user makes it: the cell becomes current and CellClick is raised.
-    Private Sub Clic(ByVal Grid As DataGridView, ByVal Fila As Integer, Optional ByVal Columna As Integer = 0)
+    Private Overloads Sub Clic(ByVal Grid As DataGridView, ByVal Fila As Integer, Optional ByVal Columna As Integer = 0)
         Grid.CurrentCell = Grid.Rows(Fila).Cells(Columna)
         GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(Columna, Fila)})
     End Sub
@@ -19,22 +19,11 @@ Public Class ConfiguracionTests
         Return Grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) Convert.ToString(r.Cells(Columna).Value) = Valor).Index
     End Function
 
-    Private Sub Pulsar(ByVal Forma As Form, ByVal Boton As String)
-        Buscar(Of Button)(Forma, Boton).PerformClick()
-    End Sub
-
-    ' Exports the grid as the user does and returns the lines of the new CSV file.
-    Private Function Exportar(ByVal Forma As Form, ByVal Boton As String) As String()
-        Dim Antes As New HashSet(Of String)(Directory.GetFiles(Path.GetTempPath(), Forma.Name & "_*.csv"))
-        Pulsar(Forma, Boton)
-        Return File.ReadAllLines(Directory.GetFiles(Path.GetTempPath(), Forma.Name & "_*.csv").Single(Function(f) Not Antes.Contains(f)))
-    End Function
-
     Private Sub AltaModulo(ByVal Modulos As FrmModulos, ByVal Modulo As String, ByVal Descripcion As String)
-        Pulsar(Modulos, "cmdNuevo")
+        Clic(Modulos, "cmdNuevo")
         Buscar(Of TextBox)(Modulos, "txt_FilModulo").Text = Modulo
         Buscar(Of TextBox)(Modulos, "txt_FilDescripcion").Text = Descripcion
-        Pulsar(Modulos, "CmdAceptar")
+        Clic(Modulos, "CmdAceptar")
     End Sub
 
     <Fact>
@@ -48,30 +37,30 @@ Public Class ConfiguracionTests
         Assert.Equal("( " & Grid.Rows.Count & ") Modulos", Modulos.Text)
 
         Clic(Grid, Fila(Grid, 1, "Compras" & Clave))
-        Pulsar(Modulos, "cmdModificar")
+        Clic(Modulos, "cmdModificar")
         Buscar(Of TextBox)(Modulos, "txt_FilDescripcion").Text = "Compras y proveedores"
-        Pulsar(Modulos, "CmdAceptar")
+        Clic(Modulos, "CmdAceptar")
         Assert.Equal("Compras y proveedores", Servidor.Valor("SELECT Descipcion FROM Gob_Modulos WHERE Modulo = 'Compras" & Clave & "'"))
 
         Clic(Grid, Fila(Grid, 1, "Almacen" & Clave))
-        Pulsar(Modulos, "cmdConsultar")
+        Clic(Modulos, "cmdConsultar")
         Assert.Equal("Existencias", Buscar(Of TextBox)(Modulos, "txt_FilDescripcion").Text)
         Assert.False(Buscar(Of TextBox)(Modulos, "txt_FilModulo").Enabled)
-        Pulsar(Modulos, "CmdAceptar")
+        Clic(Modulos, "CmdAceptar")
         Assert.True(Buscar(Of TextBox)(Modulos, "txt_FilModulo").Enabled)
 
         Clic(Grid, Fila(Grid, 1, "Almacen" & Clave))
-        Pulsar(Modulos, "cmdEliminar")
-        Pulsar(Modulos, "CmdAceptar")
+        Clic(Modulos, "cmdEliminar")
+        Clic(Modulos, "CmdAceptar")
         Assert.Equal(False, Servidor.Valor("SELECT Estatus FROM Gob_Modulos WHERE Modulo = 'Almacen" & Clave & "'"))
         Assert.Equal(Drawing.Color.LightGray, Grid.Rows(Fila(Grid, 1, "Almacen" & Clave)).DefaultCellStyle.BackColor)
         Assert.NotEqual(Drawing.Color.LightGray, Grid.Rows(Fila(Grid, 1, "Compras" & Clave)).DefaultCellStyle.BackColor)
 
         Modulos.CboEstatusMod.Text = "INACTIVO"
         Buscar(Of TextBox)(Modulos, "txt_Region").Text = Clave
-        Pulsar(Modulos, "btn_R_Refrescar")
+        Clic(Modulos, "btn_R_Refrescar")
         Assert.Equal({"Almacen" & Clave}, Grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value))
-        Dim Csv As String() = Exportar(Modulos, "btn_R_exportar")
+        Dim Csv As String() = Exportar(Modulos, "btn_R_exportar").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Assert.Equal(2, Csv.Length)
         Assert.Contains("""Almacen" & Clave & """,""Existencias""", Csv(1))
     End Sub
@@ -82,8 +71,8 @@ Public Class ConfiguracionTests
         AltaModulo(Modulos, "Nomina" & Clave, "Recibos")
         For Each Palabra As String In {"eliminar", "reactivar"}
             Clic(Modulos.Grid, Fila(Modulos.Grid, 1, "Nomina" & Clave))
-            Pulsar(Modulos, "cmdEliminar")
-            Pulsar(Modulos, "CmdAceptar")
+            Clic(Modulos, "cmdEliminar")
+            Clic(Modulos, "CmdAceptar")
             Assert.Contains("Deseas " & Palabra & " el modulo: Nomina" & Clave & " ?", Mensajes.Textos)
         Next
         Assert.Equal(True, Servidor.Valor("SELECT Estatus FROM Gob_Modulos WHERE Modulo = 'Nomina" & Clave & "'"))
@@ -99,13 +88,13 @@ Public Class ConfiguracionTests
     End Sub
 
     Private Sub AltaForma(ByVal Formas As frmFormulario, ByVal Forma As String, ByVal Modulo As String, ByVal Grupo As String)
-        Pulsar(Formas, "cmdNuevo")
+        Clic(Formas, "cmdNuevo")
         Formas.txt_i_Forma.Text = Forma
         Formas.txt_i_Descripcion.Text = "Pantalla " & Forma
         Formas.txt_i_Tipo.Text = "CAT"
         If Modulo <> "" Then Formas.cmb_i_modulo.Text = Modulo
         Formas.cmb_i_grupo.Text = Grupo
-        Pulsar(Formas, "CmdAceptar")
+        Clic(Formas, "CmdAceptar")
     End Sub
 
     <Fact>
@@ -120,24 +109,24 @@ Public Class ConfiguracionTests
         Assert.Equal({"Ventas", "CAT", "EJEMPLO", "1"}, {Caja.Cells(3).Value, Caja.Cells(4).Value, Caja.Cells(5).Value, Caja.Cells(6).Value})
 
         Clic(Grid, Fila(Grid, 1, "frmBancos" & Clave))
-        Pulsar(Formas, "cmdModificar")
+        Clic(Formas, "cmdModificar")
         Assert.Equal("cytaNia", Formas.cmb_i_modulo.Text)
         Assert.Equal("GENERAL", Formas.cmb_i_grupo.Text)
         Formas.cmb_i_modulo.Text = "Ventas"
-        Pulsar(Formas, "CmdAceptar")
+        Clic(Formas, "CmdAceptar")
         Assert.Equal(2, Servidor.Valor("SELECT Id_Modulo FROM Gob_Formas WHERE Forma = 'frmBancos" & Clave & "'"))
 
         Clic(Grid, Fila(Grid, 1, "frmCaja" & Clave))
-        Pulsar(Formas, "cmdConsultar")
+        Clic(Formas, "cmdConsultar")
         Assert.False(Formas.cmb_i_modulo.Enabled)
-        Pulsar(Formas, "CmdAceptar")
+        Clic(Formas, "CmdAceptar")
         Clic(Grid, Fila(Grid, 1, "frmCaja" & Clave))
-        Pulsar(Formas, "cmdEliminar")
-        Pulsar(Formas, "CmdAceptar")
+        Clic(Formas, "cmdEliminar")
+        Clic(Formas, "CmdAceptar")
         Assert.Equal(False, Servidor.Valor("SELECT Estatus FROM Gob_Formas WHERE Forma = 'frmCaja" & Clave & "'"))
 
         Formas.txt_Forma.Text = Clave
-        Pulsar(Formas, "btn_R_Refrescar")
+        Clic(Formas, "btn_R_Refrescar")
         Formas.cmb_modulo.Text = "Ventas"
         Formas.cmb_grupo.Text = "GENERAL"
         Assert.Equal({"frmBancos" & Clave}, Grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value))
@@ -145,7 +134,7 @@ Public Class ConfiguracionTests
         Formas.CboEstatusMod.Text = "INACTIVO"
         Assert.Equal({"frmCaja" & Clave}, Grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value))
         Assert.Equal(Drawing.Color.LightGray, Grid.Rows(0).DefaultCellStyle.BackColor)
-        Dim Csv As String() = Exportar(Formas, "btn_R_exportar")
+        Dim Csv As String() = Exportar(Formas, "btn_R_exportar").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Assert.Equal(2, Csv.Length)
         Assert.StartsWith("""" & Grid.Rows(0).Cells(0).Value & """,""frmCaja" & Clave & """", Csv(1))
     End Sub
@@ -158,10 +147,10 @@ Public Class ConfiguracionTests
         Assert.Equal(0, Servidor.Valor("SELECT COUNT(*) FROM Gob_Formas WHERE Forma = 'frmSinModulo" & Clave & "'"))
     End Sub
     Private Sub AltaPerfil(ByVal Perfiles As FrmPerfiles, ByVal Perfil As String, ByVal Tipo As String)
-        Pulsar(Perfiles, "cmdNuevo")
+        Clic(Perfiles, "cmdNuevo")
         Buscar(Of TextBox)(Perfiles, "txt_Fil_Perfil").Text = Perfil
         Perfiles.cmb_Fil_TipPer.Text = Tipo
-        Pulsar(Perfiles, "CmdAceptar")
+        Clic(Perfiles, "CmdAceptar")
     End Sub
 
     <Fact>
@@ -175,21 +164,21 @@ Public Class ConfiguracionTests
         Assert.Equal({"True", "0"}, {Grid.Rows(Fila(Grid, 1, "VENTAS" & Clave)).Cells(2).Value.ToString, Grid.Rows(Fila(Grid, 1, "VENTAS" & Clave)).Cells(3).Value.ToString})
 
         Clic(Grid, Fila(Grid, 1, "CAJA" & Clave))
-        Pulsar(Perfiles, "cmdModificar")
+        Clic(Perfiles, "cmdModificar")
         Assert.Equal("NO", Perfiles.cmb_Fil_TipPer.Text)
         Perfiles.cmb_Fil_TipPer.Text = "SI"
-        Pulsar(Perfiles, "CmdAceptar")
+        Clic(Perfiles, "CmdAceptar")
         Assert.Equal(True, Servidor.Valor("SELECT Tipo_Perfil FROM Gob_Perfiles WHERE Perfil = 'CAJA" & Clave & "'"))
         Assert.False(Buscar(Of Button)(Perfiles, "CmdAceptar").Enabled)
         Assert.False(Buscar(Of Panel)(Perfiles, "pnl_R_datos").Visible)
 
         Clic(Grid, Fila(Grid, 1, "VENTAS" & Clave))
-        Pulsar(Perfiles, "cmdConsultar")
+        Clic(Perfiles, "cmdConsultar")
         Assert.False(Perfiles.cmb_Fil_TipPer.Enabled)
-        Pulsar(Perfiles, "CmdAceptar")
+        Clic(Perfiles, "CmdAceptar")
         Clic(Grid, Fila(Grid, 1, "VENTAS" & Clave))
-        Pulsar(Perfiles, "cmdEliminar")
-        Pulsar(Perfiles, "CmdAceptar")
+        Clic(Perfiles, "cmdEliminar")
+        Clic(Perfiles, "CmdAceptar")
         Assert.Equal("INACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_Perfiles WHERE Perfil = 'VENTAS" & Clave & "'"))
         Assert.Equal(Drawing.Color.LightGray, Grid.Rows(Fila(Grid, 1, "VENTAS" & Clave)).DefaultCellStyle.BackColor)
         Assert.NotEqual(Drawing.Color.LightGray, Grid.Rows(Fila(Grid, 1, "CAJA" & Clave)).DefaultCellStyle.BackColor)
@@ -199,9 +188,9 @@ Public Class ConfiguracionTests
         Assert.Contains(Perfiles.Grid_Usuarios.Rows.Cast(Of DataGridViewRow)(), Function(r) r.Cells(1).Value = "Administrador del sistema")
 
         Buscar(Of TextBox)(Perfiles, "txt_Perfil").Text = Clave
-        Pulsar(Perfiles, "btn_R_Refrescar")
+        Clic(Perfiles, "btn_R_Refrescar")
         Assert.Equal({"VENTAS" & Clave, "CAJA" & Clave}, Grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value))
-        Dim Csv As String() = Exportar(Perfiles, "btn_R_exportar")
+        Dim Csv As String() = Exportar(Perfiles, "btn_R_exportar").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Assert.Equal(3, Csv.Length)
         Assert.Contains(""",""CAJA" & Clave & """,""True"",""0""", Csv(2))
     End Sub
@@ -227,7 +216,7 @@ Public Class ConfiguracionTests
         Accesos.CmbForma.SelectedValue = Id_Forma
         Accesos.ChkConsultar.Checked = Consultar
         Accesos.ChkInsertar.Checked = Insertar
-        Pulsar(Accesos, "cmdNuevo")
+        Clic(Accesos, "cmdNuevo")
     End Sub
 
     <Fact>
@@ -248,26 +237,26 @@ Public Class ConfiguracionTests
         Dim General As DataGridViewRow = Accesos.GridAccesosPerfiles.Rows(Fila(Accesos.GridAccesosPerfiles, 1, "ACCESOS" & Clave))
         Assert.Equal({"1", "2"}, {General.Cells(2).Value, General.Cells(3).Value})
 
-        Pulsar(Accesos, "cmdModificar")
+        Clic(Accesos, "cmdModificar")
         Clic(Grid, Fila(Grid, 3, "Módulos"), 6)
-        Pulsar(Accesos, "CmdAceptar")
+        Clic(Accesos, "CmdAceptar")
         Assert.Equal("El Movimiento Ha Sido Modificado Correctamente", Mensajes.Ultimo())
         Assert.Equal(True, Servidor.Valor("SELECT ActualizarDatos FROM Gob_Accesos WHERE Id_Forma = 6 AND Id_Perfil = " & Id_Perfil))
 
         Grid.CurrentCell = Grid.Rows(Fila(Grid, 3, "Perfiles")).Cells(0)
-        Pulsar(Accesos, "cmdEliminar")
-        Pulsar(Accesos, "CmdAceptar")
+        Clic(Accesos, "cmdEliminar")
+        Clic(Accesos, "CmdAceptar")
         Assert.Equal("El Movimiento Ha Sido Eliminado Correctamente", Mensajes.Ultimo())
         Assert.Equal("6", Servidor.Valor("SELECT group_concat(Id_Forma) FROM Gob_Accesos WHERE Id_Perfil = " & Id_Perfil).ToString)
         Assert.Contains(CType(Accesos.CmbForma.DataSource, DataTable).Rows.Cast(Of DataRow)(), Function(r) r(0) = 8)
-        Dim Csv As String() = Exportar(Accesos, "Button7")
+        Dim Csv As String() = Exportar(Accesos, "Button7").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Assert.Equal(2, Csv.Length)
         Assert.Contains("""ACCESOS" & Clave & """,""cytaNia"",""Módulos"",""True"",""False"",""True"",""False""", Csv(1))
 
         Buscar(Of Button)(Accesos, "Button2").Focus()
-        Pulsar(Accesos, "Button2")
+        Clic(Accesos, "Button2")
         Assert.True(Accesos.TabGeneral.Visible)
-        Pulsar(Accesos, "BtnRefrescar_G1")
+        Clic(Accesos, "BtnRefrescar_G1")
         Assert.Equal("1", Accesos.GridAccesosPerfiles.Rows(Fila(Accesos.GridAccesosPerfiles, 1, "ACCESOS" & Clave)).Cells(3).Value)
         Assert.Equal("cytaNia ( " & Accesos.GridAccesosPerfiles.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow) & "Formas Encontradas)", Accesos.Text)
     End Sub
@@ -278,7 +267,7 @@ Public Class ConfiguracionTests
         Dim Antes As Object = Servidor.Valor("SELECT COUNT(*) FROM Gob_Accesos")
         Dim Accesos As frmAccesos = AbrirAccesos(Entrar(), "CONSULTA")
         Accesos.CmbModulo.Text = "Vacio" & Clave
-        Pulsar(Accesos, "cmdNuevo")
+        Clic(Accesos, "cmdNuevo")
         Assert.Equal("Sin más formas para este módulo", Mensajes.Ultimo())
         Assert.Equal(Antes, Servidor.Valor("SELECT COUNT(*) FROM Gob_Accesos"))
     End Sub

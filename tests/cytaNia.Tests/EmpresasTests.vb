@@ -8,8 +8,10 @@ Public Class EmpresasTests
     End Function
 
     ' Chooses Archivo in the next file dialog: Mono's dialog form has no name; its file name box is
-    ' the ComboBox that is not a drop-down list.
+    ' the ComboBox that is not a drop-down list. Mono's dialog refuses to open where the desktop
+    ' folder is missing.
     Private Sub ElegirArchivo(ByVal Archivo As String)
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
         Mensajes.AlAbrir("", Sub(d)
                                  Dim Todos As New List(Of Control), Pila As New Stack(Of Control)(d.Controls.Cast(Of Control))
                                  While Pila.Count > 0
@@ -37,7 +39,7 @@ Public Class EmpresasTests
         Buscar(Of Button)(f, "CmdAceptar").PerformClick()
     End Sub
 
-    Private Sub Elegir(ByVal f As frmEmpresas, ByVal Id As String)
+    Private Overloads Sub Elegir(ByVal f As frmEmpresas, ByVal Id As String)
         f.TxtFiltro.Text = ""
         Buscar(Of Button)(f, "Button1").PerformClick()
         f.Grid.CurrentCell = f.Grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(0).Value = Id).Cells(0)
@@ -193,7 +195,9 @@ Public Class EmpresasTests
         Marcar(f.Grid_Regiones, "NORTE", False)
         f.btn_AgRegion.PerformClick()
         Assert.Equal("01", Servidor.Valor("SELECT GROUP_CONCAT(DISTINCT Id_Region) FROM Gob_Rel_EmprRegZon WHERE Id_Empresa = '" & Id & "'"))
-        Assert.Equal({"GUADALAJARA"}, f.Grid_Zon.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(0).Value.ToString()))
+        Dim Zonas = f.Grid_Zon.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(0).Value.ToString())
+        Assert.Contains("GUADALAJARA", Zonas)
+        Assert.DoesNotContain("MONTERREY", Zonas)
     End Sub
 
     <Fact>

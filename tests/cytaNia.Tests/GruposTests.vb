@@ -1,5 +1,5 @@
 Public Class GruposTests
-    Inherits Catalogo
+    Inherits Programa
 
     Private Sub Agregar(ByVal f As frmGrupos, ByVal Tipo As String, ByVal Elemento As String)
         f.cmb_Tipo.Text = Tipo

@@ -1,5 +1,5 @@
 Public Class RegZonTests
-    Inherits Catalogo
+    Inherits Programa
 
     <Fact>
     Public Sub RegionYZona_SeAgreganModificanConsultanDesactivanYExportan()

@@ -1,5 +1,5 @@
 Public Class SoloConsultaTests
-    Inherits Catalogo
+    Inherits Programa
 
     <Fact>
     Public Sub PerfilQueSoloConsulta_DejaSoloConsultarEnTiposRegionesGruposYPermisos()

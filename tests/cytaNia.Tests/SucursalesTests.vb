@@ -16,19 +16,6 @@ Public Class SucursalesTests
         Return Abrir(Of FrmAbcSucursales)(Principal)
     End Function
 
-    Private Sub Clic(ByVal Forma As Form, ByVal Boton As String)
-        Buscar(Of Button)(Forma, Boton).PerformClick()
-        Application.DoEvents()
-    End Sub
-
-    ' Hace clic (o doble clic de contenido) en la fila cuya columna Col tiene Valor; devuelve la fila.
-    Private Function ClicFila(ByVal Grid As DataGridView, ByVal Valor As String, Optional ByVal Col As Integer = 1, Optional ByVal Evento As String = "OnCellClick") As DataGridViewRow
-        Dim Fila As DataGridViewRow = Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToString(r.Cells(Col).Value) = Valor)
-        Grid.CurrentCell = Fila.Cells(Col)
-        GetType(DataGridView).GetMethod(Evento, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(Col, Fila.Index)})
-        Return Fila
-    End Function
-
     Private Function NuevaSucursal(ByVal f As FrmAbcSucursales) As String
         Dim Suc As String = "S" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
         Clic(f, "cmdNuevo")
@@ -70,7 +57,7 @@ Public Class SucursalesTests
         Dim B As String = NuevaSucursal(f)
         Assert.Equal(CInt(Dato("id", "Gob_Sucursales", A)) + 1, CInt(Dato("id", "Gob_Sucursales", B)))
 
-        ClicFila(f.Grid, B)
+        Elegir(f.Grid, B)
         Clic(f, "cmdModificar")
         Assert.Equal("SI", f.cmb_Frontera.Text)
         Assert.False(f.txt_sucursal.Enabled)
@@ -79,7 +66,7 @@ Public Class SucursalesTests
         Clic(f, "CmdAceptar")
         Assert.Contains("Sucursal: " & B & " modificada correctamente", Mensajes.Textos)
         Assert.Equal("01|" & A & "|1", Dato("cve_Tipo || '|' || id_Sucursal_responsable || '|' || Es_Frontera", "Gob_Sucursales", B))
-        Assert.Equal("MATRIZ", ClicFila(f.Grid, B).Cells(2).Value)
+        Assert.Equal("MATRIZ", Elegir(f.Grid, B).Cells(2).Value)
 
         Clic(f, "cmdConsultar")
         Assert.Equal(B, f.txt_sucursal.Text)
@@ -95,13 +82,13 @@ Public Class SucursalesTests
         Dim S As String = NuevaSucursal(f)
         Servidor.Valor("INSERT INTO Gob_Rel_DirEmpSuc (Id_Empresa, Id_Sucursal, Estatus) VALUES ('EMP01', '" & S & "', 1)")
 
-        ClicFila(f.Grid, S)
+        Elegir(f.Grid, S)
         Assert.Equal("&Eliminar", Buscar(Of Button)(f, "cmdEliminar").Text)
         Clic(f, "cmdEliminar")
         Clic(f, "CmdAceptar")
         Assert.Equal("INACTIVO", Dato("Estatus", "Gob_Sucursales", S))
         Assert.Equal("0", Dato("Estatus", "Gob_Rel_DirEmpSuc", S))
-        Assert.Equal(Color.LightGray, ClicFila(f.Grid, S).DefaultCellStyle.BackColor)
+        Assert.Equal(Color.LightGray, Elegir(f.Grid, S).DefaultCellStyle.BackColor)
         Assert.NotEqual(Color.LightGray, f.Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(1).Value = "SUC01").DefaultCellStyle.BackColor)
 
         Assert.Equal("&Activar", Buscar(Of Button)(f, "cmdEliminar").Text)
@@ -115,7 +102,7 @@ Public Class SucursalesTests
     Public Sub Direcciones_SeAgreganActualizanEliminanYReactivanConElProcedimiento()
         Dim f As FrmAbcSucursales = AbrirSucursales()
         Dim S As String = NuevaSucursal(f)
-        ClicFila(f.Grid, S)
+        Elegir(f.Grid, S)
         Clic(f, "cmdModificar")
         LlenarDireccion(f, "EMP01", "01", 44100, "0001")
         Clic(f, "btn_add")
@@ -125,7 +112,7 @@ Public Class SucursalesTests
         LlenarDireccion(f, "EMP02", "00", 64000, "0004")
         Clic(f, "btn_add")
         Assert.Equal(2, f.Grid_Asg.Rows.Count)
-        Assert.Equal("MONTERREY", ClicFila(f.Grid_Asg, "EMP02", 0).Cells(3).Value)
+        Assert.Equal("MONTERREY", Elegir(f.Grid_Asg, "EMP02", 0).Cells(3).Value)
         f.txt_direccion.Text = "Av. Nueva"
         f.txt_NumEx.Text = "12"
         Clic(f, "btn_update")
@@ -133,13 +120,13 @@ Public Class SucursalesTests
         Assert.Equal("Av. Nueva|12|64000|0004|NLE|MEX|00|1", Dato("direccion || '|' || NumExterior || '|' || cpostal || '|' || c_Colonia || '|' || c_Estado || '|' || c_Pais || '|' || Id_Zona || '|' || Estatus", "Gob_Rel_DirEmpSuc", S, " AND Id_Empresa = 'EMP02'"))
 
         ' El doble clic trae la dirección de EMP01 a la captura; Eliminar la da de baja y de nuevo la reactiva.
-        ClicFila(f.Grid_Asg, "EMP01", 0, "OnCellContentDoubleClick")
+        Elegir(f.Grid_Asg, "EMP01", 0, "OnCellContentDoubleClick")
         Assert.Equal("Calle EMP01", f.txt_direccion.Text)
         Assert.Equal("0001", f.cmb_colonia.SelectedValue)
         Clic(f, "btn_del")
         Assert.Equal("La empresa EMP01 en la sucursal " & S & ": dirección eliminada", Mensajes.Ultimo())
         Assert.Equal("0", Dato("Estatus", "Gob_Rel_DirEmpSuc", S, " AND Id_Empresa = 'EMP01'"))
-        Assert.Equal(Color.LightGray, ClicFila(f.Grid_Asg, "EMP01", 0).DefaultCellStyle.BackColor)
+        Assert.Equal(Color.LightGray, Elegir(f.Grid_Asg, "EMP01", 0).DefaultCellStyle.BackColor)
         Assert.Equal("&Activar", Buscar(Of Button)(f, "btn_del").Text)
         Clic(f, "btn_del")
         Assert.Equal("La empresa EMP01 en la sucursal " & S & ": dirección reactivada", Mensajes.Ultimo())
@@ -150,7 +137,7 @@ Public Class SucursalesTests
     Public Sub Direccion_SinDatosObligatoriosOQueNoExisteSeRechaza()
         Dim f As FrmAbcSucursales = AbrirSucursales()
         Dim S As String = NuevaSucursal(f)
-        ClicFila(f.Grid, S)
+        Elegir(f.Grid, S)
         Clic(f, "cmdModificar")
         f.SSTab.SelectedTab = f.TabAsignar
         Clic(f, "btn_add")
@@ -171,7 +158,7 @@ Public Class SucursalesTests
         Clic(f, "CmdRefrescar")
         Assert.Equal({"SUC01"}, f.Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value.ToString).ToArray())
         Assert.Equal({"2", "2"}, {f.Grid.Rows(0).Cells(4).Value, f.Grid.Rows(0).Cells(5).Value})
-        ClicFila(f.Grid, "SUC01")
+        Elegir(f.Grid, "SUC01")
         Assert.Equal({"V001", "V002"}, f.gridVendedores.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString).ToArray())
         Assert.Equal({"C001", "C002"}, f.GridClientes.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString).ToArray())
         Assert.Equal("EMP01", f.GridEmpresas.Rows(0).Cells(0).Value)

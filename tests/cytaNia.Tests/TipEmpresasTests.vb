@@ -1,5 +1,5 @@
 Public Class TipEmpresasTests
-    Inherits Catalogo
+    Inherits Programa
 
     <Fact>
     Public Sub TipoEmpresa_SeAgregaModificaConsultaDesactivaYExporta()

@@ -19,7 +19,7 @@ Public Class TipoDoctosTests
         Buscar(Of Button)(f, "CmdAceptar").PerformClick()
     End Sub
 
-    Private Sub Elegir(ByVal f As frmTipodoctos, ByVal Tipo As String)
+    Private Overloads Sub Elegir(ByVal f As frmTipodoctos, ByVal Tipo As String)
         f.txt_F_Tipo.Text = Tipo
         f.Grid.CurrentCell = f.Grid.Rows(0).Cells(0)
         GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.Grid, {New DataGridViewCellEventArgs(0, 0)})

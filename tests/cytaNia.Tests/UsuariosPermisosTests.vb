@@ -1,5 +1,5 @@
 Public Class UsuariosPermisosTests
-    Inherits Catalogo
+    Inherits Programa
 
     <Fact>
     Public Sub PermisoYAsignacion_SeAgreganModificanConsultanDesactivanYExportan()

@@ -17,18 +17,6 @@ Public Class UsuariosTests
         Return Abrir(Of frmUsuarios)(Principal)
     End Function
 
-    Private Sub Clic(ByVal Forma As Form, ByVal Boton As String)
-        Buscar(Of Button)(Forma, Boton).PerformClick()
-        Application.DoEvents()
-    End Sub
-
-    Private Function ClicFila(ByVal Grid As DataGridView, ByVal Usuario As String) As DataGridViewRow
-        Dim Fila As DataGridViewRow = Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToString(r.Cells(1).Value) = Usuario)
-        Grid.CurrentCell = Fila.Cells(1)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(1, Fila.Index)})
-        Return Fila
-    End Function
-
     Private Function Dato(ByVal Campo As String, ByVal Usuario As String) As String
         Return Convert.ToString(Servidor.Valor("SELECT " & Campo & " FROM Gob_Usuarios WHERE usuario = '" & Usuario & "'"))
     End Function
@@ -67,9 +55,9 @@ Public Class UsuariosTests
         ' Juan Pérez trabaja en EMP01 y EMP02: la lista de empresas es la suya.
         Dim B As String = NuevoUsuario(f, "Pérez", "EMP01", "SUC01")
         Assert.Equal("1|EMP01|SUC01", Dato("Empleado || '|' || Id_Empresa_Default || '|' || Id_Sucursal_Default", B))
-        Assert.Equal("Lic. Nombre " & B, ClicFila(f.Grid, B).Cells(2).Value)
+        Assert.Equal("Lic. Nombre " & B, Elegir(f.Grid, B).Cells(2).Value)
 
-        ClicFila(f.Grid, A)
+        Elegir(f.Grid, A)
         Clic(f, "cmdModificar")
         Assert.Equal({"Incluyente", "CORPORATIVO", "CONSULTA", "3", "EMP02", "SUC02"}, {f.cmb_i_TipPerfil.Text, f.cmb_i_Grupo.Text, f.cmb_i_Perfil.Text, f.Txt_IdEmpleado.Text, f.cmb_EmpDef.Text, f.cmb_SucDef.Text})
         f.txt_i_Correo.Text = A & "@cytania.mx"
@@ -77,9 +65,9 @@ Public Class UsuariosTests
         Clic(f, "CmdAceptar")
         Assert.Contains("Usuario: " & A & " modificada correctamente", Mensajes.Textos)
         Assert.Equal(A & "@cytania.mx|Excluyente|admin", Dato("Correo || '|' || TipoPerfil || '|' || Id_Usuario_fum", A))
-        Assert.Equal("Excluyente", ClicFila(f.Grid, A).Cells(5).Value)
+        Assert.Equal("Excluyente", Elegir(f.Grid, A).Cells(5).Value)
 
-        ClicFila(f.Grid, B)
+        Elegir(f.Grid, B)
         Clic(f, "cmdConsultar")
         Assert.Equal(B, f.txt_i_Usuario.Text)
         Assert.Equal("SUC01", f.cmb_SucDef.Text)
@@ -92,11 +80,11 @@ Public Class UsuariosTests
     Public Sub Eliminar_DesactivaElUsuarioYActivarLoReactiva()
         Dim f As frmUsuarios = AbrirUsuarios()
         Dim U As String = NuevoUsuario(f, "Morales", "EMP02", "SUC02")
-        ClicFila(f.Grid, U)
+        Elegir(f.Grid, U)
         Clic(f, "cmdEliminar")
         Clic(f, "CmdAceptar")
         Assert.Equal("0", Dato("Estatus", U))
-        Assert.Equal(Color.LightGray, ClicFila(f.Grid, U).DefaultCellStyle.BackColor)
+        Assert.Equal(Color.LightGray, Elegir(f.Grid, U).DefaultCellStyle.BackColor)
         Assert.NotEqual(Color.LightGray, f.Grid.Rows(0).DefaultCellStyle.BackColor)
         Assert.Equal(1, f.Grid.Rows.Cast(Of DataGridViewRow).Count(Function(r) r.Cells(1).Value = U))
 
@@ -105,7 +93,7 @@ Public Class UsuariosTests
         Clic(f, "CmdAceptar")
         Assert.Equal("Usuario: " & U & " alterada correctamente", Mensajes.Ultimo())
         Assert.Equal("1", Dato("Estatus", U))
-        Assert.NotEqual(Color.LightGray, ClicFila(f.Grid, U).DefaultCellStyle.BackColor)
+        Assert.NotEqual(Color.LightGray, Elegir(f.Grid, U).DefaultCellStyle.BackColor)
     End Sub
 
     <Fact>
