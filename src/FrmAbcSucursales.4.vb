@@ -215,11 +215,8 @@ Partial Public Class FrmAbcSucursales
         Cmd = New SqlCommand(Sql, Conexiones.Glb_cnnServer)
         Cmd.Parameters.AddWithValue("@Id_Empresa", Id_EmpresaR)
         Cmd.Parameters.AddWithValue("@Id_Sucursal", Id_SucursalR)
-        ' The row is read into memory first: the combos' change handlers below query the shared
-        ' connection, which takes no second open reader.
-        Dim Dt As New DataTable
-        Dt.Load(Cmd.ExecuteReader)
-        Dr = Dt.CreateDataReader
+        ' The combos' change handlers below query the shared connection while the row is read.
+        Dr = LeerCompleto(Cmd)
 
         ' This stays False when no row matches. In that case the form fields keep their previous
         ' contents.

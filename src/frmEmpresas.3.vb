@@ -121,11 +121,8 @@ Problema:
         'Indicamos el origen de los Datos
         Dim Cmd As New SqlCommand(v_Cadena, Glb_cnnServer)
         Cmd.Parameters.AddWithValue("@id_empresa", Trim(Id_Empresa))
-        ' The row is read whole first: setting cmb_CP below runs its own catalogue queries on the
-        ' shared connection, which an open SqlDataReader would block.
-        Dim Dt As New DataTable
-        Call New SqlDataAdapter(Cmd).Fill(Dt)
-        Dim Dr As DataTableReader = Dt.CreateDataReader
+        ' Setting cmb_CP below runs its own catalogue queries on the shared connection.
+        Dim Dr As DataTableReader = LeerCompleto(Cmd)
 
         TraerDatosEmpresa = False
 

@@ -364,11 +364,8 @@ L0:
         Dim cmm As New SqlCommand(sSql, Conexiones.Glb_cnnServer)
         cmm.Parameters.AddWithValue("@usuario", Trim(Id_Usuario))
 
-        ' The row is read into memory first: CargarEmpSuc and ObtenerUser below query the shared
-        ' connection, which takes no second open reader.
-        Dim dt As New DataTable
-        dt.Load(cmm.ExecuteReader)
-        dr = dt.CreateDataReader
+        ' CargarEmpSuc and ObtenerUser below query the shared connection while the row is read.
+        dr = LeerCompleto(cmm)
         TraerDatosUsuarios = False
         If dr.HasRows Then
             dr.Read()

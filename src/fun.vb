@@ -150,6 +150,16 @@ L0:
         Return EjecutaSP(Cmd)
     End Function
 
+    ''' <summary>
+    ''' The rows of Cmd read whole into memory, so that the caller may run other commands on the
+    ''' shared connection, which takes no second open reader, while it goes through them.
+    ''' </summary>
+    Public Function LeerCompleto(ByVal Cmd As SqlCommand) As DataTableReader
+        Dim Dt As New DataTable
+        Call New SqlDataAdapter(Cmd).Fill(Dt)
+        Return Dt.CreateDataReader
+    End Function
+
     Private Function EjecutaSP(ByVal Cmd As SqlCommand) As String()
         Try
             Return {Cmd.ExecuteNonQuery(), 0, ""}
