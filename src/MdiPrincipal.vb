@@ -98,9 +98,20 @@ Public Class MdiPrincipal
         frmLogin.Close()
         Me.MaximumSize = Screen.FromRectangle(Bounds).WorkingArea.Size
     End Sub
+    ''' <summary>
+    ''' PicLogo shows the Logo of the selected company (Glb_Id_Empresa), as frmEmpresas saves it;
+    ''' with no logo, or no company yet, the box is left empty.
+    ''' </summary>
     Public Sub LogoEmpresa()
-
-
+        On Error GoTo L0
+        PicLogo.Image = Nothing
+        Dim Cmd As New SqlClient.SqlCommand("SELECT Logo FROM Gob_Empresas WHERE Id_Empresa = @Id_Empresa", Glb_cnnServer)
+        Cmd.Parameters.AddWithValue("@Id_Empresa", Glb_Id_Empresa)
+        Dim Logo As Object = Cmd.ExecuteScalar()
+        If Not Logo Is Nothing AndAlso Not Logo Is DBNull.Value Then PicLogo.Image = Image.FromStream(New IO.MemoryStream(CType(Logo, Byte())))
+        Exit Sub
+L0:
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( LogoEmpresa )")
     End Sub
 
 

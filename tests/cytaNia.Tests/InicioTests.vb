@@ -56,6 +56,21 @@ Public Class InicioTests
     End Sub
 
     <Fact>
+    Public Sub Empresa_ConLogoLoMuestraYSinLogoDejaVacioElRecuadro()
+        Dim Imagen As New IO.MemoryStream
+        Call New Drawing.Bitmap(4, 4).Save(Imagen, Drawing.Imaging.ImageFormat.Bmp)
+        Dim Cmd As New SqlClient.SqlCommand("UPDATE Gob_Empresas SET Logo = @Logo WHERE Id_Empresa = 'EMP02'", cytaNia.Conexiones.Glb_cnnServer())
+        Cmd.Parameters.AddWithValue("@Logo", Imagen.ToArray())
+        Cmd.ExecuteNonQuery()
+        Dim Principal As MdiPrincipal = Entrar()
+
+        Principal.CboEmpresas.SelectedItem = "EMP02"
+        Assert.Equal(New Drawing.Size(4, 4), Principal.PicLogo.Image.Size)
+        Principal.CboEmpresas.SelectedItem = "EMP01"
+        Assert.Null(Principal.PicLogo.Image)
+    End Sub
+
+    <Fact>
     Public Sub CambiarContraseña_GuardaLaNuevaSoloConLaActualCorrecta()
         Dim Usuario As String = "u" & Guid.NewGuid().ToString("N").Substring(0, 8)
         Valor("INSERT INTO Gob_Usuarios (usuario, contraseña, nombre, Id_Perfil, TipoPerfil, Estatus) VALUES ('" & Usuario & "', 'vieja', 'Prueba', 1, 'Incluyente', 1)")
