@@ -4,7 +4,8 @@ Imports System.IO
 Public Module fun
     ''' <summary>
     ''' There is no Excel here: the grid's visible headers and rows go to a CSV file in the temp
-    ''' folder, which the system's handler for .csv (Excel, where it is installed) then opens.
+    ''' folder, which the system's handler for .csv (Excel, where it is installed) then opens. Where
+    ''' the system can't open it, the user is told where the file is.
     ''' </summary>
     Public Sub Exporta_a_Excel(ByVal Grid As DataGridView)
         On Error GoTo L0
@@ -16,10 +17,14 @@ Public Module fun
             If Not Fila.IsNewRow Then sb.AppendLine(String.Join(",", Columnas.Select(Function(c) CampoCsv(Fila.Cells(c.Index).FormattedValue))))
         Next
         File.WriteAllText(sArchivo, sb.ToString(), New System.Text.UTF8Encoding(True))
+        On Error GoTo L1
         Process.Start(sArchivo)
         Exit Sub
 L0:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( Exporta_a_Excel )")
+        Exit Sub
+L1:
+        MsgBox("Información exportada a " & sArchivo, MsgBoxStyle.Information, "Exportar a Excel")
     End Sub
 
     Private Function CampoCsv(ByVal Valor As Object) As String

@@ -243,6 +243,7 @@ Public Class EmpresasTests
 
         Assert.StartsWith("¿Desea exportar", Mensajes.Textos(0))
         Dim Nuevo As String = Directory.GetFiles(Path.GetTempPath(), "frmEmpresas_*.csv").Single(Function(a) Not Antes.Contains(a))
+        Assert.Equal("Información exportada a " & Nuevo, Mensajes.Ultimo())
         Dim Lineas As String() = File.ReadAllLines(Nuevo)
         Assert.Equal(2, Lineas.Length)
         Assert.StartsWith("""ID"",""Clave"",""Empresa""", Lineas(0))
