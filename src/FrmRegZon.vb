@@ -259,6 +259,7 @@ ErrorLocal:
                   RellenarGridReg()
                   OcultarYLimpiarReg()
                   ActivaAccionesReg()
+                  DesActivaOpcionesReg()
                   Exit Sub
                End If
             End If
@@ -701,6 +702,7 @@ ErrorLocal:
                   RellenarGridZon()
                   OcultarYLimpiarZon()
                   ActivaAccionesZon()
+                  DesActivaOpcionesZon()
                   Exit Sub
                End If
             End If

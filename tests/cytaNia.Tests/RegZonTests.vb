@@ -19,6 +19,7 @@ Public Class RegZonTests
         Buscar(Of TextBox)(f, "txt_FilRegion").Text = Region & " B"
         Clic(f, "CmdAceptar_R")
         Assert.Equal(Region & " B", Servidor.Valor("SELECT Region FROM Gob_Regiones WHERE Id_Region = '" & IdRegion & "'"))
+        Assert.False(Buscar(Of Button)(f, "CmdAceptar_R").Enabled Or Buscar(Of Button)(f, "CmdCancela_R").Enabled)
 
         Dim Zonas As Integer = Servidor.Valor("SELECT COUNT(*) FROM Gob_Zonas")
         f.SSTab.SelectedTab = f.TabZonas
@@ -39,6 +40,7 @@ Public Class RegZonTests
         f.cmb_Region.SelectedValue = "01"
         Clic(f, "CmdAceptar_Z")
         Assert.Equal("OCCIDENTE", Elegir(f.GridZon, Zona & " B").Cells(2).Value)
+        Assert.False(Buscar(Of Button)(f, "CmdAceptar_Z").Enabled Or Buscar(Of Button)(f, "CmdCancela_Z").Enabled)
 
         Elegir(f.GridZon, Zona)
         Clic(f, "cmdConsultar_Z")
