@@ -197,8 +197,10 @@ Partial Public Class FrmAbcSucursales
         End If
     End Sub
 #Region "Relacion de Direcciones"
-    Private Sub Grid_Asg_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid_Asg.CellContentDoubleClick
+    Private Sub Grid_Asg_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid_Asg.CellDoubleClick
         If Grid_Asg.Rows.Count > 0 Then
+            ' Handles CellDoubleClick: under Mono a double-click on a text cell raises no
+            ' CellContentDoubleClick.
             ' The keys are read from the current cell's row, not from e.RowIndex. They are trimmed
             ' and upper-cased before the lookup.
             TraerDatosRel(Trim(UCase(Grid_Asg.Rows(Grid_Asg.CurrentCell.RowIndex).Cells("ColIdEmp").Value.ToString)), Trim(UCase(Grid_Asg.Rows(Grid_Asg.CurrentCell.RowIndex).Cells("ColIdSuc").Value.ToString)))

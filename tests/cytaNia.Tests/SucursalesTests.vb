@@ -120,7 +120,7 @@ Public Class SucursalesTests
         Assert.Equal("Av. Nueva|12|64000|0004|NLE|MEX|00|1", Dato("direccion || '|' || NumExterior || '|' || cpostal || '|' || c_Colonia || '|' || c_Estado || '|' || c_Pais || '|' || Id_Zona || '|' || Estatus", "Gob_Rel_DirEmpSuc", S, " AND Id_Empresa = 'EMP02'"))
 
         ' El doble clic trae la dirección de EMP01 a la captura; Eliminar la da de baja y de nuevo la reactiva.
-        Elegir(f.Grid_Asg, "EMP01", 0, "OnCellContentDoubleClick")
+        Elegir(f.Grid_Asg, "EMP01", 0, "OnCellDoubleClick")
         Assert.Equal("Calle EMP01", f.txt_direccion.Text)
         Assert.Equal("0001", f.cmb_colonia.SelectedValue)
         Clic(f, "btn_del")
