@@ -28,7 +28,7 @@ Partial Public Class FrmAbcSucursales
             Sql2 = "select " & _
                     "P.c_Pais, " & _
                     "P.Descripcion AS Pais," & _
-                    "E.[Nombre] AS Estado," & _
+                    "E.[Nombre del estado] AS Estado," & _
                     "E.c_Estado AS idEstado " & _
                    "FROM " & _
                     "sat.c_CodigoPostal AS CP " & _
