@@ -74,6 +74,7 @@ Public Class FrmModulos
         Exit Sub
 L0:
         Me.Cursor = Cursors.Default
+        If rst IsNot Nothing AndAlso Not rst.IsClosed Then rst.Close()
         rst = Nothing
         MsgBox(Err.Description, vbCritical, "Error ( RellenaGrid )")
     End Sub
@@ -346,6 +347,7 @@ L0:
     End Function
 
     Public Function ModificaModulo() As Boolean
+        On Error GoTo L0
         Dim Sql = "UPDATE Gob_Modulos SET Modulo = @Modulo, Descipcion = @Descripcion, Id_Usuario = @Id_Usuario, FUM = @FUM  "
         Sql = Sql & "WHERE Id_Modulo = @Id_Modulo "
         Dim cmd As New SqlCommand(Sql, Glb_cnnServer)
@@ -359,6 +361,10 @@ L0:
 
         cmd.ExecuteNonQuery()
         ModificaModulo = True
+        Exit Function
+L0:
+        ModificaModulo = False
+        MsgBox(Err.Description, vbCritical, "Error ( ModificaModulo )")
     End Function
 
     Public Function EliminaModulo() As Boolean
