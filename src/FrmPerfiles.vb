@@ -73,6 +73,7 @@ Public Class FrmPerfiles
         Exit Sub
 Errores:
         Me.Cursor = Cursors.Default
+        If rdr IsNot Nothing Then rdr.Close()
         rdr = Nothing
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( RellenaGrid )")
     End Sub
@@ -329,6 +330,7 @@ Errores:
         rdr = Nothing
         Exit Function
 Errores:
+        If rdr IsNot Nothing Then rdr.Close()
         rdr = Nothing
         TraerDatosPerfil = False
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( TraerDatosPerfil )")
@@ -361,6 +363,7 @@ Errores:
         If Grid.Rows.Count > 0 Then
             PerfilModulos = 4
             id_Perfil = Grid.Rows(Grid.CurrentCell.RowIndex).Cells("Colid_ID").Value.ToString
+            cmdEliminar.Text = IIf(Grid.Rows(Grid.CurrentCell.RowIndex).DefaultCellStyle.BackColor = Color.LightGray, "&Activar", "&Eliminar")
 
             If TraerDatosPerfil(id_Perfil) = True Then
                 Call ActivaDesactivaEdicion()
@@ -483,10 +486,10 @@ Errores:
     End Function
 
     ''' <summary>
-    ''' There is no error handler here, so an exception from ExecuteNonQuery reaches
-    ''' CmdAceptar_Click.
+    ''' An error from ExecuteNonQuery is shown here and the function returns False.
     ''' </summary>
     Function ModificaPerfil() As Boolean
+        On Error GoTo Errores
         Dim sSql As String
         sSql = "UPDATE Gob_Perfiles SET Perfil = @Perfil, Tipo_Perfil = @Tipo_Perfil, "
         sSql += "Id_Usuario_Fum = @Id_Usuario, Fum = @FUM, Ip = @Ip, Equipo = @Equipo, MAC = @MAC " &
@@ -505,6 +508,11 @@ Errores:
         ' The affected row count is not checked, so this returns True even when no row matched
         ' id_Perfil.
         ModificaPerfil = True
+        Exit Function
+
+Errores:
+        ModificaPerfil = False
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( ModificaPerfil )")
     End Function
 
     Function EliminaModulo() As Boolean
