@@ -759,7 +759,7 @@ Partial Class FrmRegZon
       Me.Label10.Name = "Label10"
       Me.Label10.Size = New System.Drawing.Size(91, 20)
       Me.Label10.TabIndex = 33
-      Me.Label10.Text = "REGIONES"
+      Me.Label10.Text = "ZONAS"
       '
       'CmdSalir_Z
       '
