@@ -68,6 +68,7 @@ Public Class FrmRegZon
       Exit Sub
 ErrorLocal:
       Me.Cursor = Cursors.Default
+      If Not rs Is Nothing Then rs.Close()
       rs = Nothing
       MsgBox(Err.Description, vbCritical, "Error ( RellenaGridRegiones )")
    End Sub
@@ -381,18 +382,20 @@ ErrS:
       Exit Function
 
 ErrS:
+      If Not Rs Is Nothing Then Rs.Close()
       Rs = Nothing
       TraerDatosReg = False
       MsgBox(Err.Description, vbCritical, "Error ( TraerDatosReg )")
    End Function
 
    ''' <summary>
-   ''' Has no error handler, so a failed update raises an exception in CmdAceptar_R_Click instead of
-   ''' returning False.
+   ''' Returns False and shows the error when the update fails.
    ''' </summary>
    Public Function ModificaReg() As Boolean
       Dim ComandoS As SqlCommand
       Dim SQLModifica As String
+
+      On Error GoTo ErrMod
 
       SQLModifica = "UPDATE Gob_Regiones SET Region = @Region, Fum = @Fum, Id_Usuario_fum = @Id_Usuario_fum,  "
       SQLModifica = SQLModifica & "Ip = @Ip, Equipo = @Equipo, MAC = @MAC WHERE Id_Region = @Id_Region "
@@ -409,6 +412,10 @@ ErrS:
       ComandoS.ExecuteNonQuery()
 
       ModificaReg = True
+      Exit Function
+ErrMod:
+      ModificaReg = False
+      MsgBox(Err.Description, vbCritical, "Error ( ModificaReg )")
    End Function
    Private Sub cmdConsultar_R_Click(sender As Object, e As EventArgs) Handles cmdConsultar_R.Click
       If GridReg.Rows.Count <= 0 Then
@@ -546,6 +553,7 @@ ErrEl:
       Exit Sub
 ErrorLocal:
       Me.Cursor = Cursors.Default
+      If Not rs Is Nothing Then rs.Close()
       rs = Nothing
       MsgBox(Err.Description, vbCritical, "Error ( RellenaGridZonas )")
    End Sub
