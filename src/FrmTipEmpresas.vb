@@ -72,7 +72,7 @@ Public Class FrmTipEmpresas
 
                 ' Any status other than ACTIVO is painted gray. Grid_CellClick depends on this
                 ' colour, so keep the two in step.
-                If Trim(Rs("Estatus")) <> "ACTIVO" Then
+                If Trim(Rs("Estatus").ToString) <> "ACTIVO" Then
                     Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
                 End If
                 Cont = Cont + 1
@@ -90,6 +90,7 @@ Public Class FrmTipEmpresas
         Exit Sub
 L0:
         Cursor = Cursors.Default
+        If Rs IsNot Nothing Then Rs.Close()
         Rs = Nothing
         MsgBox(Err.Description, vbCritical, "Error ( RellenaGrid )")
     End Sub
@@ -364,6 +365,7 @@ L0:
         AccionTipEmpr = 4 ' Eliminar
 
         id_TipEmpresa = Grid.Rows(Grid.CurrentCell.RowIndex).Cells("Colid_Empresa").Value.ToString
+        Call Grid_CellClick(Grid, Nothing)
 
         If TraerDatosTipEmpr(id_TipEmpresa) = True Then
             Call ActivaDesactivaEdicion()
@@ -390,17 +392,16 @@ L0:
         Dim sSql As String = ""
 
         sSql = "UPDATE Gob_TipoEmpresa Set Estatus =  "
-        ' Flips ACTIVO to INACTIVO, and any other status to ACTIVO. Rows are matched by name, not
-        ' key, so the name must identify exactly one row. If two rows share it, SQL Server rejects
-        ' the subquery and the function returns False.
-        sSql = sSql & "IIF((SELECT Estatus FROM Gob_TipoEmpresa WHERE TipoEmpresa = @TipoEmpresa)= 'ACTIVO', 'INACTIVO', 'ACTIVO'),  "
+        ' Flips ACTIVO to INACTIVO, and any other status to ACTIVO. Rows are matched by key, so
+        ' exactly one row is changed.
+        sSql = sSql & "IIF(Estatus = 'ACTIVO', 'INACTIVO', 'ACTIVO'),  "
         sSql = sSql & "Id_Usuario_fum = @Id_Usuario_fum, Fum = @Fum, Ip = @Ip, Equipo = @Equipo, MAC = @MAC "
-        sSql = sSql & "WHERE TipoEmpresa = @TipoEmpresa "
+        sSql = sSql & "WHERE Cve_TipoEmpresa = @Cve_TipoEmpresa "
 
         Dim cmd As New SqlClient.SqlCommand(sSql, Glb_cnnServer)
-        ' Uses the name exactly as TraerDatosTipEmpr loaded it into the text box, so the WHERE
+        ' Uses the key exactly as TraerDatosTipEmpr loaded it into the text box, so the WHERE
         ' clause matches the stored value.
-        cmd.Parameters.AddWithValue("@TipoEmpresa", txt_TipEmpr.Text)
+        cmd.Parameters.AddWithValue("@Cve_TipoEmpresa", txt_clave.Text)
         cmd.Parameters.AddWithValue("@MAC", Glb_MAC)
         cmd.Parameters.AddWithValue("@Equipo", Glb_EQUIPO)
         cmd.Parameters.AddWithValue("@Ip", Glb_IP)
@@ -433,6 +434,7 @@ L0:
     End Sub
 
     Function ModificaTipEmpr() As Boolean
+        On Error GoTo L0
 
         Dim Sql As String = ""
 
@@ -455,6 +457,10 @@ L0:
         cmd.ExecuteNonQuery()
 
         ModificaTipEmpr = True
+        Exit Function
+L0:
+        ModificaTipEmpr = False
+        MsgBox(Err.Description, vbCritical, "Error ( ModificaTipEmpr )")
     End Function
 
     Private Sub Permisos()
