@@ -5,9 +5,8 @@ Public Class Frm_AddRegion
 
     Private Sub Frm_AddRegion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error GoTo Err_Frm_AddRegion
-        ' On an empty table MAX returns NULL, the Integer assignment fails and the error box shows
-        ' with the ID left blank.
-        Dim _SQL As String = "Select MAX(Id_Region)+1 FROM Gob_Regiones "
+        ' On an empty table MAX returns NULL, so ISNULL turns it into 0 and the first ID is 1.
+        Dim _SQL As String = "Select ISNULL(MAX(Id_Region), 0)+1 FROM Gob_Regiones "
         Dim _sql_Cmd As New SqlClient.SqlCommand(_SQL, Conexiones.Glb_cnnServer)
         Dim _Dr_Lote As Integer
         _Dr_Lote = _sql_Cmd.ExecuteScalar()
@@ -38,10 +37,10 @@ Err_Frm_AddRegion:
         _Cmd.ExecuteNonQuery()
         _Cmd.Dispose()
 
-        ' The ID is read only on load, so after a save this box stays empty until the form is
-        ' reopened.
+        ' After a save the ID box is cleared and the next ID is read again.
         txt_Region.Clear()
         txt_Id.Clear()
+        Frm_AddRegion_Load(sender, e)
 
 
         Exit Sub
