@@ -2,9 +2,8 @@ Public Class Frm_AddZona
 
     Private Sub Frm_AddZona_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error GoTo Err_Frm_AddZona_Load
-        ' On an empty table the Integer assignment fails and jumps to the handler, so the region
-        ' list below is never filled either.
-        Dim _Sql As String = "Select MAX(Id_Zona)+1 FROM Gob_Zonas "
+        ' On an empty table the first ID is 1; the region list below is filled afterwards.
+        Dim _Sql As String = "Select ISNULL(MAX(Id_Zona),0)+1 FROM Gob_Zonas "
         Dim _Cmd As New SqlClient.SqlCommand(_Sql, Conexiones.Glb_cnnServer)
         Dim _Id As Integer
         _Id = _Cmd.ExecuteScalar()
@@ -58,10 +57,13 @@ Err_Frm_AddZona_Load:
         _Cmd.ExecuteNonQuery()
         _Cmd.Dispose()
 
-        ' Only name and ID are cleared; the chosen region stays selected, but the ID is not read
+        ' Only name and ID are cleared; the chosen region stays selected, and the next ID is read
         ' again.
         txt_Zona.Clear()
         txt_Id.Clear()
+        Dim _CmdId As New SqlClient.SqlCommand("Select ISNULL(MAX(Id_Zona),0)+1 FROM Gob_Zonas ", Conexiones.Glb_cnnServer)
+        txt_Id.Text = CInt(_CmdId.ExecuteScalar()).ToString("00")
+        _CmdId.Dispose()
 
 
         Exit Sub
