@@ -30,8 +30,9 @@ Public Class MdiPrincipal
         ' = 616 and x = CInt(547.5 - 308) = 240.
         Dim s As Integer = Math.Min(ClientRectangle.Width, ClientRectangle.Height)
         Dim x As Integer = CInt(ClientRectangle.Width / 2 - s / 2)
-        Dim p As New Pen(Brushes.Navy, 7.0F)
-        e.Graphics.DrawEllipse(p, New Rectangle(x, 0, s, s))
+        Using p As New Pen(Brushes.Navy, 7.0F)
+            e.Graphics.DrawEllipse(p, New Rectangle(x, 0, s, s))
+        End Using
     End Sub
 
     Private Sub frmInicioSistema_Resize(sender As Object, e As EventArgs) Handles Me.Resize
@@ -49,6 +50,7 @@ Public Class MdiPrincipal
     End Sub
 
     Private Sub PanelBarraTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles PanelBarraTitulo.MouseMove
+        If e.Button <> MouseButtons.Left Then Exit Sub
         ReleaseCapture()
         ' WM_SYSCOMMAND with SC_MOVE plus the caption hit-test code starts a system window move.
         ' Releasing the mouse capture first lets Windows take the mouse, so dragging the title bar
@@ -130,7 +132,7 @@ L0:
             Case "eNetClientes"
                 hexColorBackModulo = "#04a1d6"
                 hexColorOverBack = "#04a1d6"
-            Case "eNetPuentoVenta"
+            Case "eNetPuentoVenta", "eNetPuntoVenta"
                 hexColorBackModulo = "#00008C"  'AZUL DEL MODULO
                 hexColorOverBack = "#00008C"  'AZUL DEL MODULO
             Case "eNetTesoreria"
@@ -306,7 +308,7 @@ L0:
         ' Buttons are stacked 40 px apart within each group. Y restarts at 0 whenever a row's
         ' group differs from the last placed group, so the rows should arrive grouped by Grupo.
         ' Rows whose group is not GENERAL, CONFIGURACION or EJEMPLO get a button that is never
-        ' added to a panel.
+        ' added to a panel and is disposed.
         For Each row As DataRow In Glb_dtAccesos_Perfil.Rows
             If UCase(Trim(Grupo)) <> UCase(Trim(row("Grupo"))) Then
                 Y = 0
@@ -357,6 +359,7 @@ L0:
                 Y = Y + 40
                 AddHandler buton.Click, AddressOf Click_btn_menus
             End If
+            If buton.Parent Is Nothing Then buton.Dispose()
         Next
         ' These fixed sizes replace the heights from SkinMDI for General and Operaciones. The
         ' Reportes panel keeps its derived height.
@@ -411,6 +414,7 @@ L0:
     ''' Any other submenu closes the open one and opens itself.
     ''' </summary>
     Private Sub showSubMenu(ByVal subMenu As Panel)
+        If Not subMenu.Visible Then sSubMenuActual = ""
         hideSubMenu()
         If subMenu.Name = sSubMenuActual Then
             sSubMenuActual = ""
