@@ -180,6 +180,7 @@ L0:
 L0:
         Cursor = Cursors.Default
         mycmd = Nothing
+        If myreader IsNot Nothing Then myreader.Close()
         myreader = Nothing
         MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGrid )")
 
@@ -595,6 +596,7 @@ L0:
             Case Accion_Modificar
                 MsgBox("Accion Cancelada", MsgBoxStyle.Exclamation, "Cancelar")
                 Reset()
+                RellenaGrid()
             Case Accion_Eliminar
                 MsgBox("Accion Cancelada", MsgBoxStyle.Exclamation, "Cancelar")
                 Reset()
