@@ -63,6 +63,7 @@ Partial Public Class frmEmpresas
 
 Problema:
         Me.Cursor = Cursors.Default
+        If Dr IsNot Nothing AndAlso Not Dr.IsClosed Then Dr.Close()
         Dr = Nothing
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( RellenaGrid )")
     End Sub
@@ -360,7 +361,7 @@ Problema:
                 Dim cStream As New MemoryStream
                 ' The logo is always re-encoded as BMP, whatever format it was loaded in.
                 pic_Logo.Image.Save(cStream, System.Drawing.Imaging.ImageFormat.Bmp)
-                .Parameters.AddWithValue("@Logo", cStream.GetBuffer)
+                .Parameters.AddWithValue("@Logo", cStream.ToArray)
             End If
 
             .ExecuteNonQuery()
