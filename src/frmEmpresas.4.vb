@@ -102,7 +102,7 @@ Partial Public Class frmEmpresas
             Dim msLogo As New IO.MemoryStream
             ' Whatever format the picked file had, the logo is stored re-encoded as BMP.
             pic_Logo.Image.Save(msLogo, System.Drawing.Imaging.ImageFormat.Bmp)
-            cmd.Parameters.AddWithValue("@Logo", msLogo.GetBuffer())
+            cmd.Parameters.AddWithValue("@Logo", msLogo.ToArray())
         End If
         cmd.ExecuteNonQuery()
         cmd = Nothing
@@ -186,7 +186,7 @@ Err_InsertaEmpresa:
         Dim rDr = cmd.ExecuteReader
         If rDr.HasRows Then
             Do While rDr.Read
-                MaxId = IIf(rDr("max").ToString.Length <> 0, rDr("max"), "NULL")
+                MaxId = IIf(rDr("max").ToString.Length <> 0, rDr("max"), MaxId)
             Loop
         End If
         rDr.Close()
@@ -449,6 +449,9 @@ Err_InsertaEmpresa:
 ' the lists as far as they got.
 Err_ObteneRegZonSuc:
         Cursor = Cursors.Default
+        If rdrReg IsNot Nothing AndAlso Not rdrReg.IsClosed Then rdrReg.Close()
+        If rdrZon IsNot Nothing AndAlso Not rdrZon.IsClosed Then rdrZon.Close()
+        If rdrSuc IsNot Nothing AndAlso Not rdrSuc.IsClosed Then rdrSuc.Close()
         rdrReg = Nothing
         rdrZon = Nothing
         rdrSuc = Nothing
