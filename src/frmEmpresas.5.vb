@@ -297,6 +297,7 @@ Err_Llamada:
 
     Private Sub Grid_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
         ' Grey rows get the Activar caption; any other colour gets Eliminar.
+        If Grid.CurrentCell Is Nothing Then Exit Sub
         If Grid.Rows(Grid.CurrentCell.RowIndex).DefaultCellStyle.BackColor = Color.LightGray Then
             cmdEliminar.Text = "&Activar"
         Else
