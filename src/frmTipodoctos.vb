@@ -215,6 +215,8 @@ L0:
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
             Exit Sub
         End If
+        ' While a type is being modified the key saved by Modificar is kept as it is.
+        If Me.AccionTipoDoc = 2 AndAlso Me.CmdAceptar.Enabled Then Exit Sub
         ' Values are trimmed and upper-cased here but read as they are in the Modificar, Eliminar
         ' and Consultar handlers.
         Me.Tipo = Trim(UCase(Me.Grid.Rows(Me.Grid.CurrentCell.RowIndex).Cells("Col_Id").Value.ToString))
@@ -391,7 +393,7 @@ L0:
             Me.txt_T_Tipo.Text = Me.Tipo
             Me.txt_T_SubTipo.Text = Me.Subtipo
             Call LLenarGridDet()
-            Me.GridDetalle.Enabled = True
+            Me.GridDetalle.Enabled = False
             Text = My.Application.Info.ProductName & " ( Consultando Grupo Corporativo ) "
         Else
             MsgBox("El Grupo Corporativo Seleccionado no se localizo, Refresca e Intenta de Nuevo", MsgBoxStyle.Critical, "Grupo Corporativo no Localizado")
@@ -565,7 +567,7 @@ L0:
         Cmd.Parameters.AddWithValue("@id_empresa", Me.cmb_Empresa.Text)
         Cmd.Parameters.AddWithValue("@tipo", Me.txt_tip.Text)
         Cmd.Parameters.AddWithValue("@subtipo", Me.txt_subtip.Text)
-        Cmd.Parameters.AddWithValue("@naturaleza", IIf(Me.cmb_naturaleza.SelectedIndex = -1, "", Me.cmb_naturaleza.Text))
+        Cmd.Parameters.AddWithValue("@naturaleza", IIf(Me.cmb_naturaleza.Text.Length <> 0, Me.cmb_naturaleza.Text, ""))
         Cmd.Parameters.AddWithValue("@ctactb_AfContableAlm", Me.txt_AfContable.Text)
         Cmd.Parameters.AddWithValue("@CveTipoDocto", Me.txt_CveTipDoc.Text)
         Cmd.Parameters.AddWithValue("@c_TipoComprobante", Me.txt_TipComp.Text)
@@ -631,8 +633,10 @@ L0:
         Sql &= "ctactb_AfContableAlm = @ctactb_AfContableAlm, CveTipoDocto = @CveTipoDocto, c_TipoComprobante = @c_TipoComprobante,   "
         Sql &= "Id_Usuario_fum = @Id_Usuario_fum, Fum = GETDATE(), Ip = @Ip, MAC = @MAC, Equipo = @Equipo "
         ' The WHERE clause uses the key saved when Modificar was pressed, which is what lets
-        ' company, tipo and subtipo themselves be edited. Only CLI_TipoDoctos is touched; rows in
-        ' CLI_TipoDoctosDet keep the old key.
+        ' company, tipo and subtipo themselves be edited. Rows in CLI_TipoDoctosDet are moved to
+        ' the new key in the same batch.
+        Sql &= "WHERE id_empresa = @id_empresaorig AND tipo = @tipoorig AND subtipo = @subtipoorig; "
+        Sql &= "UPDATE CLI_TipoDoctosDet SET id_empresa = @id_empresa, tipo = @tipo, subtipo = @subtipo "
         Sql &= "WHERE id_empresa = @id_empresaorig AND tipo = @tipoorig AND subtipo = @subtipoorig"
         Dim Cmd As New SqlClient.SqlCommand(Sql, Glb_cnnServer())
         Cmd.Parameters.AddWithValue("@id_empresaorig", Empresa)
