@@ -227,6 +227,7 @@ Public Class frmUsuarios
         Exit Sub
 L0:
         Me.Cursor = Cursors.Default
+        If dr IsNot Nothing Then dr.Close()
         dr = Nothing
 
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( RellenaGrid )")
@@ -415,8 +416,8 @@ L0:
             dr.Read()
             Txt_IdEmpleado.Text = IIf(dr.Item("Empleado") Is DBNull.Value, "", dr.Item("Empleado"))
             txt_NomEmpleado.Text = IIf(dr.Item("nombre") Is DBNull.Value, "", dr.Item("nombre"))
-            dr.Close()
         End If
+        dr.Close()
         dr = Nothing
 
     End Sub
