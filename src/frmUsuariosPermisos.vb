@@ -90,6 +90,7 @@ Public Class frmUsuariosPermisos
         Exit Sub
 OcurrioUnError:
         Me.Cursor = Cursors.Default
+        If Reader IsNot Nothing Then Reader.Close()
         Reader = Nothing
         MsgBox(Err.Description, vbCritical, "Error ( RellenaGrid )")
     End Sub
@@ -242,6 +243,7 @@ OcurrioUnError:
             Exit Sub
         End If
         AccionPermisos = 4
+        Call Grid_1_CellClick(Grid_1, Nothing)
         intIdPermiso = Grid_1.Rows(Grid_1.CurrentCell.RowIndex).Cells("Col_Id").Value.ToString()
         If TraerDatosPermisos(intIdPermiso) Then
             pnl_1_datos.Visible = True
@@ -508,6 +510,7 @@ OcurrioUnError:
         Exit Sub
 OcurrioUnError:
         Me.Cursor = Cursors.Default
+        If Reader IsNot Nothing Then Reader.Close()
         Reader = Nothing
         MsgBox(Err.Description, vbCritical, "Error ( RellenarGrid_2 )")
     End Sub
