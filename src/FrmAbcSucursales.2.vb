@@ -249,6 +249,7 @@ Partial Class FrmAbcSucursales
         Exit Sub
 Err_RellenaGrid:
         Cursor = Cursors.Default
+        If Rs IsNot Nothing Then Rs.Close()
         Rs = Nothing
         MsgBox(Err.Description, vbCritical, "Error ( RellenaGrid )")
     End Sub
@@ -330,9 +331,11 @@ Err_RellenaGrid:
             CargaRel()
             TraerDatosSucursal = True
         End If
+        Rs.Close()
         Rs = Nothing
         Exit Function
 Err_Extraer:
+        If Rs IsNot Nothing Then Rs.Close()
         Rs = Nothing
         TraerDatosSucursal = False
         MsgBox(Err.Description, vbOKOnly, "Error ( TraerDatosSucursal )")

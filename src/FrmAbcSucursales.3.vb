@@ -45,6 +45,7 @@ Partial Public Class FrmAbcSucursales
 
         Exit Function
 Err_:
+        If Rs IsNot Nothing Then Rs.Close()
         Rs = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( TraerDatosSucursal )")
         Exit Function
@@ -77,6 +78,7 @@ Err_:
         Exit Sub
 Err_:
         Me.Cursor = Cursors.Default
+        If Rs IsNot Nothing Then Rs.Close()
         Rs = Nothing
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( RellenaGrid )")
     End Sub

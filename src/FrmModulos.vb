@@ -227,6 +227,7 @@ L0:
         Resultado.Close() : Resultado = Nothing
         Exit Function
 L0:
+        If Resultado IsNot Nothing Then Resultado.Close()
         Resultado = Nothing
         TraerDatosModulo = False
         MsgBox(Err.Description, vbCritical, "Error ( TraerDatosModulo )")

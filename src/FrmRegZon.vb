@@ -823,6 +823,7 @@ ErrS:
       Exit Function
 
 ErrS:
+      If Not Rs Is Nothing Then Rs.Close()
       Rs = Nothing
       TraerDatosZon = False
       MsgBox(Err.Description, vbCritical, "Error ( TraerDatosZon )")

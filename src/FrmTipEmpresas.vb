@@ -351,6 +351,7 @@ L0:
         TraerDatosTipEmpr = Tabla_Datos
         Exit Function
 L0:
+        If Rs IsNot Nothing Then Rs.Close()
         Rs = Nothing
         TraerDatosTipEmpr = False
         MsgBox(Err.Description, vbCritical, "Error ( TraerDatosTipEmpr )")

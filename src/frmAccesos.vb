@@ -273,6 +273,7 @@ L0:
         Exit Function
 L0:
         mycmd = Nothing
+        If myreader IsNot Nothing Then myreader.Close()
         myreader = Nothing
         TraerDatosForma = False
         MsgBox(Err.Description, vbOKOnly, "Error (TraerDatosForma)")
@@ -522,6 +523,7 @@ L0:
 L0:
         Cursor = Cursors.Default
         mycmd = Nothing
+        If myreader IsNot Nothing Then myreader.Close()
         myreader = Nothing
         MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGrid )")
 

@@ -525,6 +525,7 @@ Err_ObteneRegZonSuc:
         Exit Sub
 Err_LlenarChbRegion:
         Cursor = Cursors.Default
+        If rDr IsNot Nothing Then rDr.Close()
         rDr = Nothing
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( RellenaGrid )")
     End Sub

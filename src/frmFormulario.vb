@@ -207,6 +207,7 @@ L0:
 
 L0:
         Me.Cursor = Cursors.Default
+        If Reg IsNot Nothing Then Reg.Close()
         Reg = Nothing
 
         MsgBox(Err.Description, vbCritical, "Error ( RellenaGrid )")
@@ -427,6 +428,7 @@ L0:
         Reg = Nothing
         Exit Function
 L0:
+        If Reg IsNot Nothing Then Reg.Close()
         Reg = Nothing
         TraerDatosForm = False
         MsgBox(Err.Description, vbCritical, "Error ( TraerDatosForm )")

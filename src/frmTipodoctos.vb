@@ -141,6 +141,7 @@ Public Class frmTipodoctos
 
 L0:
         Me.Cursor = Cursors.Default
+        If Rd IsNot Nothing Then Rd.Close()
         Rd = Nothing
         MsgBox(Err.Description, , "Error ( RellenaGrid )")
     End Sub
@@ -502,6 +503,7 @@ L0:
 ' found" message as well.
 L0:
         Call DesActivaControles()
+        If Rs IsNot Nothing Then Rs.Close()
         Rs = Nothing
         TraerDatosTipo = False
         MsgBox(Err.Description, , "Error ( TraerDatosTipo)")
@@ -548,6 +550,7 @@ L0:
 
 L0:
         Me.Cursor = Cursors.Default
+        If Rd IsNot Nothing Then Rd.Close()
         Rd = Nothing
         MsgBox(Err.Description, , "Error ( RellenaGrid )")
     End Sub

@@ -186,6 +186,7 @@ OcurrioUnError:
         Reader = Nothing
         Exit Function
 OcurrioUnError:
+        If Reader IsNot Nothing Then Reader.Close()
         Reader = Nothing
         TraerDatosPermisos = False
         MsgBox(Err.Description, vbCritical, "Error ( TraerDatosModulo )")
@@ -678,6 +679,7 @@ OcurrioUnError:
         Exit Function
 OcurrioUnError:
 
+        If Reader IsNot Nothing Then Reader.Close()
         Reader = Nothing
         TraerDatosAsign = False
         MsgBox(Err.Description, vbCritical, "Error ( TraerDatosAsign )")

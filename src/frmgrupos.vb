@@ -147,6 +147,7 @@ Public Class frmGrupos
         Exit Sub
 L0:
         Me.Cursor = Cursors.Default
+        If Dr IsNot Nothing Then Dr.Close()
         Dr = Nothing
         MsgBox(Err.Description, , "Error ( RellenaGrid )")
     End Sub
@@ -252,6 +253,7 @@ L0:
 
         Exit Function
 L0:
+        If Dr IsNot Nothing Then Dr.Close()
         Dr = Nothing
         TraerDatosGrupoCorp = False
         MsgBox(Err.Description, , "Error ( TraerDatosGrupoCorp )")
