@@ -851,6 +851,8 @@ ErrS:
       Dim ComandoS As SqlCommand
       Dim SQLModifica As String
 
+      On Error GoTo ErrMod
+
       SQLModifica = "UPDATE Gob_Zonas SET Zona = @Zona, Id_Usuario_fum = @Id_Usuario_fum, Fum = @Fum,  "
       SQLModifica = SQLModifica & "Ip = @Ip, Equipo = @Equipo, MAC = @MAC, Id_Region = @Id_Region WHERE Id_Zona = @Id_Zona "
 
@@ -869,6 +871,10 @@ ErrS:
       ComandoS.ExecuteNonQuery()
 
       ModificaZon = True
+      Exit Function
+ErrMod:
+      ModificaZon = False
+      MsgBox(Err.Description, vbCritical, "Error ( ModificaZon )")
    End Function
 
    Private Sub cmdEliminar_Z_Click(sender As Object, e As EventArgs) Handles cmdEliminar_Z.Click

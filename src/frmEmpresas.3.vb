@@ -256,10 +256,10 @@ Problema:
 
     ''' <summary>
     ''' Writes every edit field back to Gob_Empresas and stamps the user, time, IP, machine and MAC.
-    ''' There is no error handler, so a SQL failure is raised to the caller instead of returning
-    ''' False.
+    ''' A SQL failure is shown here and the function returns False.
     ''' </summary>
     Private Function ModificaEmpresa(ByVal Id_Empresa As String) As Boolean
+        On Error GoTo Err_ModificaEmpresa
 
         Dim v_Cadena As String
 
@@ -369,7 +369,10 @@ Problema:
         End With
 
         ModificaEmpresa = True
-
+        Exit Function
+Err_ModificaEmpresa:
+        ModificaEmpresa = False
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( ModificaEmpresa )")
     End Function
 
     ''' <summary>

@@ -550,9 +550,10 @@ L0:
         MsgBox(Err.Description, vbCritical, "Error ( InsertaForm )")
     End Function
     ''' <summary>
-    ''' Has no On Error handler, so a database error reaches CmdAceptar_Click as an exception.
+    ''' A database error is shown here and the function returns False.
     ''' </summary>
     Public Function ModificaForma() As Boolean
+        On Error GoTo L0
         Dim sql As String = ""
         sql = sql + "UPDATE Gob_Formas SET Forma = @Forma, Descripcion = @Descripcion, Id_Modulo = @Id_Modulo, Tipo = @Tipo, Grupo = @Grupo, "
         sql = sql + "Id_Usuario_fum = @Id_Usuario, Fum = @FUM, Ip = @Ip, Equipo = @Equipo, MAC = @MAC WHERE Id_Forma = @Id_Forma "
@@ -573,7 +574,9 @@ L0:
         cmd.Parameters.AddWithValue("@MAC", Glb_MAC)
         cmd.ExecuteNonQuery()
         Return True
-
+L0:
+        ModificaForma = False
+        MsgBox(Err.Description, vbCritical, "Error ( ModificaForma )")
     End Function
     ''' <summary>
     ''' Nothing is deleted. The same statement deactivates an active form or reactivates one whose
