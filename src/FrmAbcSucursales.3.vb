@@ -406,6 +406,7 @@ Err_:
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
         Else
             AccionSucursales = 4
+            Call Grid_CellClick(Grid, Nothing)
 
             id_sucursal = Grid.Rows(Grid.CurrentCell.RowIndex).Cells("Col_Id_Sucursal").Value.ToString
 
@@ -529,7 +530,7 @@ Err_:
     Private Sub Grid_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
 
         ' A LightGray row is taken as an inactive branch. The caption chosen here later decides
-        ' how EliminaSucursal behaves, so the order of clicks matters.
+        ' how EliminaSucursal behaves; cmdEliminar sets it again for the current row.
         If Grid.Rows(Grid.CurrentCell.RowIndex).DefaultCellStyle.BackColor = Color.LightGray Then
 
             cmdEliminar.Text = "&Activar"

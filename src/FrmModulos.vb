@@ -255,6 +255,7 @@ L0:
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", vbInformation, "Celda Invalida")
         Else
             AccionModulos = 4
+            Call Grid_CellClick(Grid, Nothing)
             id_Modulo = Grid.Rows(Grid.CurrentCell.RowIndex).Cells.Item("Colid_Empresa").Value.ToString
             If TraerDatosModulo(id_Modulo) = True Then
                 ActivaDesactivaEdicion()

@@ -99,8 +99,8 @@ ErrorLocal:
       EstableceSqlReg = Sql
    End Function
    ''' <summary>
-   ''' Labels the status button Activar for a gray row and Eliminar otherwise. Only a mouse click on
-   ''' a cell updates the label.
+   ''' Labels the status button Activar for a gray row and Eliminar otherwise. A click on a cell
+   ''' and the status button itself update the label.
    ''' </summary>
    Private Sub GridReg_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridReg.CellClick
       If GridReg.Rows(GridReg.CurrentCell.RowIndex).DefaultCellStyle.BackColor = Color.LightGray Then
@@ -442,6 +442,7 @@ ErrMod:
          Exit Sub
       End If
       AccionRegiones = 4
+      Call GridReg_CellClick(GridReg, Nothing)
       id_Region = GridReg.Rows(GridReg.CurrentCell.RowIndex).Cells("Colid_Empresa").Value.ToString()
       Dim Datos As Boolean = TraerDatosReg(id_Region)
       If Datos Then
@@ -883,6 +884,7 @@ ErrMod:
          Exit Sub
       End If
       AccionZonas = 4
+      Call GridZon_CellClick(GridZon, Nothing)
       id_Zonas = GridZon.Rows(GridZon.CurrentCell.RowIndex).Cells("ColidCl2").Value.ToString()
       Dim Datos As Boolean = TraerDatosZon(id_Zonas)
       If Datos Then

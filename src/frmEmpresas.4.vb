@@ -244,6 +244,7 @@ Err_InsertaEmpresa:
 
         If Grid.Rows.Count > 0 Then                                     ' Si existe información para eliminar.
             AccionEmpresas = 4
+            Call Grid_CellClick(Grid, Nothing)
             id_empresa = Grid.Rows(Grid.CurrentCell.RowIndex).Cells("Colid_Empresa").Value.ToString
             If TraerDatosEmpresa(id_empresa) = True Then
                 DesActivaControles()

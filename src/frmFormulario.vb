@@ -455,6 +455,7 @@ L0:
             Exit Sub
         End If
         AccionFormulario = 4
+        Call Grid_CellClick(Grid, Nothing)
         id_Formulario = Grid.Rows(Grid.CurrentCell.RowIndex).Cells("Colid_Empresa").Value.ToString
         If TraerDatosForm(id_Formulario) Then
 

@@ -457,6 +457,7 @@ L0:
         End If
 
         AccionUsuario = 4
+        Call Grid_CellClick(Grid, Nothing)
         strUsuario = Me.Grid.Rows(Me.Grid.CurrentCell.RowIndex).Cells("Col_Usuario").Value.ToString
 
         intUsuarioID = CInt(Me.Grid.Rows(Me.Grid.CurrentCell.RowIndex).Cells("Col_Id").Value.ToString)

@@ -740,6 +740,7 @@ OcurrioUnError:
             Exit Sub
         End If
         AccionAsignacion = 4
+        Call Grid_2_CellClick(Grid_2, Nothing)
         Id_user_asg = Grid_2.Rows(Grid_2.CurrentCell.RowIndex).Cells("col_id_user").Value.ToString()
         tipo_asg = Grid_2.Rows(Grid_2.CurrentCell.RowIndex).Cells("col_tipper").Value.ToString()
 
