@@ -531,6 +531,7 @@ Err_:
 
         ' A LightGray row is taken as an inactive branch. The caption chosen here later decides
         ' how EliminaSucursal behaves; cmdEliminar sets it again for the current row.
+        If Grid.CurrentCell Is Nothing Then Exit Sub
         If Grid.Rows(Grid.CurrentCell.RowIndex).DefaultCellStyle.BackColor = Color.LightGray Then
 
             cmdEliminar.Text = "&Activar"

@@ -419,6 +419,7 @@ Err_AccionRel:
     ''' it still calls AccionRel(3).
     ''' </summary>
     Private Sub Grid_Asg_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid_Asg.CellClick
+        If Grid_Asg.CurrentCell Is Nothing Then Exit Sub
         If Grid_Asg.Rows(Grid_Asg.CurrentCell.RowIndex).DefaultCellStyle.BackColor = Color.LightGray Then
             btn_del.Text = "&Activar"
         Else

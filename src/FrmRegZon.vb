@@ -103,6 +103,7 @@ ErrorLocal:
    ''' and the status button itself update the label.
    ''' </summary>
    Private Sub GridReg_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridReg.CellClick
+      If GridReg.CurrentCell Is Nothing Then Exit Sub
       If GridReg.Rows(GridReg.CurrentCell.RowIndex).DefaultCellStyle.BackColor = Color.LightGray Then
          cmdEliminar_R.Text = "&Activar"
       Else
@@ -926,6 +927,7 @@ ErrEl:
    End Function
 
    Private Sub GridZon_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridZon.CellClick
+      If GridZon.CurrentCell Is Nothing Then Exit Sub
       If GridZon.Rows(GridZon.CurrentCell.RowIndex).DefaultCellStyle.BackColor = Color.LightGray Then
          cmdEliminar_Z.Text = "&Activar"
       Else

@@ -381,6 +381,7 @@ L0:
         ' The gray row colour set in RellenarGrid is the only status marker here. It decides
         ' whether the button reads Activar or Eliminar, and CmdAceptar reads that label for its
         ' prompt.
+        If Grid.CurrentCell Is Nothing Then Exit Sub
         If Grid.Rows(Grid.CurrentCell.RowIndex).DefaultCellStyle.BackColor = Color.LightGray Then
             cmdEliminar.Text = "&Activar"
         Else

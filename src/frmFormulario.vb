@@ -606,6 +606,7 @@ L0:
 #End Region
     Private Sub Grid_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellClick
         ' Gray rows are inactive, so the button offers reactivation.
+        If Grid.CurrentCell Is Nothing Then Exit Sub
         If Grid.Rows(Grid.CurrentCell.RowIndex).DefaultCellStyle.BackColor = Color.LightGray Then
             cmdEliminar.Text = "&Activar"
         Else
