@@ -235,7 +235,7 @@ Partial Class FrmAbcSucursales
                               Trim(Rs!NumVendedor), Trim(Rs!NumClientes))
                 ' Inactive branches stay listed but are shaded gray. Count - 1 is the row just
                 ' added.
-                If Trim(Rs!Estatus) <> "ACTIVO" Then Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
+                If Trim(Rs!Estatus.ToString) <> "ACTIVO" Then Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
                 I = I + 1
             Loop
         End If

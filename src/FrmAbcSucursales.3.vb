@@ -33,7 +33,7 @@ Partial Public Class FrmAbcSucursales
                     Trim(Rs("Zona").ToString), Trim(Rs("id_usuario_alta").ToString), Trim(Rs("id_usuario_fum").ToString))
 
                 ' Any relation whose Estatus is not "1" is shaded LightGray to mark it inactive.
-                If Trim(Rs("Estatus")) = "1" Then
+                If Trim(Rs("Estatus").ToString) = "1" Then
                 Else
                     Me.Grid_Asg.Rows(Me.Grid_Asg.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
                 End If

@@ -58,7 +58,7 @@ Public Class FrmModulos
                 ' The grey background is the only record of an inactive row. Grid_CellClick reads
                 ' it to relabel the delete button, and the Aceptar step for AccionModulos = 4
                 ' reads that label to pick its wording.
-                If Trim(rst("Estatus")) = False Then
+                If Trim(rst("Estatus").ToString) <> "True" Then
                     Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
                 End If
                 c = c + 1

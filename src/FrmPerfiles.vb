@@ -56,7 +56,7 @@ Public Class FrmPerfiles
                                  IIf(rdr!Perfil.ToString.Length <> 0, rdr!Perfil, ""),
                                  IIf(rdr!Tipo_Perfil.ToString.Length <> 0, rdr!Tipo_Perfil, ""),
                                  IIf(rdr!NumUsr.ToString.Length <> 0, rdr!NumUsr, ""))
-                If Trim(rdr!Estatus) <> "ACTIVO" Then
+                If Trim(rdr!Estatus.ToString) <> "ACTIVO" Then
                     ' With AllowUserToAddRows False there is no placeholder row, so Count - 1 is
                     ' the row just added.
                     Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray

@@ -53,7 +53,7 @@ Public Class FrmRegZon
                                  IIf(rs("MAC").ToString.Length <> 0, rs("MAC"), ""))
             ' Gray rows mean any status other than ACTIVO. GridReg_CellClick reads this colour
             ' back to label the status button, so changing the colour breaks that check.
-            If Trim(rs("Estatus")) <> "ACTIVO" Then
+            If Trim(rs("Estatus").ToString) <> "ACTIVO" Then
                GridReg.Rows(GridReg.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
             End If
             Total += 1
@@ -519,7 +519,7 @@ ErrEl:
                                  IIf(rs("Ip").ToString.Length <> 0, rs("Ip"), ""),
                                  IIf(rs("Equipo").ToString.Length <> 0, rs("Equipo"), ""),
                                  IIf(rs("MAC").ToString.Length <> 0, rs("MAC"), ""))
-            If Trim(rs("Estatus")) <> "ACTIVO" Then
+            If Trim(rs("Estatus").ToString) <> "ACTIVO" Then
                GridZon.Rows(GridZon.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
             End If
             Total += 1

@@ -43,7 +43,7 @@ Partial Public Class frmEmpresas
                               )
 
                 ' si el estatus de la empresa esta inactivo
-                If Trim(Dr("Estatus")) <> "ACTIVO" Then
+                If Trim(Dr("Estatus").ToString) <> "ACTIVO" Then
                     ' se establece el color de fondo en gris
                     Grid.Rows.Item(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
                 End If

@@ -187,7 +187,7 @@ L0:
                 ' The light gray background marks an inactive form. Grid_CellClick reads this
                 ' colour to choose the Activar/Eliminar caption, and that caption sets the
                 ' confirmation wording.
-                If Not CBool(Trim(Reg("Estatus"))) Then
+                If Trim(Reg("Estatus").ToString) <> "True" Then
                     Me.Grid.Rows(Me.Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
                 End If
                 E = E + 1

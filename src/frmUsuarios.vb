@@ -214,7 +214,7 @@ Public Class frmUsuarios
                 Me.Grid.Rows.Add(IIf(dr("id") Is DBNull.Value, " ", dr("id")), IIf(dr("usuario") Is DBNull.Value, " ", dr("usuario")), IIf(dr("nombre") Is DBNull.Value, " ", dr("nombre")), IIf(dr("grupo") Is DBNull.Value, " ", dr("grupo")), IIf(dr("Perfil") Is DBNull.Value, " ", dr("Perfil")), IIf(dr("TipoPerfil") Is DBNull.Value, " ", dr("TipoPerfil")), IIf(dr("Correo") Is DBNull.Value, " ", dr("Correo")))
 
 
-                If Trim(dr("Estatus")) <> "1" Then Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
+                If Trim(dr("Estatus").ToString) <> "1" Then Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
 
                 cMumero = cMumero + 1
             Loop

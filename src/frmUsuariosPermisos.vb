@@ -74,7 +74,7 @@ Public Class frmUsuariosPermisos
                 ' The LightGray back color is the only marker of an inactive row. Grid_1_CellClick
                 ' reads it to relabel the delete button, and Cmd_1_Aceptar_Click reads that label
                 ' to choose the confirmation wording.
-                If Trim(Reader("Estatus")) <> "ACTIVO" Then
+                If Trim(Reader("Estatus").ToString) <> "ACTIVO" Then
                     Grid_1.Rows(Grid_1.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
                 End If
 
@@ -494,7 +494,7 @@ OcurrioUnError:
                 If Trim(Reader("Permiso")) = "NO" Then
                     Grid_2.Rows(Grid_2.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightSalmon
                 End If
-                If Trim(Reader("Estatus")) <> "ACTIVO" Then
+                If Trim(Reader("Estatus").ToString) <> "ACTIVO" Then
                     ' Runs after the LightSalmon check so an inactive row always ends up gray.
                     ' Grid_2_CellClick only looks for gray.
                     Grid_2.Rows(Grid_2.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray

@@ -128,7 +128,7 @@ Public Class frmGrupos
 
                 ' Any status other than ACTIVO paints the row LightGray. Grid_CellClick reads that
                 ' colour to relabel cmdEliminar, so the two must change together.
-                If Trim(Dr!Estatus) <> "ACTIVO" Then
+                If Trim(Dr!Estatus.ToString) <> "ACTIVO" Then
                     Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
 
                 End If
