@@ -242,6 +242,10 @@ Public Class ConfiguracionTests
         Clic(Accesos, "CmdAceptar")
         Assert.Equal("El Movimiento Ha Sido Modificado Correctamente", Mensajes.Ultimo())
         Assert.Equal(True, Servidor.Valor("SELECT ActualizarDatos FROM Gob_Accesos WHERE Id_Forma = 6 AND Id_Perfil = " & Id_Perfil))
+        Clic(Accesos, "cmdModificar")
+        Clic(Grid, Fila(Grid, 3, "Módulos"), 7)
+        Clic(Accesos, "CmdCancela")
+        Assert.Equal(False, Grid.Rows(Fila(Grid, 3, "Módulos")).Cells(7).Value)
 
         Grid.CurrentCell = Grid.Rows(Fila(Grid, 3, "Perfiles")).Cells(0)
         Clic(Accesos, "cmdEliminar")

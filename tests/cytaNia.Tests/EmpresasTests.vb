@@ -203,7 +203,7 @@ Public Class EmpresasTests
     <Fact>
     Public Sub NuevaRegionYNuevaZona_SeAgreganDesdeLaEmpresaConElSiguienteId()
         Dim f As frmEmpresas = Abrir(Of frmEmpresas)(Entrar())
-        Dim Id As String = Clave(), Region As String = "REGION " & Id, Zona As String = "ZONA " & Id, IdRegion As String = ""
+        Dim Id As String = Clave(), Region As String = "REGION " & Id, Zona As String = "ZONA " & Id, IdRegion As String = "", Despues As New List(Of String)
         Registrar(f, Id, "MUEBLERÍA " & Id, 64000)
         Elegir(f, Id)
         Buscar(Of Button)(f, "cmdModificar").PerformClick()
@@ -214,6 +214,7 @@ Public Class EmpresasTests
                                               IdRegion = Buscar(Of TextBox)(d, "txt_Id").Text
                                               Buscar(Of TextBox)(d, "txt_Region").Text = Region
                                               Buscar(Of Button)(d, "btn_agregar").PerformClick()
+                                              Despues.Add(Buscar(Of TextBox)(d, "txt_Id").Text)
                                               Buscar(Of Button)(d, "btn_cerrar").PerformClick()
                                           End Sub)
         f.btn_NuRegion.PerformClick()
@@ -226,10 +227,13 @@ Public Class EmpresasTests
                                             Buscar(Of TextBox)(d, "txt_Zona").Text = Zona
                                             Buscar(Of ComboBox)(d, "cmb_Region").Text = Region
                                             Buscar(Of Button)(d, "btn_agregar").PerformClick()
+                                            Despues.Add(Buscar(Of TextBox)(d, "txt_Id").Text)
                                             Buscar(Of Button)(d, "btn_cerrar").PerformClick()
                                         End Sub)
         f.Button2.PerformClick()
         Assert.Equal(IdRegion, Servidor.Valor("SELECT Id_Region FROM Gob_Zonas WHERE Zona = '" & Zona & "'"))
+        Dim UltimaZona As Integer = Servidor.Valor("SELECT MAX(CAST(Id_Zona AS int)) FROM Gob_Zonas")
+        Assert.Equal({(Siguiente + 1).ToString("00"), (UltimaZona + 1).ToString("00")}, Despues)
         Assert.Contains(Zona, f.Grid_Zon.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(0).Value.ToString()))
     End Sub
 

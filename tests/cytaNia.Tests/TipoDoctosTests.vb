@@ -70,9 +70,11 @@ Public Class TipoDoctosTests
         Assert.Equal("SUC01 B BF B1 10 9 1", Servidor.Valor("SELECT id_sucursal || ' ' || serie || ' ' || serieFiscal || ' ' || cvedocto || ' ' || folio || ' ' || folioant1 || ' ' || Estatus FROM CLI_TipoDoctosDet WHERE tipo = '" & Uno & "' AND serie = 'B'"))
         f.txt_subtip.Text = "CONT"
         f.txt_AfContable.Text = "1105-002"
+        Elegir(f, Dos)
         Buscar(Of Button)(f, "CmdAceptar").PerformClick()
         Assert.Equal("El documento " & Uno & " se modificó correctamente", Mensajes.Ultimo())
         Assert.Equal("CONT 1105-002", Servidor.Valor("SELECT subtipo || ' ' || ctactb_AfContableAlm FROM CLI_TipoDoctos WHERE tipo = '" & Uno & "'"))
+        Assert.Equal(2, Servidor.Valor("SELECT COUNT(*) FROM CLI_TipoDoctosDet WHERE tipo = '" & Uno & "' AND subtipo = 'CONT'"))
 
         Elegir(f, Dos)
         Buscar(Of Button)(f, "cmdModificar").PerformClick()
@@ -85,6 +87,7 @@ Public Class TipoDoctosTests
         Assert.Equal("CRE", f.txt_subtip.Text)
         Assert.False(f.pnl_Datos.Enabled)
         Assert.Equal(1, f.GridDetalle.Rows.Count)
+        Assert.False(f.GridDetalle.Enabled)
     End Sub
 
     <Fact>
