@@ -33,7 +33,7 @@ Partial Public Class FrmAbcSucursales
                     Trim(Rs("Zona").ToString), Trim(Rs("id_usuario_alta").ToString), Trim(Rs("id_usuario_fum").ToString))
 
                 ' Any relation whose Estatus is not "1" is shaded LightGray to mark it inactive.
-                If Trim(Rs("Estatus")) = "1" Then
+                If Trim(Rs("Estatus").ToString) = "1" Then
                 Else
                     Me.Grid_Asg.Rows(Me.Grid_Asg.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
                 End If
@@ -45,6 +45,7 @@ Partial Public Class FrmAbcSucursales
 
         Exit Function
 Err_:
+        If Rs IsNot Nothing Then Rs.Close()
         Rs = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( TraerDatosSucursal )")
         Exit Function
@@ -77,6 +78,7 @@ Err_:
         Exit Sub
 Err_:
         Me.Cursor = Cursors.Default
+        If Rs IsNot Nothing Then Rs.Close()
         Rs = Nothing
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( RellenaGrid )")
     End Sub
@@ -404,6 +406,7 @@ Err_:
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
         Else
             AccionSucursales = 4
+            Call Grid_CellClick(Grid, Nothing)
 
             id_sucursal = Grid.Rows(Grid.CurrentCell.RowIndex).Cells("Col_Id_Sucursal").Value.ToString
 
@@ -527,7 +530,8 @@ Err_:
     Private Sub Grid_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
 
         ' A LightGray row is taken as an inactive branch. The caption chosen here later decides
-        ' how EliminaSucursal behaves, so the order of clicks matters.
+        ' how EliminaSucursal behaves; cmdEliminar sets it again for the current row.
+        If Grid.CurrentCell Is Nothing Then Exit Sub
         If Grid.Rows(Grid.CurrentCell.RowIndex).DefaultCellStyle.BackColor = Color.LightGray Then
 
             cmdEliminar.Text = "&Activar"

@@ -28,7 +28,7 @@ Partial Public Class FrmAbcSucursales
             Sql2 = "select " & _
                     "P.c_Pais, " & _
                     "P.Descripcion AS Pais," & _
-                    "E.[Nombre] AS Estado," & _
+                    "E.[Nombre del estado] AS Estado," & _
                     "E.c_Estado AS idEstado " & _
                    "FROM " & _
                     "sat.c_CodigoPostal AS CP " & _
@@ -419,6 +419,7 @@ Err_AccionRel:
     ''' it still calls AccionRel(3).
     ''' </summary>
     Private Sub Grid_Asg_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid_Asg.CellClick
+        If Grid_Asg.CurrentCell Is Nothing Then Exit Sub
         If Grid_Asg.Rows(Grid_Asg.CurrentCell.RowIndex).DefaultCellStyle.BackColor = Color.LightGray Then
             btn_del.Text = "&Activar"
         Else

@@ -58,7 +58,7 @@ Public Class FrmModulos
                 ' The grey background is the only record of an inactive row. Grid_CellClick reads
                 ' it to relabel the delete button, and the Aceptar step for AccionModulos = 4
                 ' reads that label to pick its wording.
-                If Trim(rst("Estatus")) = False Then
+                If Trim(rst("Estatus").ToString) <> "True" Then
                     Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
                 End If
                 c = c + 1
@@ -74,6 +74,7 @@ Public Class FrmModulos
         Exit Sub
 L0:
         Me.Cursor = Cursors.Default
+        If rst IsNot Nothing AndAlso Not rst.IsClosed Then rst.Close()
         rst = Nothing
         MsgBox(Err.Description, vbCritical, "Error ( RellenaGrid )")
     End Sub
@@ -226,6 +227,7 @@ L0:
         Resultado.Close() : Resultado = Nothing
         Exit Function
 L0:
+        If Resultado IsNot Nothing Then Resultado.Close()
         Resultado = Nothing
         TraerDatosModulo = False
         MsgBox(Err.Description, vbCritical, "Error ( TraerDatosModulo )")
@@ -253,6 +255,7 @@ L0:
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", vbInformation, "Celda Invalida")
         Else
             AccionModulos = 4
+            Call Grid_CellClick(Grid, Nothing)
             id_Modulo = Grid.Rows(Grid.CurrentCell.RowIndex).Cells.Item("Colid_Empresa").Value.ToString
             If TraerDatosModulo(id_Modulo) = True Then
                 ActivaDesactivaEdicion()
@@ -346,6 +349,7 @@ L0:
     End Function
 
     Public Function ModificaModulo() As Boolean
+        On Error GoTo L0
         Dim Sql = "UPDATE Gob_Modulos SET Modulo = @Modulo, Descipcion = @Descripcion, Id_Usuario = @Id_Usuario, FUM = @FUM  "
         Sql = Sql & "WHERE Id_Modulo = @Id_Modulo "
         Dim cmd As New SqlCommand(Sql, Glb_cnnServer)
@@ -359,6 +363,10 @@ L0:
 
         cmd.ExecuteNonQuery()
         ModificaModulo = True
+        Exit Function
+L0:
+        ModificaModulo = False
+        MsgBox(Err.Description, vbCritical, "Error ( ModificaModulo )")
     End Function
 
     Public Function EliminaModulo() As Boolean

@@ -53,7 +53,7 @@ Public Class FrmRegZon
                                  IIf(rs("MAC").ToString.Length <> 0, rs("MAC"), ""))
             ' Gray rows mean any status other than ACTIVO. GridReg_CellClick reads this colour
             ' back to label the status button, so changing the colour breaks that check.
-            If Trim(rs("Estatus")) <> "ACTIVO" Then
+            If Trim(rs("Estatus").ToString) <> "ACTIVO" Then
                GridReg.Rows(GridReg.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
             End If
             Total += 1
@@ -68,6 +68,7 @@ Public Class FrmRegZon
       Exit Sub
 ErrorLocal:
       Me.Cursor = Cursors.Default
+      If Not rs Is Nothing Then rs.Close()
       rs = Nothing
       MsgBox(Err.Description, vbCritical, "Error ( RellenaGridRegiones )")
    End Sub
@@ -98,10 +99,11 @@ ErrorLocal:
       EstableceSqlReg = Sql
    End Function
    ''' <summary>
-   ''' Labels the status button Activar for a gray row and Eliminar otherwise. Only a mouse click on
-   ''' a cell updates the label.
+   ''' Labels the status button Activar for a gray row and Eliminar otherwise. A click on a cell
+   ''' and the status button itself update the label.
    ''' </summary>
    Private Sub GridReg_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridReg.CellClick
+      If GridReg.CurrentCell Is Nothing Then Exit Sub
       If GridReg.Rows(GridReg.CurrentCell.RowIndex).DefaultCellStyle.BackColor = Color.LightGray Then
          cmdEliminar_R.Text = "&Activar"
       Else
@@ -381,18 +383,20 @@ ErrS:
       Exit Function
 
 ErrS:
+      If Not Rs Is Nothing Then Rs.Close()
       Rs = Nothing
       TraerDatosReg = False
       MsgBox(Err.Description, vbCritical, "Error ( TraerDatosReg )")
    End Function
 
    ''' <summary>
-   ''' Has no error handler, so a failed update raises an exception in CmdAceptar_R_Click instead of
-   ''' returning False.
+   ''' Returns False and shows the error when the update fails.
    ''' </summary>
    Public Function ModificaReg() As Boolean
       Dim ComandoS As SqlCommand
       Dim SQLModifica As String
+
+      On Error GoTo ErrMod
 
       SQLModifica = "UPDATE Gob_Regiones SET Region = @Region, Fum = @Fum, Id_Usuario_fum = @Id_Usuario_fum,  "
       SQLModifica = SQLModifica & "Ip = @Ip, Equipo = @Equipo, MAC = @MAC WHERE Id_Region = @Id_Region "
@@ -409,6 +413,10 @@ ErrS:
       ComandoS.ExecuteNonQuery()
 
       ModificaReg = True
+      Exit Function
+ErrMod:
+      ModificaReg = False
+      MsgBox(Err.Description, vbCritical, "Error ( ModificaReg )")
    End Function
    Private Sub cmdConsultar_R_Click(sender As Object, e As EventArgs) Handles cmdConsultar_R.Click
       If GridReg.Rows.Count <= 0 Then
@@ -435,6 +443,7 @@ ErrS:
          Exit Sub
       End If
       AccionRegiones = 4
+      Call GridReg_CellClick(GridReg, Nothing)
       id_Region = GridReg.Rows(GridReg.CurrentCell.RowIndex).Cells("Colid_Empresa").Value.ToString()
       Dim Datos As Boolean = TraerDatosReg(id_Region)
       If Datos Then
@@ -510,7 +519,7 @@ ErrEl:
                                  IIf(rs("Ip").ToString.Length <> 0, rs("Ip"), ""),
                                  IIf(rs("Equipo").ToString.Length <> 0, rs("Equipo"), ""),
                                  IIf(rs("MAC").ToString.Length <> 0, rs("MAC"), ""))
-            If Trim(rs("Estatus")) <> "ACTIVO" Then
+            If Trim(rs("Estatus").ToString) <> "ACTIVO" Then
                GridZon.Rows(GridZon.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
             End If
             Total += 1
@@ -546,6 +555,7 @@ ErrEl:
       Exit Sub
 ErrorLocal:
       Me.Cursor = Cursors.Default
+      If Not rs Is Nothing Then rs.Close()
       rs = Nothing
       MsgBox(Err.Description, vbCritical, "Error ( RellenaGridZonas )")
    End Sub
@@ -815,6 +825,7 @@ ErrS:
       Exit Function
 
 ErrS:
+      If Not Rs Is Nothing Then Rs.Close()
       Rs = Nothing
       TraerDatosZon = False
       MsgBox(Err.Description, vbCritical, "Error ( TraerDatosZon )")
@@ -842,6 +853,8 @@ ErrS:
       Dim ComandoS As SqlCommand
       Dim SQLModifica As String
 
+      On Error GoTo ErrMod
+
       SQLModifica = "UPDATE Gob_Zonas SET Zona = @Zona, Id_Usuario_fum = @Id_Usuario_fum, Fum = @Fum,  "
       SQLModifica = SQLModifica & "Ip = @Ip, Equipo = @Equipo, MAC = @MAC, Id_Region = @Id_Region WHERE Id_Zona = @Id_Zona "
 
@@ -860,6 +873,10 @@ ErrS:
       ComandoS.ExecuteNonQuery()
 
       ModificaZon = True
+      Exit Function
+ErrMod:
+      ModificaZon = False
+      MsgBox(Err.Description, vbCritical, "Error ( ModificaZon )")
    End Function
 
    Private Sub cmdEliminar_Z_Click(sender As Object, e As EventArgs) Handles cmdEliminar_Z.Click
@@ -868,6 +885,7 @@ ErrS:
          Exit Sub
       End If
       AccionZonas = 4
+      Call GridZon_CellClick(GridZon, Nothing)
       id_Zonas = GridZon.Rows(GridZon.CurrentCell.RowIndex).Cells("ColidCl2").Value.ToString()
       Dim Datos As Boolean = TraerDatosZon(id_Zonas)
       If Datos Then
@@ -909,6 +927,7 @@ ErrEl:
    End Function
 
    Private Sub GridZon_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridZon.CellClick
+      If GridZon.CurrentCell Is Nothing Then Exit Sub
       If GridZon.Rows(GridZon.CurrentCell.RowIndex).DefaultCellStyle.BackColor = Color.LightGray Then
          cmdEliminar_Z.Text = "&Activar"
       Else

@@ -43,7 +43,7 @@ Partial Public Class frmEmpresas
                               )
 
                 ' si el estatus de la empresa esta inactivo
-                If Trim(Dr("Estatus")) <> "ACTIVO" Then
+                If Trim(Dr("Estatus").ToString) <> "ACTIVO" Then
                     ' se establece el color de fondo en gris
                     Grid.Rows.Item(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
                 End If
@@ -63,6 +63,7 @@ Partial Public Class frmEmpresas
 
 Problema:
         Me.Cursor = Cursors.Default
+        If Dr IsNot Nothing AndAlso Not Dr.IsClosed Then Dr.Close()
         Dr = Nothing
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( RellenaGrid )")
     End Sub
@@ -255,10 +256,10 @@ Problema:
 
     ''' <summary>
     ''' Writes every edit field back to Gob_Empresas and stamps the user, time, IP, machine and MAC.
-    ''' There is no error handler, so a SQL failure is raised to the caller instead of returning
-    ''' False.
+    ''' A SQL failure is shown here and the function returns False.
     ''' </summary>
     Private Function ModificaEmpresa(ByVal Id_Empresa As String) As Boolean
+        On Error GoTo Err_ModificaEmpresa
 
         Dim v_Cadena As String
 
@@ -360,7 +361,7 @@ Problema:
                 Dim cStream As New MemoryStream
                 ' The logo is always re-encoded as BMP, whatever format it was loaded in.
                 pic_Logo.Image.Save(cStream, System.Drawing.Imaging.ImageFormat.Bmp)
-                .Parameters.AddWithValue("@Logo", cStream.GetBuffer)
+                .Parameters.AddWithValue("@Logo", cStream.ToArray)
             End If
 
             .ExecuteNonQuery()
@@ -368,7 +369,10 @@ Problema:
         End With
 
         ModificaEmpresa = True
-
+        Exit Function
+Err_ModificaEmpresa:
+        ModificaEmpresa = False
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( ModificaEmpresa )")
     End Function
 
     ''' <summary>

@@ -187,7 +187,7 @@ L0:
                 ' The light gray background marks an inactive form. Grid_CellClick reads this
                 ' colour to choose the Activar/Eliminar caption, and that caption sets the
                 ' confirmation wording.
-                If Not CBool(Trim(Reg("Estatus"))) Then
+                If Trim(Reg("Estatus").ToString) <> "True" Then
                     Me.Grid.Rows(Me.Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
                 End If
                 E = E + 1
@@ -207,6 +207,7 @@ L0:
 
 L0:
         Me.Cursor = Cursors.Default
+        If Reg IsNot Nothing Then Reg.Close()
         Reg = Nothing
 
         MsgBox(Err.Description, vbCritical, "Error ( RellenaGrid )")
@@ -427,6 +428,7 @@ L0:
         Reg = Nothing
         Exit Function
 L0:
+        If Reg IsNot Nothing Then Reg.Close()
         Reg = Nothing
         TraerDatosForm = False
         MsgBox(Err.Description, vbCritical, "Error ( TraerDatosForm )")
@@ -453,6 +455,7 @@ L0:
             Exit Sub
         End If
         AccionFormulario = 4
+        Call Grid_CellClick(Grid, Nothing)
         id_Formulario = Grid.Rows(Grid.CurrentCell.RowIndex).Cells("Colid_Empresa").Value.ToString
         If TraerDatosForm(id_Formulario) Then
 
@@ -548,9 +551,10 @@ L0:
         MsgBox(Err.Description, vbCritical, "Error ( InsertaForm )")
     End Function
     ''' <summary>
-    ''' Has no On Error handler, so a database error reaches CmdAceptar_Click as an exception.
+    ''' A database error is shown here and the function returns False.
     ''' </summary>
     Public Function ModificaForma() As Boolean
+        On Error GoTo L0
         Dim sql As String = ""
         sql = sql + "UPDATE Gob_Formas SET Forma = @Forma, Descripcion = @Descripcion, Id_Modulo = @Id_Modulo, Tipo = @Tipo, Grupo = @Grupo, "
         sql = sql + "Id_Usuario_fum = @Id_Usuario, Fum = @FUM, Ip = @Ip, Equipo = @Equipo, MAC = @MAC WHERE Id_Forma = @Id_Forma "
@@ -571,7 +575,9 @@ L0:
         cmd.Parameters.AddWithValue("@MAC", Glb_MAC)
         cmd.ExecuteNonQuery()
         Return True
-
+L0:
+        ModificaForma = False
+        MsgBox(Err.Description, vbCritical, "Error ( ModificaForma )")
     End Function
     ''' <summary>
     ''' Nothing is deleted. The same statement deactivates an active form or reactivates one whose
@@ -600,6 +606,7 @@ L0:
 #End Region
     Private Sub Grid_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellClick
         ' Gray rows are inactive, so the button offers reactivation.
+        If Grid.CurrentCell Is Nothing Then Exit Sub
         If Grid.Rows(Grid.CurrentCell.RowIndex).DefaultCellStyle.BackColor = Color.LightGray Then
             cmdEliminar.Text = "&Activar"
         Else

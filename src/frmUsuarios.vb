@@ -214,7 +214,7 @@ Public Class frmUsuarios
                 Me.Grid.Rows.Add(IIf(dr("id") Is DBNull.Value, " ", dr("id")), IIf(dr("usuario") Is DBNull.Value, " ", dr("usuario")), IIf(dr("nombre") Is DBNull.Value, " ", dr("nombre")), IIf(dr("grupo") Is DBNull.Value, " ", dr("grupo")), IIf(dr("Perfil") Is DBNull.Value, " ", dr("Perfil")), IIf(dr("TipoPerfil") Is DBNull.Value, " ", dr("TipoPerfil")), IIf(dr("Correo") Is DBNull.Value, " ", dr("Correo")))
 
 
-                If Trim(dr("Estatus")) <> "1" Then Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
+                If Trim(dr("Estatus").ToString) <> "1" Then Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
 
                 cMumero = cMumero + 1
             Loop
@@ -227,6 +227,7 @@ Public Class frmUsuarios
         Exit Sub
 L0:
         Me.Cursor = Cursors.Default
+        If dr IsNot Nothing Then dr.Close()
         dr = Nothing
 
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( RellenaGrid )")
@@ -415,8 +416,8 @@ L0:
             dr.Read()
             Txt_IdEmpleado.Text = IIf(dr.Item("Empleado") Is DBNull.Value, "", dr.Item("Empleado"))
             txt_NomEmpleado.Text = IIf(dr.Item("nombre") Is DBNull.Value, "", dr.Item("nombre"))
-            dr.Close()
         End If
+        dr.Close()
         dr = Nothing
 
     End Sub
@@ -442,6 +443,7 @@ L0:
     End Sub
 
     Private Sub Grid_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
+        If Grid.CurrentCell Is Nothing Then Exit Sub
         If Grid.Rows(Grid.CurrentCell.RowIndex).DefaultCellStyle.BackColor = Color.LightGray Then
             cmdEliminar.Text = "&Activar"
         Else
@@ -456,6 +458,7 @@ L0:
         End If
 
         AccionUsuario = 4
+        Call Grid_CellClick(Grid, Nothing)
         strUsuario = Me.Grid.Rows(Me.Grid.CurrentCell.RowIndex).Cells("Col_Usuario").Value.ToString
 
         intUsuarioID = CInt(Me.Grid.Rows(Me.Grid.CurrentCell.RowIndex).Cells("Col_Id").Value.ToString)

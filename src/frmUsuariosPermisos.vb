@@ -74,7 +74,7 @@ Public Class frmUsuariosPermisos
                 ' The LightGray back color is the only marker of an inactive row. Grid_1_CellClick
                 ' reads it to relabel the delete button, and Cmd_1_Aceptar_Click reads that label
                 ' to choose the confirmation wording.
-                If Trim(Reader("Estatus")) <> "ACTIVO" Then
+                If Trim(Reader("Estatus").ToString) <> "ACTIVO" Then
                     Grid_1.Rows(Grid_1.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
                 End If
 
@@ -90,6 +90,7 @@ Public Class frmUsuariosPermisos
         Exit Sub
 OcurrioUnError:
         Me.Cursor = Cursors.Default
+        If Reader IsNot Nothing Then Reader.Close()
         Reader = Nothing
         MsgBox(Err.Description, vbCritical, "Error ( RellenaGrid )")
     End Sub
@@ -185,6 +186,7 @@ OcurrioUnError:
         Reader = Nothing
         Exit Function
 OcurrioUnError:
+        If Reader IsNot Nothing Then Reader.Close()
         Reader = Nothing
         TraerDatosPermisos = False
         MsgBox(Err.Description, vbCritical, "Error ( TraerDatosModulo )")
@@ -242,6 +244,7 @@ OcurrioUnError:
             Exit Sub
         End If
         AccionPermisos = 4
+        Call Grid_1_CellClick(Grid_1, Nothing)
         intIdPermiso = Grid_1.Rows(Grid_1.CurrentCell.RowIndex).Cells("Col_Id").Value.ToString()
         If TraerDatosPermisos(intIdPermiso) Then
             pnl_1_datos.Visible = True
@@ -491,7 +494,7 @@ OcurrioUnError:
                 If Trim(Reader("Permiso")) = "NO" Then
                     Grid_2.Rows(Grid_2.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightSalmon
                 End If
-                If Trim(Reader("Estatus")) <> "ACTIVO" Then
+                If Trim(Reader("Estatus").ToString) <> "ACTIVO" Then
                     ' Runs after the LightSalmon check so an inactive row always ends up gray.
                     ' Grid_2_CellClick only looks for gray.
                     Grid_2.Rows(Grid_2.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
@@ -508,6 +511,7 @@ OcurrioUnError:
         Exit Sub
 OcurrioUnError:
         Me.Cursor = Cursors.Default
+        If Reader IsNot Nothing Then Reader.Close()
         Reader = Nothing
         MsgBox(Err.Description, vbCritical, "Error ( RellenarGrid_2 )")
     End Sub
@@ -675,6 +679,7 @@ OcurrioUnError:
         Exit Function
 OcurrioUnError:
 
+        If Reader IsNot Nothing Then Reader.Close()
         Reader = Nothing
         TraerDatosAsign = False
         MsgBox(Err.Description, vbCritical, "Error ( TraerDatosAsign )")
@@ -735,6 +740,7 @@ OcurrioUnError:
             Exit Sub
         End If
         AccionAsignacion = 4
+        Call Grid_2_CellClick(Grid_2, Nothing)
         Id_user_asg = Grid_2.Rows(Grid_2.CurrentCell.RowIndex).Cells("col_id_user").Value.ToString()
         tipo_asg = Grid_2.Rows(Grid_2.CurrentCell.RowIndex).Cells("col_tipper").Value.ToString()
 

@@ -128,7 +128,7 @@ Public Class frmGrupos
 
                 ' Any status other than ACTIVO paints the row LightGray. Grid_CellClick reads that
                 ' colour to relabel cmdEliminar, so the two must change together.
-                If Trim(Dr!Estatus) <> "ACTIVO" Then
+                If Trim(Dr!Estatus.ToString) <> "ACTIVO" Then
                     Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
 
                 End If
@@ -147,6 +147,7 @@ Public Class frmGrupos
         Exit Sub
 L0:
         Me.Cursor = Cursors.Default
+        If Dr IsNot Nothing Then Dr.Close()
         Dr = Nothing
         MsgBox(Err.Description, , "Error ( RellenaGrid )")
     End Sub
@@ -252,6 +253,7 @@ L0:
 
         Exit Function
 L0:
+        If Dr IsNot Nothing Then Dr.Close()
         Dr = Nothing
         TraerDatosGrupoCorp = False
         MsgBox(Err.Description, , "Error ( TraerDatosGrupoCorp )")
@@ -846,6 +848,7 @@ L0:
     Private Sub Grid_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
         ' The colour set in RellenaGrid is the only status signal read here, and this only changes
         ' the button caption.
+        If Grid.CurrentCell Is Nothing Then Exit Sub
         If Grid.Rows(Grid.CurrentCell.RowIndex).DefaultCellStyle.BackColor = Color.LightGray Then
             cmdEliminar.Text = "&Activar"
         Else
