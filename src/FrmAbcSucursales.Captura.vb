@@ -498,7 +498,7 @@ Err_:
     End Sub
 
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles CmdRefrescar.Click
+    Private Sub CmdRefrescar_Click(sender As Object, e As EventArgs) Handles CmdRefrescar.Click
         RellenaGrid()
     End Sub
 

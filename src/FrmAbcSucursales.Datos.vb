@@ -254,7 +254,7 @@ Err_RellenaGrid:
         MsgBox(Err.Description, vbCritical, "Error ( RellenaGrid )")
     End Sub
 
-    Private Sub frmXmlSucursales_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmAbcSucursales_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Per-action permissions are evaluated only for the INCLUYENTE profile.
         If UCase(Trim(NetVariables.Glb_TipoPerfil)) = "INCLUYENTE" Then VOficina.EvaluarAcciones(Name, cmdNuevo, cmdModificar, cmdConsultar, cmdEliminar)
         ' Sep is a Char, so it keeps only the first character of the culture's decimal separator.

@@ -197,7 +197,7 @@ Partial Public Class FrmAbcSucursales
         End If
     End Sub
 #Region "Relacion de Direcciones"
-    Private Sub Grid_Asg_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid_Asg.CellDoubleClick
+    Private Sub Grid_Asg_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid_Asg.CellDoubleClick
         If Grid_Asg.Rows.Count > 0 Then
             ' Handles CellDoubleClick: under Mono a double-click on a text cell raises no
             ' CellContentDoubleClick.

@@ -105,7 +105,7 @@ L0:
     Private Sub txt_descripcion_KeyUp(sender As Object, e As KeyEventArgs) Handles txt_descripcion.KeyUp
         RellenarGrid()
     End Sub
-    Private Sub cmdNuevo_R_Click(sender As Object, e As EventArgs) Handles cmdNuevo.Click
+    Private Sub cmdNuevo_Click(sender As Object, e As EventArgs) Handles cmdNuevo.Click
         OcultarYLimpiar()
         AccionModulos = 1
         DesActivaAcciones()

@@ -9,7 +9,7 @@ Public Class FrmPerfiles
     ''' </summary>
     Dim PerfilModulos As Integer = 0
     ''' <summary>
-    ''' Key of the selected profile. ModificaPerfil and EliminaModulo use it in their WHERE clause,
+    ''' Key of the selected profile. ModificaPerfil and EliminaPerfil use it in their WHERE clause,
     ''' so a row must be selected before Aceptar.
     ''' </summary>
     Dim id_Perfil As String
@@ -440,10 +440,10 @@ Errores:
                 Dim sCadena As String
 
                 ' This word only changes the confirmation text; the stored status is flipped by
-                ' EliminaModulo whatever the caption says.
+                ' EliminaPerfil whatever the caption says.
                 sCadena = IIf(cmdEliminar.Text = "&Activar", "reactivar", "eliminar")
                 If MsgBox("Deseas " & sCadena & " el perfil: " & Trim(txt_Fil_Perfil.Text) & " ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirmar") = MsgBoxResult.Yes Then
-                    If EliminaModulo() Then
+                    If EliminaPerfil() Then
                         MsgBox("Se cambio el estatus de: " & Trim(txt_Fil_Perfil.Text) & " correctamente", MsgBoxStyle.Information, "Perfil modificada correctamente")
                         Call RellenarGrid()
                         Call ActivaAcciones()
@@ -515,7 +515,7 @@ Errores:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( ModificaPerfil )")
     End Function
 
-    Function EliminaModulo() As Boolean
+    Function EliminaPerfil() As Boolean
         On Error GoTo error1
         Dim str_sql As String
         str_sql = "UPDATE Gob_Perfiles SET Estatus =  "
@@ -537,7 +537,7 @@ Errores:
         Return True
 
 error1:
-        EliminaModulo = False
+        EliminaPerfil = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( EliminaPerfil )")
         Exit Function
     End Function

@@ -1,5 +1,5 @@
 Public Class Frm_AddRegion
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_cerrar.Click
+    Private Sub btn_cerrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_cerrar.Click
         Me.Close()
     End Sub
 

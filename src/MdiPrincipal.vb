@@ -25,7 +25,7 @@ Public Class MdiPrincipal
     ''' </summary>
     Private sSubMenuActual As String = ""
 
-    Private Sub frmInicioSistema_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+    Private Sub MdiPrincipal_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         ' The ellipse's diameter is the smaller client side, centred horizontally. At 1095x616, s
         ' = 616 and x = CInt(547.5 - 308) = 240.
         Dim s As Integer = Math.Min(ClientRectangle.Width, ClientRectangle.Height)
@@ -35,7 +35,7 @@ Public Class MdiPrincipal
         End Using
     End Sub
 
-    Private Sub frmInicioSistema_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub MdiPrincipal_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         ' A borderless form that is maximized would cover the taskbar. Capping MaximumSize at the
         ' screen's working area keeps the taskbar visible after every resize. Invalidate redraws
         ' the ellipse at the new size.
@@ -58,7 +58,7 @@ Public Class MdiPrincipal
         SendMessage(Handle, &H112&, &HF012&, 0)
     End Sub
 
-    Private Sub frmInicioSistema_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub MdiPrincipal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' With On Error Resume Next, any failing step below is skipped and Load carries on. A
         ' failure shows only as a missing label, colour or menu.
         On Error Resume Next
@@ -449,7 +449,7 @@ L0:
         WindowState = FormWindowState.Maximized
     End Sub
 
-    Private Sub btnCerrar_Click_1(sender As Object, e As EventArgs) Handles btnCerrar.Click
+    Private Sub btnCerrar_Click(sender As Object, e As EventArgs) Handles btnCerrar.Click
         ' Only Yes exits. End stops the whole process at once, so no other form's Closing handlers
         ' run.
         If MsgBox("¿Seguro que desea salir del sistema?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Salir del sistema") = MsgBoxResult.Yes Then
@@ -466,10 +466,10 @@ L0:
         showSubMenu(panelGeneralSubMenu)
     End Sub
 
-    Private Sub btnOperaciones_Click(sender As Object, e As EventArgs) Handles btnConfiguracion.Click
+    Private Sub btnConfiguracion_Click(sender As Object, e As EventArgs) Handles btnConfiguracion.Click
         showSubMenu(panelOperacionesSubMenu)
     End Sub
-    Private Sub btnReportes_Click(sender As Object, e As EventArgs) Handles btnEjemplo.Click
+    Private Sub btnEjemplo_Click(sender As Object, e As EventArgs) Handles btnEjemplo.Click
         showSubMenu(panelReportesSubMenu)
     End Sub
 

@@ -56,7 +56,7 @@ Public Class frmAccesos
 
     End Sub
 
-    Private Sub frmUsuarios_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmAccesos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         AccionForma = 0
         ' Columns are cleared first so that CrearDtTemp can add the same names again without a
@@ -223,7 +223,7 @@ L0:
     Private Sub cmdConsultar_Click(sender As Object, e As EventArgs)
     End Sub
 
-    Function TraerDatosForma(id_Forma As String) As Boolean
+    Function TraerDatosAcceso(Id_Acceso As String) As Boolean
 
         On Error GoTo L0
 
@@ -249,11 +249,11 @@ L0:
         Sql = Sql & " WHERE A.Id_Acceso = @Id_Acceso"
 
         mycmd = New SqlClient.SqlCommand(Sql, Glb_cnnServer)
-        mycmd.Parameters.AddWithValue("@Id_Acceso", Trim(id_Forma))
+        mycmd.Parameters.AddWithValue("@Id_Acceso", Trim(Id_Acceso))
         myreader = mycmd.ExecuteReader()
         ' Returns True only when a row matched. If several rows match, the last one read sets the
         ' controls.
-        TraerDatosForma = False
+        TraerDatosAcceso = False
         If myreader.HasRows Then
 
             While myreader.Read()
@@ -265,7 +265,7 @@ L0:
                 ChkEliminar.Checked = CBool(myreader("EliminarDatos"))
                 TxtFum.Text = Format(myreader("FUM"), "dd/MM/yyyy HH:mm:ss")
             End While
-            TraerDatosForma = True
+            TraerDatosAcceso = True
         End If
         myreader.Close()
         mycmd = Nothing
@@ -275,7 +275,7 @@ L0:
         mycmd = Nothing
         If myreader IsNot Nothing Then myreader.Close()
         myreader = Nothing
-        TraerDatosForma = False
+        TraerDatosAcceso = False
         MsgBox(Err.Description, vbOKOnly, "Error (TraerDatosForma)")
     End Function
 
@@ -463,7 +463,7 @@ L0:
         RellenaGridGral()
     End Sub
 
-    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles BtnRefrescar_G1.Click
+    Private Sub BtnRefrescar_G1_Click(sender As Object, e As EventArgs) Handles BtnRefrescar_G1.Click
         txtPerfil.Text = ""
         CmbModulo.Text = ""
         CmbForma.Text = ""
@@ -538,7 +538,7 @@ L0:
     ''' left in CmbForma. The form list and the profile counts are then reloaded so the new grant
     ''' shows in both.
     ''' </summary>
-    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles cmdNuevo.Click
+    Private Sub cmdNuevo_Click(sender As Object, e As EventArgs) Handles cmdNuevo.Click
         If CmbForma.Items.Count >= 1 Then
             AccionForma = Accion_Insertar
             Call Aceptar()
@@ -555,7 +555,7 @@ L0:
 
     End Sub
 
-    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles cmdModificar.Click
+    Private Sub cmdModificar_Click(sender As Object, e As EventArgs) Handles cmdModificar.Click
 
         ' Modify and delete only arm AccionForma here. The write happens in Aceptar when
         ' CmdAceptar is pressed.
@@ -569,7 +569,7 @@ L0:
 
     End Sub
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles cmdEliminar.Click
+    Private Sub cmdEliminar_Click(sender As Object, e As EventArgs) Handles cmdEliminar.Click
         If Grid.Rows.Count >= 1 Then
             AccionForma = Accion_Eliminar
             DesActivaAcciones()
@@ -580,7 +580,7 @@ L0:
 
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles CmdAceptar.Click
+    Private Sub CmdAceptar_Click(sender As Object, e As EventArgs) Handles CmdAceptar.Click
         ' The buttons are restored before Aceptar because Aceptar can exit early on a failed
         ' write.
         ActivaAcciones()
@@ -588,7 +588,7 @@ L0:
         Call Aceptar()
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles CmdCancela.Click
+    Private Sub CmdCancela_Click(sender As Object, e As EventArgs) Handles CmdCancela.Click
 
         Select Case AccionForma
 
@@ -666,7 +666,7 @@ L0:
         Me.Close()
     End Sub
 
-    Private Sub Button2_Click_1(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         TabGeneral.Parent = SSTab
         ' Under Mono an added page shows only once it is selected.
         SSTab.SelectedTab = TabGeneral
@@ -677,7 +677,7 @@ L0:
         Me.Text = My.Application.Info.ProductName
     End Sub
 
-    Private Sub Button7_Click_1(sender As Object, e As EventArgs) Handles Button7.Click
+    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
 
         If MsgBox("¿Desea exportar la información mostrada en esta Tabla a Microsoft Excel?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Exportar a Excel") = MsgBoxResult.Yes Then
             Cursor = Cursors.WaitCursor

@@ -152,7 +152,7 @@ Err_InsertaEmpresa:
 #Region "Crud Capturar (NUEVO-MODIFICAR-CONSULTAR-Eliminar)"
 
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNuevo.Click
+    Private Sub cmdNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNuevo.Click
         AccionEmpresas = 1
         Reset()
         llenarCMB()
@@ -195,7 +195,7 @@ Err_InsertaEmpresa:
 
     End Function
     ' ------------------------- Nuevo
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdModificar.Click
+    Private Sub cmdModificar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdModificar.Click
         ' Modify, view and deactivate all act on the row under the grid's current cell.
         If Grid.Rows.Count > 0 Then        ' Si existe información para editar.
             AccionEmpresas = 2
@@ -218,7 +218,7 @@ Err_InsertaEmpresa:
         End If
     End Sub
     ' ------------------------- Modificar
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdConsultar.Click
+    Private Sub cmdConsultar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdConsultar.Click
 
         If Grid.Rows.Count > 0 Then                                     ' Si existe información para ver.
             AccionEmpresas = 3
@@ -240,7 +240,7 @@ Err_InsertaEmpresa:
     End Sub
 
     ' ------------------------- Consultar
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEliminar.Click
+    Private Sub cmdEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEliminar.Click
 
         If Grid.Rows.Count > 0 Then                                     ' Si existe información para eliminar.
             AccionEmpresas = 4
@@ -261,7 +261,7 @@ Err_InsertaEmpresa:
 
     End Sub
     ' ------------------------- Eliminar
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCancela.Click
+    Private Sub CmdCancela_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCancela.Click
 
         ' Viewing ends without the cancel notice, while every other mode announces it. Either way
         ' the form is reset and returns to the list.
@@ -293,7 +293,7 @@ Err_InsertaEmpresa:
 
     End Sub
     ' --------------------------- Salir
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSalir.Click
+    Private Sub CmdSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSalir.Click
         AccionEmpresas = 0
         Close()
     End Sub

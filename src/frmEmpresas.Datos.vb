@@ -71,7 +71,7 @@ Problema:
     ''' <summary>
     ''' Both edit tabs start disabled. The grid is filled before Permisos runs.
     ''' </summary>
-    Private Sub frmXmlEmpresas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmEmpresas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If UCase(Trim(Glb_TipoPerfil)) = "INCLUYENTE" Then
             VOficina.EvaluarAcciones(Me.Name, cmdNuevo, cmdModificar, cmdConsultar, cmdEliminar)
         End If
@@ -90,7 +90,7 @@ Problema:
     ''' a form height of 600 and FrameAcciones height of 80 give SSTab 490; with FrameConsultas at
     ''' 100 the grid gets 360.
     ''' </summary>
-    Private Sub frmXmlEmpresas_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub frmEmpresas_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         On Error Resume Next
 
         'Cambiamos el alto del frame del Grid

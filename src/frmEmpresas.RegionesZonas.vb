@@ -272,7 +272,7 @@ Err_Llamada:
         ActualizaRegZonSuc()
     End Sub
 
-    Private Sub Button2_Click_1(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Frm_AddZona.ShowDialog()
         ActualizaRegZonSuc()
     End Sub
@@ -397,7 +397,7 @@ Err_Llamada:
         llenarCKLSucursales()
     End Sub
 
-    Private Sub Button3_Click_1(sender As Object, e As EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         ' Reloads the lists first so ZonasLista holds the stored zones before the grid is compared
         ' with them.
         ObteneRegZonSuc()

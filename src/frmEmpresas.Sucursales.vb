@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Partial Public Class frmEmpresas
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button5_Click_1(sender As Object, e As EventArgs) Handles Button5.Click
+    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
 
         'Guardar las listas de las sucursales
 

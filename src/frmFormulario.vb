@@ -367,7 +367,7 @@ L0:
     End Sub
 #End Region
 #Region "Cancelar"
-    Private Sub CmdCancela_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCancela.Click
+    Private Sub CmdCancela_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCancela.Click
         Select Case AccionFormulario
             ' Actions 1 and 2 never locked the fields, so only 3 and 4 call ActivaDesactivaEdicion
             ' to undo the lock.
@@ -387,7 +387,7 @@ L0:
     End Sub
 #End Region
 #Region "Salir"
-    Private Sub CmdSalir_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSalir.Click
+    Private Sub CmdSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSalir.Click
         AccionFormulario = 0
         Me.Close()
     End Sub

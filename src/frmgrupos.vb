@@ -58,7 +58,7 @@ Public Class frmGrupos
         txtSuc.Text = ""
     End Sub
 
-    Private Sub frmXmlDivisiones_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmGrupos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' EvaluarAcciones runs only for INCLUYENTE profiles. Permisos below still applies to every
         ' profile except EXCLUYENTE.
         If UCase(Trim(Glb_TipoPerfil)) = "INCLUYENTE" Then
@@ -383,7 +383,7 @@ L0:
 
     '<!--- ---------------------------------------------------Inicia Botones--------------------------------------------------------------------!>
 
-    Private Sub cmdNuevo_Click(sender As Object, e As EventArgs) Handles cmdModificar.Click
+    Private Sub cmdModificar_Click(sender As Object, e As EventArgs) Handles cmdModificar.Click
         ' This handler serves cmdModificar (mode 2). It loads the selected group for renaming and
         ' allows members to be added.
         If Grid.Rows.Count <= 0 Then
@@ -422,7 +422,7 @@ L0:
     End Sub
 
 
-    Private Sub cmdNuevo_Click_1(sender As Object, e As EventArgs) Handles cmdNuevo.Click
+    Private Sub cmdNuevo_Click(sender As Object, e As EventArgs) Handles cmdNuevo.Click
 
         AccionXmlgruposCorp = 1
 
@@ -439,7 +439,7 @@ L0:
 
     End Sub
 
-    Private Sub cmdConsultar_Click_1(sender As Object, e As EventArgs) Handles cmdConsultar.Click
+    Private Sub cmdConsultar_Click(sender As Object, e As EventArgs) Handles cmdConsultar.Click
         If Grid.Rows.Count <= 0 Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
             Exit Sub
