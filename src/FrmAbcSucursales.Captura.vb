@@ -560,7 +560,7 @@ Err_:
             For Each r As DataRow In Glb_dtAccesos_Perfil.Rows
                 ' The profile row is matched to this form by type name, ignoring case. A rename of
                 ' the class silently drops all restrictions.
-                If UCase(r(2).ToString) = UCase(Me.GetType.Name.ToString) Then
+                If UCase(r(2).ToString) = UCase(Me.GetType.Name) Then
                     ' Columns 4 to 7 of the profile row mean new, modify, delete and consult. Any
                     ' value other than the text "1" disables the action. Consult has no second
                     ' panel to disable.

@@ -103,8 +103,8 @@ Partial Class FrmAbcSucursales
         ' nothing selected.
         Rs.Tables(0).Rows.Add("", "")
         cmb_Tipo.DataSource = Rs.Tables(0)
-        cmb_Tipo.DisplayMember = Rs.Tables(0).Columns(1).Caption.ToString
-        cmb_Tipo.ValueMember = Rs.Tables(0).Columns(0).Caption.ToString
+        cmb_Tipo.DisplayMember = Rs.Tables(0).Columns(1).Caption
+        cmb_Tipo.ValueMember = Rs.Tables(0).Columns(0).Caption
         cmb_Tipo.SelectedIndex = -1
     End Sub
 
@@ -118,8 +118,8 @@ Partial Class FrmAbcSucursales
         Dim rs As New DataSet("ds")
         sq.Fill(rs)
         cmb_cp.DataSource = rs.Tables(0)
-        cmb_cp.DisplayMember = rs.Tables(0).Columns(1).Caption.ToString
-        cmb_cp.ValueMember = rs.Tables(0).Columns(0).Caption.ToString
+        cmb_cp.DisplayMember = rs.Tables(0).Columns(1).Caption
+        cmb_cp.ValueMember = rs.Tables(0).Columns(0).Caption
         cmb_cp.SelectedIndex = -1
     End Sub
 
@@ -134,8 +134,8 @@ Partial Class FrmAbcSucursales
         ' Appends an empty responsible branch with id 0 so the user can pick none.
         Rs.Tables(0).Rows.Add(0, "")
         cmb_Responsable.DataSource = Rs.Tables(0)
-        cmb_Responsable.DisplayMember = Rs.Tables(0).Columns(1).Caption.ToString
-        cmb_Responsable.ValueMember = Rs.Tables(0).Columns(0).Caption.ToString
+        cmb_Responsable.DisplayMember = Rs.Tables(0).Columns(1).Caption
+        cmb_Responsable.ValueMember = Rs.Tables(0).Columns(0).Caption
         cmb_Responsable.SelectedIndex = -1
     End Sub
 
@@ -155,8 +155,8 @@ Partial Class FrmAbcSucursales
 
         sq.Fill(rs)
         cmb_zona.DataSource = rs.Tables(0)
-        cmb_zona.DisplayMember = rs.Tables(0).Columns(1).Caption.ToString
-        cmb_zona.ValueMember = rs.Tables(0).Columns(0).Caption.ToString
+        cmb_zona.DisplayMember = rs.Tables(0).Columns(1).Caption
+        cmb_zona.ValueMember = rs.Tables(0).Columns(0).Caption
         cmb_zona.SelectedIndex = -1
     End Sub
 
@@ -169,8 +169,8 @@ Partial Class FrmAbcSucursales
         Dim rs As New DataSet("ds")
         sq.Fill(rs)
         cmb_empresa.DataSource = rs.Tables(0)
-        cmb_empresa.DisplayMember = rs.Tables(0).Columns(1).Caption.ToString
-        cmb_empresa.ValueMember = rs.Tables(0).Columns(0).Caption.ToString
+        cmb_empresa.DisplayMember = rs.Tables(0).Columns(1).Caption
+        cmb_empresa.ValueMember = rs.Tables(0).Columns(0).Caption
         cmb_empresa.SelectedIndex = -1
     End Sub
 

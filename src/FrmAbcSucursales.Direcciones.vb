@@ -15,8 +15,8 @@ Partial Public Class FrmAbcSucursales
             Dim Ds As New Data.DataSet("ds")
             Sdp.Fill(Ds)
             cmb_colonia.DataSource = Ds.Tables(0)
-            cmb_colonia.DisplayMember = Ds.Tables(0).Columns(1).Caption.ToString
-            cmb_colonia.ValueMember = Ds.Tables(0).Columns(0).Caption.ToString
+            cmb_colonia.DisplayMember = Ds.Tables(0).Columns(1).Caption
+            cmb_colonia.ValueMember = Ds.Tables(0).Columns(0).Caption
             ' Colonias start unselected so the user must choose one. Country and state below are
             ' preselected at index 0 because the postal code fixes them.
             cmb_colonia.SelectedIndex = -1
@@ -46,12 +46,12 @@ Partial Public Class FrmAbcSucursales
                 ' one CurrencyManager and move together. Both come from the single row found for
                 ' the postal code.
                 cmb_pais.DataSource = Dsp.Tables(0)
-                cmb_pais.DisplayMember = Dsp.Tables(0).Columns(1).Caption.ToString
-                cmb_pais.ValueMember = Dsp.Tables(0).Columns(0).Caption.ToString
+                cmb_pais.DisplayMember = Dsp.Tables(0).Columns(1).Caption
+                cmb_pais.ValueMember = Dsp.Tables(0).Columns(0).Caption
                 cmb_pais.SelectedIndex = 0
                 cmb_estado.DataSource = Dsp.Tables(0)
-                cmb_estado.DisplayMember = Dsp.Tables(0).Columns(2).Caption.ToString
-                cmb_estado.ValueMember = Dsp.Tables(0).Columns(3).Caption.ToString
+                cmb_estado.DisplayMember = Dsp.Tables(0).Columns(2).Caption
+                cmb_estado.ValueMember = Dsp.Tables(0).Columns(3).Caption
                 cmb_estado.SelectedIndex = 0
 
 
@@ -64,8 +64,8 @@ Partial Public Class FrmAbcSucursales
                 Dim DTS_Mun As New System.Data.DataSet
                 STD_Mun.Fill(DTS_Mun)
                 cmb_municipio.DataSource = DTS_Mun.Tables(0)
-                cmb_municipio.DisplayMember = DTS_Mun.Tables(0).Columns(1).Caption.ToString
-                cmb_municipio.ValueMember = DTS_Mun.Tables(0).Columns(0).Caption.ToString
+                cmb_municipio.DisplayMember = DTS_Mun.Tables(0).Columns(1).Caption
+                cmb_municipio.ValueMember = DTS_Mun.Tables(0).Columns(0).Caption
                 cmb_municipio.SelectedIndex = -1
 
                 Sql_Mun = "select c_Localidad, Descripción from sat.c_Localidad WHERE c_Estado = @estado"
@@ -74,8 +74,8 @@ Partial Public Class FrmAbcSucursales
                 Dim DS_Loc As New Data.DataSet("ds")
                 SDP_Loc.Fill(DS_Loc)
                 cmb_localidad.DataSource = DS_Loc.Tables(0)
-                cmb_localidad.DisplayMember = DS_Loc.Tables(0).Columns(1).Caption.ToString
-                cmb_localidad.ValueMember = DS_Loc.Tables(0).Columns(0).Caption.ToString
+                cmb_localidad.DisplayMember = DS_Loc.Tables(0).Columns(1).Caption
+                cmb_localidad.ValueMember = DS_Loc.Tables(0).Columns(0).Caption
                 cmb_localidad.SelectedIndex = -1
 
             Else
@@ -118,8 +118,8 @@ Partial Public Class FrmAbcSucursales
             Dim Ds As New Data.DataSet("ds")
             Sdp.Fill(Ds)
             cmb_colonia.DataSource = Ds.Tables(0)
-            cmb_colonia.DisplayMember = Ds.Tables(0).Columns(1).Caption.ToString
-            cmb_colonia.ValueMember = Ds.Tables(0).Columns(0).Caption.ToString
+            cmb_colonia.DisplayMember = Ds.Tables(0).Columns(1).Caption
+            cmb_colonia.ValueMember = Ds.Tables(0).Columns(0).Caption
             cmb_colonia.SelectedIndex = -1
 
 
@@ -144,12 +144,12 @@ Partial Public Class FrmAbcSucursales
             If Dsp.Tables(0).Rows.Count > 0 Then
                 id_estado = Dsp.Tables(0).Rows(0)("idEstado").ToString
                 cmb_pais.DataSource = Dsp.Tables(0)
-                cmb_pais.DisplayMember = Dsp.Tables(0).Columns(1).Caption.ToString
-                cmb_pais.ValueMember = Dsp.Tables(0).Columns(0).Caption.ToString
+                cmb_pais.DisplayMember = Dsp.Tables(0).Columns(1).Caption
+                cmb_pais.ValueMember = Dsp.Tables(0).Columns(0).Caption
                 cmb_pais.SelectedIndex = 0
                 cmb_estado.DataSource = Dsp.Tables(0)
-                cmb_estado.DisplayMember = Dsp.Tables(0).Columns(2).Caption.ToString
-                cmb_estado.ValueMember = Dsp.Tables(0).Columns(3).Caption.ToString
+                cmb_estado.DisplayMember = Dsp.Tables(0).Columns(2).Caption
+                cmb_estado.ValueMember = Dsp.Tables(0).Columns(3).Caption
                 cmb_estado.SelectedIndex = 0
 
 
@@ -160,8 +160,8 @@ Partial Public Class FrmAbcSucursales
                 Dim DTS_Mun As New System.Data.DataSet
                 STD_Mun.Fill(DTS_Mun)
                 cmb_municipio.DataSource = DTS_Mun.Tables(0)
-                cmb_municipio.DisplayMember = DTS_Mun.Tables(0).Columns(1).Caption.ToString
-                cmb_municipio.ValueMember = DTS_Mun.Tables(0).Columns(0).Caption.ToString
+                cmb_municipio.DisplayMember = DTS_Mun.Tables(0).Columns(1).Caption
+                cmb_municipio.ValueMember = DTS_Mun.Tables(0).Columns(0).Caption
                 cmb_municipio.SelectedIndex = -1
 
                 Sql_Mun = "select c_Localidad, Descripción from sat.c_Localidad WHERE c_Estado = @estado"
@@ -170,8 +170,8 @@ Partial Public Class FrmAbcSucursales
                 Dim DS_Loc As New Data.DataSet("ds")
                 SDP_Loc.Fill(DS_Loc)
                 cmb_localidad.DataSource = DS_Loc.Tables(0)
-                cmb_localidad.DisplayMember = DS_Loc.Tables(0).Columns(1).Caption.ToString
-                cmb_localidad.ValueMember = DS_Loc.Tables(0).Columns(0).Caption.ToString
+                cmb_localidad.DisplayMember = DS_Loc.Tables(0).Columns(1).Caption
+                cmb_localidad.ValueMember = DS_Loc.Tables(0).Columns(0).Caption
                 cmb_localidad.SelectedIndex = -1
 
             Else

@@ -412,7 +412,7 @@ L0:
         For Each Perm As DataRow In Glb_dtAccesos_Perfil.Rows
             ' Column 2 is matched against the form's type name, ignoring case. Columns 4 to 7
             ' allow an action only when they hold exactly "1".
-            If UCase(Perm(2).ToString) = UCase(Me.GetType.Name.ToString) Then
+            If UCase(Perm(2).ToString) = UCase(Me.GetType.Name) Then
 
                 If Perm(4).ToString <> "1" Then 'Nuevo
                     pnl_bt_Nu.Enabled = False

@@ -555,7 +555,7 @@ error1:
 
                 ' Access rows are matched to this form by the type name in column 2, ignoring
                 ' case.
-                If UCase(dr.Item(2).ToString) = UCase(Me.GetType.Name.ToString) Then
+                If UCase(dr.Item(2).ToString) = UCase(Me.GetType.Name) Then
 
                     ' Columns 4 to 7 grant Nuevo, Modificar, Eliminar and Consultar. Any value
                     ' other than "1" denies, and a denial is never undone if several rows match.

@@ -308,7 +308,7 @@ ErrorLocal:
       SQLwInsert = SQLwInsert & "@Region, @Fecha_Alta, @Id_Usuario_Alta, 'ACTIVO', @Ip, @Equipo, @MAC)"
       cmdwInsert = New SqlClient.SqlCommand(SQLwInsert, Glb_cnnServer)
 
-      cmdwInsert.Parameters.AddWithValue("@Region", CType(txt_FilRegion.Text, String))
+      cmdwInsert.Parameters.AddWithValue("@Region", txt_FilRegion.Text)
       ' Uses the client machine's clock, as do Fum in the update and toggle commands.
       cmdwInsert.Parameters.AddWithValue("@Fecha_Alta", (DateTime.Now))
       cmdwInsert.Parameters.AddWithValue("@Id_Usuario_Alta", Trim(Glb_Usuario))
@@ -403,8 +403,8 @@ ErrS:
 
       ComandoS = New SqlClient.SqlCommand(SQLModifica, Glb_cnnServer)
 
-      ComandoS.Parameters.AddWithValue("@Region", CType(txt_FilRegion.Text, String))
-      ComandoS.Parameters.AddWithValue("@Id_Region", CType(txt_clave_R.Text, String))
+      ComandoS.Parameters.AddWithValue("@Region", txt_FilRegion.Text)
+      ComandoS.Parameters.AddWithValue("@Id_Region", txt_clave_R.Text)
       ComandoS.Parameters.AddWithValue("@Id_Usuario_fum", Trim(Glb_Usuario))
       ComandoS.Parameters.AddWithValue("@Fum", (DateTime.Now))
       ComandoS.Parameters.AddWithValue("@Ip", Glb_IP)
@@ -752,9 +752,9 @@ ErrorLocal:
       SQLwInsert = SQLwInsert & "@Zona, 'ACTIVO', @Id_Usuario_Alta, @Fecha_Alta, @Ip, @Equipo, @MAC, @Id_Region) "
 
       cmdwInsert = New SqlClient.SqlCommand(SQLwInsert, Glb_cnnServer)
-      cmdwInsert.Parameters.AddWithValue("@Zona", CType(txt_FilZona.Text, String))
+      cmdwInsert.Parameters.AddWithValue("@Zona", txt_FilZona.Text)
       ' The value is the id bound as ValueMember in RellenarGridZon.
-      cmdwInsert.Parameters.AddWithValue("@Id_Region", CType(cmb_Region.SelectedValue.ToString, String))
+      cmdwInsert.Parameters.AddWithValue("@Id_Region", cmb_Region.SelectedValue.ToString)
       cmdwInsert.Parameters.AddWithValue("@Fecha_Alta", (DateTime.Now))
       cmdwInsert.Parameters.AddWithValue("@Id_Usuario_Alta", Trim(Glb_Usuario))
       cmdwInsert.Parameters.AddWithValue("@Ip", Glb_IP)
@@ -860,8 +860,8 @@ ErrS:
 
       ComandoS = New SqlClient.SqlCommand(SQLModifica, Glb_cnnServer)
 
-      ComandoS.Parameters.AddWithValue("@Zona", CType(txt_FilZona.Text, String))
-      ComandoS.Parameters.AddWithValue("@Id_Zona", CType(txt_clave_Z.Text, String))
+      ComandoS.Parameters.AddWithValue("@Zona", txt_FilZona.Text)
+      ComandoS.Parameters.AddWithValue("@Id_Zona", txt_clave_Z.Text)
       ' Passed as the bound object, so the parameter type follows the id column's type in the
       ' DataTable.
       ComandoS.Parameters.AddWithValue("@Id_Region", cmb_Region.SelectedValue)
@@ -947,7 +947,7 @@ ErrEl:
       If Glb_TipoPerfil <> "EXCLUYENTE" Then
          For Each Fila As DataRow In Glb_dtAccesos_Perfil.Rows
             ' Column 2 holds the form name. Columns 4 to 7 are flags where only "1" grants access.
-            If UCase(Fila.Item(2).ToString) = UCase(Me.GetType.Name.ToString) Then  ''SOLO OBTENEMOS LA FILA DEL FORMA CORRECTO
+            If UCase(Fila.Item(2).ToString) = UCase(Me.GetType.Name) Then  ''SOLO OBTENEMOS LA FILA DEL FORMA CORRECTO
                If Fila.Item(4).ToString <> "1" Then ''ALTA
                   pnl_bt_Nu.Enabled = False
                   pnl_bt_Nu2.Enabled = False

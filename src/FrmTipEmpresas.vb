@@ -473,7 +473,7 @@ L0:
         If Glb_TipoPerfil <> "EXCLUYENTE" Then
             For Each reg As DataRow In Glb_dtAccesos_Perfil.Rows
                 ' The form name comparison ignores case.
-                If UCase(reg.Item(2).ToString) = UCase(Me.GetType().Name.ToString) Then
+                If UCase(reg.Item(2).ToString) = UCase(Me.GetType().Name) Then
 
                     If reg.Item(4).ToString <> "1" Then pnl_bt_Nu.Enabled = False
                     If reg.Item(5).ToString <> "1" Then pnl_bt_Mod.Enabled = False

@@ -18,8 +18,8 @@ Public Class Frm_AddZona
         cmb_Region.DataSource = ds.Tables(0)
         ' Column 1 (Region) is shown and column 0 (Id_Region) becomes SelectedValue, so the
         ' select's column order must stay as written.
-        cmb_Region.DisplayMember = ds.Tables(0).Columns(1).Caption.ToString
-        cmb_Region.ValueMember = ds.Tables(0).Columns(0).Caption.ToString.Trim
+        cmb_Region.DisplayMember = ds.Tables(0).Columns(1).Caption
+        cmb_Region.ValueMember = ds.Tables(0).Columns(0).Caption.Trim
         _CmdCmb = Nothing
 
 

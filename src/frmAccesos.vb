@@ -118,8 +118,8 @@ Public Class frmAccesos
         Combo.DataSource = myDst.Tables(0)
         ' Caption defaults to the column name, so these are the aliases Forma and Id_Forma from
         ' the query above. Renaming an alias changes the bound members.
-        Combo.DisplayMember = myDst.Tables(0).Columns(1).Caption.ToString()
-        Combo.ValueMember = myDst.Tables(0).Columns(0).Caption.ToString().Trim()
+        Combo.DisplayMember = myDst.Tables(0).Columns(1).Caption
+        Combo.ValueMember = myDst.Tables(0).Columns(0).Caption.Trim()
 
         myCmd = Nothing
 
@@ -705,7 +705,7 @@ L0:
     Private Sub Permisos()
         If Glb_TipoPerfil <> "EXCLUYENTE" Then
             For Each myRow As DataRow In Glb_dtAccesos_Perfil.Rows
-                If UCase(myRow(2).ToString) = UCase(Me.GetType.Name.ToString) Then
+                If UCase(myRow(2).ToString) = UCase(Me.GetType.Name) Then
                     If myRow(4).ToString <> "1" Then pnl_bt_Nu.Enabled = False
                     If myRow(5).ToString <> "1" Then pnl_bt_Mod.Enabled = False
                     If myRow(6).ToString <> "1" Then pnl_bt_Eli.Enabled = False

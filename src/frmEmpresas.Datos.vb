@@ -209,8 +209,8 @@ Problema:
             Dim data As DataSet = New DataSet
             adapter.Fill(data)
             Me.cmb_TipEmpr.DataSource = data.Tables(0)
-            Me.cmb_TipEmpr.DisplayMember = data.Tables(0).Columns(1).Caption.ToString()
-            Me.cmb_TipEmpr.ValueMember = data.Tables(0).Columns(0).Caption.ToString().Trim()
+            Me.cmb_TipEmpr.DisplayMember = data.Tables(0).Columns(1).Caption
+            Me.cmb_TipEmpr.ValueMember = data.Tables(0).Columns(0).Caption.Trim()
 
             command = Nothing
             Me.cmb_TipEmpr.SelectedIndex = -1
@@ -227,8 +227,8 @@ Problema:
             Dim data As DataSet = New DataSet("ds")
             adapter.Fill(data)
             Me.cmb_CP.DataSource = data.Tables(0)
-            Me.cmb_CP.DisplayMember = data.Tables(0).Columns(1).Caption.ToString()
-            Me.cmb_CP.ValueMember = data.Tables(0).Columns(0).Caption.ToString()
+            Me.cmb_CP.DisplayMember = data.Tables(0).Columns(1).Caption
+            Me.cmb_CP.ValueMember = data.Tables(0).Columns(0).Caption
             Me.cmb_CP.SelectedIndex = -1
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -243,8 +243,8 @@ Problema:
 
             adapter.Fill(data)
             Me.cmb_RegimenFiscal.DataSource = data.Tables(0)
-            Me.cmb_RegimenFiscal.DisplayMember = data.Tables(0).Columns(1).Caption.ToString()
-            Me.cmb_RegimenFiscal.ValueMember = data.Tables(0).Columns(0).Caption.ToString().Trim()
+            Me.cmb_RegimenFiscal.DisplayMember = data.Tables(0).Columns(1).Caption
+            Me.cmb_RegimenFiscal.ValueMember = data.Tables(0).Columns(0).Caption.Trim()
 
             command = Nothing
             Me.cmb_RegimenFiscal.SelectedIndex = -1

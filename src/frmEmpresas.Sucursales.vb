@@ -166,7 +166,7 @@ Partial Public Class frmEmpresas
             For Each row In Glb_dtAccesos_Perfil.Rows
                 ' Rows match this form by type name, ignoring case. Columns 4 to 7 hold the new,
                 ' edit, delete and query flags, and anything other than "1" disables.
-                If UCase(row.Item(2).ToString) = UCase(Me.GetType.Name.ToString) Then
+                If UCase(row.Item(2).ToString) = UCase(Me.GetType.Name) Then
 
                     ' Controls are only ever disabled here, never re-enabled. A form with no
                     ' matching row keeps everything enabled.
@@ -230,8 +230,8 @@ Partial Public Class frmEmpresas
             cmb_Colonia.DataSource = ds.Tables(0)
             ' A filled DataTable's Caption defaults to the column name, so these resolve to
             ' c_colonia and NombreAsentamiento.
-            cmb_Colonia.DisplayMember = ds.Tables(0).Columns(1).Caption.ToString
-            cmb_Colonia.ValueMember = ds.Tables(0).Columns(0).Caption.ToString
+            cmb_Colonia.DisplayMember = ds.Tables(0).Columns(1).Caption
+            cmb_Colonia.ValueMember = ds.Tables(0).Columns(0).Caption
             cmb_Colonia.SelectedIndex = -1
         End If
 
@@ -255,8 +255,8 @@ Partial Public Class frmEmpresas
 
 
             cmb_Pais.DataSource = ds2.Tables(0)
-            cmb_Pais.DisplayMember = ds2.Tables(0).Columns(1).Caption.ToString
-            cmb_Pais.ValueMember = ds2.Tables(0).Columns(0).Caption.ToString
+            cmb_Pais.DisplayMember = ds2.Tables(0).Columns(1).Caption
+            cmb_Pais.ValueMember = ds2.Tables(0).Columns(0).Caption
             ' Country and state follow from the postal code, so the first row is preselected.
             ' Municipality, locality and neighbourhood start unselected for the user to pick.
             cmb_Pais.SelectedIndex = 0
@@ -265,8 +265,8 @@ Partial Public Class frmEmpresas
             ' This binds the same DataTable as cmb_Pais, so both combos share one position in the
             ' form's BindingContext. Moving one moves the other.
             cmb_Estado.DataSource = ds2.Tables(0)
-            cmb_Estado.DisplayMember = ds2.Tables(0).Columns(2).Caption.ToString
-            cmb_Estado.ValueMember = ds2.Tables(0).Columns(3).Caption.ToString
+            cmb_Estado.DisplayMember = ds2.Tables(0).Columns(2).Caption
+            cmb_Estado.ValueMember = ds2.Tables(0).Columns(3).Caption
             cmb_Estado.SelectedIndex = 0
 
             'municipio
@@ -279,8 +279,8 @@ Partial Public Class frmEmpresas
             da.Fill(ds3)
 
             cmb_Municipio.DataSource = ds3.Tables(0)
-            cmb_Municipio.DisplayMember = ds3.Tables(0).Columns(1).Caption.ToString
-            cmb_Municipio.ValueMember = ds3.Tables(0).Columns(0).Caption.ToString
+            cmb_Municipio.DisplayMember = ds3.Tables(0).Columns(1).Caption
+            cmb_Municipio.ValueMember = ds3.Tables(0).Columns(0).Caption
             cmb_Municipio.SelectedIndex = -1
 
             ' localidad
@@ -292,8 +292,8 @@ Partial Public Class frmEmpresas
             da.Fill(ds1)
 
             cmb_Localidad.DataSource = ds1.Tables(0)
-            cmb_Localidad.DisplayMember = ds1.Tables(0).Columns(1).Caption.ToString
-            cmb_Localidad.ValueMember = ds1.Tables(0).Columns(0).Caption.ToString
+            cmb_Localidad.DisplayMember = ds1.Tables(0).Columns(1).Caption
+            cmb_Localidad.ValueMember = ds1.Tables(0).Columns(0).Caption
             cmb_Localidad.SelectedIndex = -1
 
         Else
@@ -347,8 +347,8 @@ Partial Public Class frmEmpresas
 
         If ds.Tables.Count > 0 Then
             cmb_Colonia.DataSource = ds.Tables(0)
-            cmb_Colonia.DisplayMember = ds.Tables(0).Columns(1).Caption.ToString
-            cmb_Colonia.ValueMember = ds.Tables(0).Columns(0).Caption.ToString
+            cmb_Colonia.DisplayMember = ds.Tables(0).Columns(1).Caption
+            cmb_Colonia.ValueMember = ds.Tables(0).Columns(0).Caption
             cmb_Colonia.SelectedIndex = -1
         End If
 
@@ -369,14 +369,14 @@ Partial Public Class frmEmpresas
 
 
             cmb_Pais.DataSource = ds2.Tables(0)
-            cmb_Pais.DisplayMember = ds2.Tables(0).Columns(1).Caption.ToString
-            cmb_Pais.ValueMember = ds2.Tables(0).Columns(0).Caption.ToString
+            cmb_Pais.DisplayMember = ds2.Tables(0).Columns(1).Caption
+            cmb_Pais.ValueMember = ds2.Tables(0).Columns(0).Caption
             cmb_Pais.SelectedIndex = 0
 
 
             cmb_Estado.DataSource = ds2.Tables(0)
-            cmb_Estado.DisplayMember = ds2.Tables(0).Columns(2).Caption.ToString
-            cmb_Estado.ValueMember = ds2.Tables(0).Columns(3).Caption.ToString
+            cmb_Estado.DisplayMember = ds2.Tables(0).Columns(2).Caption
+            cmb_Estado.ValueMember = ds2.Tables(0).Columns(3).Caption
             cmb_Estado.SelectedIndex = 0
 
             'municipio
@@ -389,8 +389,8 @@ Partial Public Class frmEmpresas
             da.Fill(ds3)
 
             cmb_Municipio.DataSource = ds3.Tables(0)
-            cmb_Municipio.DisplayMember = ds3.Tables(0).Columns(1).Caption.ToString
-            cmb_Municipio.ValueMember = ds3.Tables(0).Columns(0).Caption.ToString
+            cmb_Municipio.DisplayMember = ds3.Tables(0).Columns(1).Caption
+            cmb_Municipio.ValueMember = ds3.Tables(0).Columns(0).Caption
             cmb_Municipio.SelectedIndex = -1
 
             ' localidad
@@ -402,8 +402,8 @@ Partial Public Class frmEmpresas
             da.Fill(ds1)
 
             cmb_Localidad.DataSource = ds1.Tables(0)
-            cmb_Localidad.DisplayMember = ds1.Tables(0).Columns(1).Caption.ToString
-            cmb_Localidad.ValueMember = ds1.Tables(0).Columns(0).Caption.ToString
+            cmb_Localidad.DisplayMember = ds1.Tables(0).Columns(1).Caption
+            cmb_Localidad.ValueMember = ds1.Tables(0).Columns(0).Caption
             cmb_Localidad.SelectedIndex = -1
 
         Else

@@ -623,7 +623,7 @@ L0:
     Private Sub Permisos()
         If Glb_TipoPerfil <> "EXCLUYENTE" Then
             For Each Fila As DataRow In Glb_dtAccesos_Perfil.Rows
-                If UCase(Fila(2).ToString) = UCase(Me.GetType.Name.ToString) Then
+                If UCase(Fila(2).ToString) = UCase(Me.GetType.Name) Then
                     '0.-id_Alta,1.-Id_Modif,2.-formulario,3.-descripFormu,4.-alta,5.-modificacion,6.-eliminacion,7.-consulta
 
                     If Fila(4).ToString <> "1" Then

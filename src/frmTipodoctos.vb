@@ -701,7 +701,7 @@ L0:
         'Si tiene permisos restringidos ejecuta cambios
         If Glb_TipoPerfil <> "EXCLUYENTE" Then
             For Each Permiso As DataRow In Glb_dtAccesos_Perfil.Rows
-                If UCase(Permiso(2).ToString) = UCase(Me.GetType.Name.ToString) Then
+                If UCase(Permiso(2).ToString) = UCase(Me.GetType.Name) Then
                     If Permiso(4).ToString <> "1" Then
                         'Boton Nuevo   
                         Me.pnl_bt_Nu.Enabled = False

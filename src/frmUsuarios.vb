@@ -47,8 +47,8 @@ Public Class frmUsuarios
             da.Fill(ds)
             ds.Tables(0).Rows.Add(0, "")
             cmb_EmpDef.DataSource = ds.Tables(0)
-            cmb_EmpDef.DisplayMember = ds.Tables(0).Columns(1).Caption.ToString()
-            cmb_EmpDef.ValueMember = ds.Tables(0).Columns(0).Caption.ToString()
+            cmb_EmpDef.DisplayMember = ds.Tables(0).Columns(1).Caption
+            cmb_EmpDef.ValueMember = ds.Tables(0).Columns(0).Caption
             cmb_EmpDef.SelectedIndex = -1
             CargaSuc()
         Else
@@ -74,8 +74,8 @@ Public Class frmUsuarios
         ds.Tables(0).Rows.Add(0, "")
 
         cmb_SucDef.DataSource = ds.Tables(0)
-        cmb_SucDef.DisplayMember = ds.Tables(0).Columns(1).Caption.ToString()
-        cmb_SucDef.ValueMember = ds.Tables(0).Columns(0).Caption.ToString()
+        cmb_SucDef.DisplayMember = ds.Tables(0).Columns(1).Caption
+        cmb_SucDef.ValueMember = ds.Tables(0).Columns(0).Caption
         cmb_SucDef.SelectedIndex = -1
     End Sub
 
@@ -122,8 +122,8 @@ Public Class frmUsuarios
         ds.Tables(0).Rows.Add(0, "")
 
         cmb_i_Grupo.DataSource = ds.Tables(0)
-        cmb_i_Grupo.DisplayMember = ds.Tables(0).Columns(1).Caption.ToString()
-        cmb_i_Grupo.ValueMember = ds.Tables(0).Columns(0).Caption.ToString()
+        cmb_i_Grupo.DisplayMember = ds.Tables(0).Columns(1).Caption
+        cmb_i_Grupo.ValueMember = ds.Tables(0).Columns(0).Caption
         cmb_i_Grupo.SelectedIndex = -1
 
     End Sub
@@ -141,8 +141,8 @@ Public Class frmUsuarios
         ds.Tables(0).Rows.Add(0, "")
 
         cmb_i_Perfil.DataSource = ds.Tables(0)
-        cmb_i_Perfil.DisplayMember = ds.Tables(0).Columns(1).Caption.ToString()
-        cmb_i_Perfil.ValueMember = ds.Tables(0).Columns(0).Caption.ToString()
+        cmb_i_Perfil.DisplayMember = ds.Tables(0).Columns(1).Caption
+        cmb_i_Perfil.ValueMember = ds.Tables(0).Columns(0).Caption
         cmb_i_Perfil.SelectedIndex = -1
 
     End Sub
@@ -656,7 +656,7 @@ L0:
     Private Sub Permisos()
         If Glb_TipoPerfil <> "EXCLUYENTE" Then
             For Each row As DataRow In Glb_dtAccesos_Perfil.Rows
-                If UCase(row(2).ToString) = UCase(Me.GetType.Name.ToString) Then
+                If UCase(row(2).ToString) = UCase(Me.GetType.Name) Then
                     If row(4).ToString <> "1" Then pnl_bt_Nu.Enabled = False
                     If row(5).ToString <> "1" Then pnl_bt_Mod.Enabled = False
                     If row(6).ToString <> "1" Then pnl_bt_Eli.Enabled = False

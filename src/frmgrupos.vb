@@ -822,7 +822,7 @@ L0:
                 ' 4 is new, 5 modify, 6 status change and 7 consult. Anything but "1" disables the
                 ' panel and so the button inside it. Column 5 also blocks adding members. A denial
                 ' is never undone, so with several matching rows any non-"1" value wins.
-                If UCase(row(2).ToString) = UCase(Me.GetType.Name.ToString) Then
+                If UCase(row(2).ToString) = UCase(Me.GetType.Name) Then
 
                     If (row(4).ToString <> "1") Then
                         pnl_bt_Nu.Enabled = False
