@@ -298,11 +298,6 @@ L0:
         Dim Y As Integer = 0
         Dim buton As Button
         Dim letra As String = "Tahoma"
-        Dim coloronclicK As String = "#2390F6"
-        Dim colorForeM As String = "#ffffff"
-        Dim colorBackM As Color = System.Drawing.ColorTranslator.FromHtml(coloronclicK)
-        Dim colorForeMod As Color = System.Drawing.ColorTranslator.FromHtml(colorForeM)
-        Dim AcBackColor As Color = System.Drawing.ColorTranslator.FromHtml("#424242")
 
 
         ' Buttons are stacked 40 px apart within each group. Y restarts at 0 whenever a row's

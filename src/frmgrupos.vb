@@ -109,7 +109,7 @@ Public Class frmGrupos
         On Error GoTo L0
 
         Dim Sql As String = EstableceSql()
-        Dim Cmd As New SqlClient.SqlCommand
+        Dim Cmd As SqlClient.SqlCommand
         Dim Dr As SqlClient.SqlDataReader
         Cmd = New SqlClient.SqlCommand(Sql, Glb_cnnServer)
         Cmd.Parameters.AddWithValue("@Filtro", Trim(TxtFiltro.Text))
