@@ -384,7 +384,7 @@ Err_AccionRel:
         ' These are the required fields. Country and state are not checked because the postal code
         ' fills them. Phone, address and exterior number are optional.
         If cmb_empresa.Text.Length <> 0 And txt_clave.Text.Length <> 0 And cmb_zona.Text.Length <> 0 And cmb_cp.Text.Length <> 0 And cmb_municipio.Text.Length <> 0 And cmb_localidad.Text.Length <> 0 And cmb_colonia.Text.Length <> 0 And txt_NumIn.Text.Length <> 0 Then
-            If AccionRel(1) = True Then
+            If AccionRel(Accion_Insertar) = True Then
                 CargaRel()
             End If
         Else
@@ -394,7 +394,7 @@ Err_AccionRel:
     End Sub
     Private Sub btn_update_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_update.Click
         If cmb_empresa.Text.Length <> 0 And txt_clave.Text.Length <> 0 And cmb_zona.Text.Length <> 0 And cmb_cp.Text.Length <> 0 And cmb_municipio.Text.Length <> 0 And cmb_localidad.Text.Length <> 0 And cmb_colonia.Text.Length <> 0 And txt_NumIn.Text.Length <> 0 Then
-            If AccionRel(2) = True Then
+            If AccionRel(Accion_Modificar) = True Then
                 CargaRel()
             End If
         Else
@@ -408,7 +408,7 @@ Err_AccionRel:
     ''' </summary>
     Private Sub btn_del_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_del.Click
 
-        If AccionRel(3) = True Then
+        If AccionRel(Accion_Eliminar) = True Then
             CargaRel()
         End If
 
@@ -416,7 +416,7 @@ Err_AccionRel:
 
     ''' <summary>
     ''' Rows painted LightGray are treated as inactive. For them the same button reads Activar, and
-    ''' it still calls AccionRel(3).
+    ''' it still calls AccionRel(Accion_Eliminar).
     ''' </summary>
     Private Sub Grid_Asg_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid_Asg.CellClick
         If Grid_Asg.CurrentCell Is Nothing Then Exit Sub
