@@ -1,16 +1,23 @@
 Public Class Frm_AddZona
 
-    Private Sub Frm_AddZona_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        On Error GoTo Err_Frm_AddZona_Load
-        ' On an empty table the first ID is 1; the region list below is filled afterwards.
+    ''' <summary>
+    ''' Shows the next zone ID. On an empty table the first ID is 1.
+    ''' </summary>
+    Private Sub LeeSiguienteId()
         Dim _Sql As String = "Select ISNULL(MAX(Id_Zona),0)+1 FROM Gob_Zonas "
         Dim _Cmd As New SqlClient.SqlCommand(_Sql, Conexiones.Glb_cnnServer)
         Dim _Id As Integer
         _Id = _Cmd.ExecuteScalar()
         txt_Id.Text = _Id.ToString("00")
         _Cmd.Dispose()
+    End Sub
 
-        _Sql = "Select Id_Region, Region from Gob_Regiones "
+    Private Sub Frm_AddZona_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        On Error GoTo Err_Frm_AddZona_Load
+        ' An error here jumps to the handler before the region list below is filled.
+        LeeSiguienteId()
+
+        Dim _Sql As String = "Select Id_Region, Region from Gob_Regiones "
         Dim _CmdCmb As New SqlClient.SqlCommand(_Sql, Conexiones.Glb_cnnServer)
         Dim da As New SqlClient.SqlDataAdapter(_CmdCmb)
         Dim ds As New DataSet
@@ -61,9 +68,7 @@ Err_Frm_AddZona_Load:
         ' again.
         txt_Zona.Clear()
         txt_Id.Clear()
-        Dim _CmdId As New SqlClient.SqlCommand("Select ISNULL(MAX(Id_Zona),0)+1 FROM Gob_Zonas ", Conexiones.Glb_cnnServer)
-        txt_Id.Text = CInt(_CmdId.ExecuteScalar()).ToString("00")
-        _CmdId.Dispose()
+        LeeSiguienteId()
 
 
         Exit Sub
