@@ -208,6 +208,7 @@ L0:
         Exit Sub
 L0:
         Me.Cursor = Cursors.Default
+        If Dr IsNot Nothing Then Dr.Close()
         MsgBox(Err.Description, , "Error ( RellenaGridDet )")
     End Sub
 
@@ -303,6 +304,9 @@ L0:
         Dim Cmd As SqlClient.SqlCommand
 
         Sql = ""
+        ' The detail rows and the users carry the group's name, so they take the new name first.
+        Sql = Sql & " UPDATE Gob_GruposDet SET Id_Grupo = @Grupo, Grupo = @Grupo Where Grupo = (Select Grupo From Gob_Grupos Where Id_Grupo = @Id_Grupo) "
+        Sql = Sql & " UPDATE Gob_Usuarios SET Grupo = @Grupo Where Grupo = (Select Grupo From Gob_Grupos Where Id_Grupo = @Id_Grupo) "
         Sql = Sql & " UPDATE Gob_Grupos SET Grupo = @Grupo, Equipo = @Equipo, MAC = @MAC, Ip = @Ip, Id_Usuario_Fum = @Id_Usuario_Fum, "
         Sql = Sql & " Fecha_Fum = @Fecha_Fum   "
         Sql = Sql & " Where Id_Grupo    = @Id_Grupo "

@@ -42,12 +42,17 @@ Public Class GruposTests
         Assert.Equal("EMP01", Servidor.Valor("SELECT Elemento FROM Gob_GruposDet WHERE Id_Grupo = '" & Nombre & " B' AND Tipo = 'EMPRESA'"))
 
         Assert.Equal("1", Elegir(f.Grid, Nombre & " B").Cells("ColSucursales").Value)
+        Clic(f, "cmdModificar")
+        f.TxtNombre.Text = Nombre & " C"
+        Clic(f, "CmdAceptar")
+        Dim Renombrado As DataGridViewRow = Elegir(f.Grid, Nombre & " C")
+        Assert.Equal({"1", "1"}, {Renombrado.Cells("ColEmpresas").Value, Renombrado.Cells("ColSucursales").Value})
         Clic(f, "cmdConsultar")
         Assert.False(f.TxtNombre.Enabled)
         Assert.Equal({"EMP01", "SUC02"}, f.GridDetalle.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("ColElemento").Value.ToString()))
         Clic(f, "CmdAceptar")
 
-        Elegir(f.Grid, Nombre & " B")
+        Elegir(f.Grid, Nombre & " C")
         Clic(f, "cmdEliminar")
         Clic(f, "CmdAceptar")
         Assert.Equal("INACTIVO", Servidor.Valor("SELECT Estatus FROM Gob_Grupos WHERE Id_Grupo = " & Id))
