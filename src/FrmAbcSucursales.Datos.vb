@@ -231,7 +231,7 @@ Partial Class FrmAbcSucursales
         If Rs.HasRows Then
             Do While Rs.Read()
                 Grid.Rows.Add(Trim(Rs!id), Trim(Rs!Id_Sucursal),
-                              Trim(Rs!Tipo), IIf(Rs!id_Sucursal_responsable.ToString.Length <= 0, "", Rs!id_Sucursal_responsable),
+                              Trim(Rs!Tipo.ToString), IIf(Rs!id_Sucursal_responsable.ToString.Length <= 0, "", Rs!id_Sucursal_responsable),
                               Trim(Rs!NumVendedor), Trim(Rs!NumClientes))
                 ' Inactive branches stay listed but are shaded gray. Count - 1 is the row just
                 ' added.

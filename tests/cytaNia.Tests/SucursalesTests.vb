@@ -164,6 +164,14 @@ Public Class SucursalesTests
         Assert.Equal("EMP01", f.GridEmpresas.Rows(0).Cells(0).Value)
         f.CboEstatusConsulta.Text = "INACTIVO"
         Assert.Equal(0, f.Grid.Rows.Count)
+
+        ' Una sucursal cuyo tipo no está en Gob_TipoSucursales se lista con el tipo en blanco.
+        Dim SinTipo As String = "X" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
+        Servidor.Valor("INSERT INTO Gob_Sucursales (id, id_sucursal, cve_Tipo, Estatus) SELECT MAX(CAST(id AS int)) + 1, '" & SinTipo & "', '99', 'ACTIVO' FROM Gob_Sucursales")
+        f.CboEstatusConsulta.Text = "ACTIVO"
+        f.TxtFiltro.Text = SinTipo
+        Clic(f, "CmdRefrescar")
+        Assert.Equal({SinTipo, ""}, {f.Grid.Rows(0).Cells(1).Value, f.Grid.Rows(0).Cells(2).Value})
     End Sub
 
     <Fact>
