@@ -166,7 +166,7 @@ Public Class SucursalesTests
         Assert.Equal(0, f.Grid.Rows.Count)
 
         ' Una sucursal cuyo tipo no está en Gob_TipoSucursales se lista con el tipo en blanco.
-        Dim SinTipo As String = "X" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
+        Dim SinTipo As String = Unico("SINTIPO")
         Servidor.Valor("INSERT INTO Gob_Sucursales (id, id_sucursal, cve_Tipo, Estatus) SELECT MAX(CAST(id AS int)) + 1, '" & SinTipo & "', '99', 'ACTIVO' FROM Gob_Sucursales")
         f.CboEstatusConsulta.Text = "ACTIVO"
         f.TxtFiltro.Text = SinTipo
